@@ -1,0 +1,286 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmKruskalWallis
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.lblSelected = New System.Windows.Forms.Label
+        Me.btnUnselectOne = New System.Windows.Forms.Button
+        Me.btnSelectOne = New System.Windows.Forms.Button
+        Me.lblAvailable = New System.Windows.Forms.Label
+        Me.lstSelected = New System.Windows.Forms.ListBox
+        Me.lstAvailable = New System.Windows.Forms.ListBox
+        Me.gbOutput = New System.Windows.Forms.GroupBox
+        Me.Label6 = New System.Windows.Forms.Label
+        Me.txtH = New System.Windows.Forms.TextBox
+        Me.Label5 = New System.Windows.Forms.Label
+        Me.Label11 = New System.Windows.Forms.Label
+        Me.txtDOF = New System.Windows.Forms.TextBox
+        Me.txtN = New System.Windows.Forms.TextBox
+        Me.lblVar1 = New System.Windows.Forms.Label
+        Me.txtProb = New System.Windows.Forms.TextBox
+        Me.btnClose = New System.Windows.Forms.Button
+        Me.btnPrint = New System.Windows.Forms.Button
+        Me.btnCalc = New System.Windows.Forms.Button
+        Me.btnUnselecteAll = New System.Windows.Forms.Button
+        Me.btnSelectAll = New System.Windows.Forms.Button
+        Me.PrintDialog1 = New System.Windows.Forms.PrintDialog
+        Me.gbOutput.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'lblSelected
+        '
+        Me.lblSelected.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblSelected.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblSelected.Location = New System.Drawing.Point(276, 7)
+        Me.lblSelected.Name = "lblSelected"
+        Me.lblSelected.Size = New System.Drawing.Size(135, 16)
+        Me.lblSelected.TabIndex = 107
+        Me.lblSelected.Text = "Selected Variables"
+        Me.lblSelected.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'btnUnselectOne
+        '
+        Me.btnUnselectOne.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnUnselectOne.Location = New System.Drawing.Point(160, 156)
+        Me.btnUnselectOne.Name = "btnUnselectOne"
+        Me.btnUnselectOne.Size = New System.Drawing.Size(102, 29)
+        Me.btnUnselectOne.TabIndex = 106
+        Me.btnUnselectOne.Text = "<"
+        Me.btnUnselectOne.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        '
+        'btnSelectOne
+        '
+        Me.btnSelectOne.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnSelectOne.Location = New System.Drawing.Point(160, 26)
+        Me.btnSelectOne.Name = "btnSelectOne"
+        Me.btnSelectOne.Size = New System.Drawing.Size(102, 30)
+        Me.btnSelectOne.TabIndex = 105
+        Me.btnSelectOne.Text = ">"
+        '
+        'lblAvailable
+        '
+        Me.lblAvailable.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblAvailable.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblAvailable.Location = New System.Drawing.Point(12, 7)
+        Me.lblAvailable.Name = "lblAvailable"
+        Me.lblAvailable.Size = New System.Drawing.Size(135, 16)
+        Me.lblAvailable.TabIndex = 104
+        Me.lblAvailable.Text = "Available Variables"
+        Me.lblAvailable.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'lstSelected
+        '
+        Me.lstSelected.Location = New System.Drawing.Point(276, 26)
+        Me.lstSelected.Name = "lstSelected"
+        Me.lstSelected.Size = New System.Drawing.Size(135, 160)
+        Me.lstSelected.TabIndex = 103
+        '
+        'lstAvailable
+        '
+        Me.lstAvailable.Location = New System.Drawing.Point(12, 26)
+        Me.lstAvailable.Name = "lstAvailable"
+        Me.lstAvailable.Size = New System.Drawing.Size(135, 160)
+        Me.lstAvailable.TabIndex = 102
+        '
+        'gbOutput
+        '
+        Me.gbOutput.Controls.Add(Me.Label6)
+        Me.gbOutput.Controls.Add(Me.txtH)
+        Me.gbOutput.Controls.Add(Me.Label5)
+        Me.gbOutput.Controls.Add(Me.Label11)
+        Me.gbOutput.Controls.Add(Me.txtDOF)
+        Me.gbOutput.Controls.Add(Me.txtN)
+        Me.gbOutput.Controls.Add(Me.lblVar1)
+        Me.gbOutput.Controls.Add(Me.txtProb)
+        Me.gbOutput.Location = New System.Drawing.Point(11, 192)
+        Me.gbOutput.Name = "gbOutput"
+        Me.gbOutput.Size = New System.Drawing.Size(476, 100)
+        Me.gbOutput.TabIndex = 101
+        Me.gbOutput.TabStop = False
+        Me.gbOutput.Text = "Results: "
+        '
+        'Label6
+        '
+        Me.Label6.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Label6.Location = New System.Drawing.Point(218, 38)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(131, 20)
+        Me.Label6.TabIndex = 91
+        Me.Label6.Text = "H Statistic: "
+        Me.Label6.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'txtH
+        '
+        Me.txtH.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtH.Location = New System.Drawing.Point(355, 37)
+        Me.txtH.Name = "txtH"
+        Me.txtH.Size = New System.Drawing.Size(102, 21)
+        Me.txtH.TabIndex = 90
+        '
+        'Label5
+        '
+        Me.Label5.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Label5.Location = New System.Drawing.Point(218, 59)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(131, 20)
+        Me.Label5.TabIndex = 77
+        Me.Label5.Text = "Probability (1 - tail): "
+        Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'Label11
+        '
+        Me.Label11.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Label11.Location = New System.Drawing.Point(6, 59)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(118, 20)
+        Me.Label11.TabIndex = 74
+        Me.Label11.Text = "Degrees of Freedom"
+        Me.Label11.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'txtDOF
+        '
+        Me.txtDOF.Location = New System.Drawing.Point(130, 59)
+        Me.txtDOF.Name = "txtDOF"
+        Me.txtDOF.Size = New System.Drawing.Size(72, 20)
+        Me.txtDOF.TabIndex = 71
+        '
+        'txtN
+        '
+        Me.txtN.Location = New System.Drawing.Point(130, 37)
+        Me.txtN.Name = "txtN"
+        Me.txtN.Size = New System.Drawing.Size(72, 20)
+        Me.txtN.TabIndex = 69
+        '
+        'lblVar1
+        '
+        Me.lblVar1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblVar1.Location = New System.Drawing.Point(6, 37)
+        Me.lblVar1.Name = "lblVar1"
+        Me.lblVar1.Size = New System.Drawing.Size(118, 20)
+        Me.lblVar1.TabIndex = 68
+        Me.lblVar1.Text = "Total cases: "
+        Me.lblVar1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'txtProb
+        '
+        Me.txtProb.Font = New System.Drawing.Font("Courier New", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtProb.Location = New System.Drawing.Point(355, 58)
+        Me.txtProb.Name = "txtProb"
+        Me.txtProb.Size = New System.Drawing.Size(102, 21)
+        Me.txtProb.TabIndex = 25
+        '
+        'btnClose
+        '
+        Me.btnClose.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnClose.Location = New System.Drawing.Point(441, 163)
+        Me.btnClose.Name = "btnClose"
+        Me.btnClose.Size = New System.Drawing.Size(113, 23)
+        Me.btnClose.TabIndex = 100
+        Me.btnClose.Text = "&Close"
+        Me.btnClose.UseVisualStyleBackColor = True
+        '
+        'btnPrint
+        '
+        Me.btnPrint.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnPrint.Location = New System.Drawing.Point(441, 56)
+        Me.btnPrint.Name = "btnPrint"
+        Me.btnPrint.Size = New System.Drawing.Size(113, 23)
+        Me.btnPrint.TabIndex = 99
+        Me.btnPrint.Text = "&Print"
+        Me.btnPrint.UseVisualStyleBackColor = True
+        '
+        'btnCalc
+        '
+        Me.btnCalc.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnCalc.Location = New System.Drawing.Point(441, 7)
+        Me.btnCalc.Name = "btnCalc"
+        Me.btnCalc.Size = New System.Drawing.Size(113, 23)
+        Me.btnCalc.TabIndex = 98
+        Me.btnCalc.Text = "Ca&lculate"
+        Me.btnCalc.UseVisualStyleBackColor = True
+        '
+        'btnUnselecteAll
+        '
+        Me.btnUnselecteAll.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnUnselecteAll.Location = New System.Drawing.Point(160, 107)
+        Me.btnUnselecteAll.Name = "btnUnselecteAll"
+        Me.btnUnselecteAll.Size = New System.Drawing.Size(102, 30)
+        Me.btnUnselecteAll.TabIndex = 109
+        Me.btnUnselecteAll.Text = "< &Remove All"
+        '
+        'btnSelectAll
+        '
+        Me.btnSelectAll.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnSelectAll.Location = New System.Drawing.Point(160, 71)
+        Me.btnSelectAll.Name = "btnSelectAll"
+        Me.btnSelectAll.Size = New System.Drawing.Size(102, 32)
+        Me.btnSelectAll.TabIndex = 108
+        Me.btnSelectAll.Text = "&Add All >"
+        '
+        'PrintDialog1
+        '
+        Me.PrintDialog1.UseEXDialog = True
+        '
+        'frmKruskalWallis
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(563, 307)
+        Me.Controls.Add(Me.btnUnselecteAll)
+        Me.Controls.Add(Me.btnSelectAll)
+        Me.Controls.Add(Me.lblSelected)
+        Me.Controls.Add(Me.btnUnselectOne)
+        Me.Controls.Add(Me.btnSelectOne)
+        Me.Controls.Add(Me.lblAvailable)
+        Me.Controls.Add(Me.lstSelected)
+        Me.Controls.Add(Me.lstAvailable)
+        Me.Controls.Add(Me.gbOutput)
+        Me.Controls.Add(Me.btnClose)
+        Me.Controls.Add(Me.btnPrint)
+        Me.Controls.Add(Me.btnCalc)
+        Me.Name = "frmKruskalWallis"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "Kruskal-Wallis Test: "
+        Me.gbOutput.ResumeLayout(False)
+        Me.gbOutput.PerformLayout()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents lblSelected As System.Windows.Forms.Label
+    Friend WithEvents btnUnselectOne As System.Windows.Forms.Button
+    Friend WithEvents btnSelectOne As System.Windows.Forms.Button
+    Friend WithEvents lblAvailable As System.Windows.Forms.Label
+    Friend WithEvents lstSelected As System.Windows.Forms.ListBox
+    Friend WithEvents lstAvailable As System.Windows.Forms.ListBox
+    Friend WithEvents gbOutput As System.Windows.Forms.GroupBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtH As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents txtDOF As System.Windows.Forms.TextBox
+    Friend WithEvents txtN As System.Windows.Forms.TextBox
+    Friend WithEvents lblVar1 As System.Windows.Forms.Label
+    Friend WithEvents txtProb As System.Windows.Forms.TextBox
+    Friend WithEvents btnClose As System.Windows.Forms.Button
+    Friend WithEvents btnPrint As System.Windows.Forms.Button
+    Friend WithEvents btnCalc As System.Windows.Forms.Button
+    Friend WithEvents btnUnselecteAll As System.Windows.Forms.Button
+    Friend WithEvents btnSelectAll As System.Windows.Forms.Button
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+End Class
