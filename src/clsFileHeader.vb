@@ -36,6 +36,17 @@ Public Class clsFileHeader
             mPositionOffsets(which) = Value
         End Set
     End Property
+    ''' <summary>
+    ''' The same 1-based record offsets as the default property Offset.
+    ''' </summary>
+    Property FileLocation(ByVal which As Integer) As Long
+        Get
+            Return mPositionOffsets(which)
+        End Get
+        Set(ByVal Value As Long)
+            mPositionOffsets(which) = Value
+        End Set
+    End Property
     ReadOnly Property CaseCount(ByVal which As Integer) As Integer
         Get
             Return mCaseCounts(which)
