@@ -164,6 +164,19 @@ Public Class frmMainMenu
         Call UpdateStatusBar(pp)
     End Sub
 
+    Private Sub mnuFileClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileClose.Click
+        CloseFile()
+    End Sub
+
+    ''' <summary>
+    ''' Closes the open data set: no current file, and the title and status bar show none.
+    ''' </summary>
+    Friend Sub CloseFile()
+        CurrentFile = ""
+        Me.Text = MAINMENUTITLEBAR.Replace("  Open File: ", "")
+        Call UpdateStatusBar(pp)
+    End Sub
+
     Private Sub mnuBinomial_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBinomial.Click
         Dim Binomial As New frmBinomial()
         Binomial.ShowDialog(Me)
