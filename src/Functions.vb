@@ -247,4 +247,68 @@ Module Functions
         Loop
         Return ties
     End Function
+
+    '------------Non-parametric critical values (Mann-Whitney, runs, Wilcoxon)------------
+    ''' <summary>
+    ''' Lower critical rank sums of sample 1 (n1 ranks among n1 + n2) at two-sided .01 and .05, from
+    ''' the exact distribution: the largest T with P(rank sum &lt;= T) &lt;= alpha/2; 0 where none.
+    ''' </summary>
+    Sub MannWhitneyU(ByVal n1 As Integer, ByVal n2 As Integer, ByRef l01 As Integer, ByRef l05 As Integer)
+        Dim top As Integer = (n1 + n2) * (n1 + n2 + 1) \ 2
+        Dim ways(n1, top) As Double ' ways(j, s): sets of j ranks whose sum is s
+        ways(0, 0) = 1
+        For r As Integer = 1 To n1 + n2
+            For j As Integer = Math.Min(r, n1) To 1 Step -1
+                For s As Integer = top To r Step -1
+                    ways(j, s) += ways(j - 1, s - r)
+                Next
+            Next
+        Next
+        Dim total As Double = MathNet.Numerics.SpecialFunctions.Binomial(n1 + n2, n1), cum As Double = 0
+        l01 = 0
+        l05 = 0
+        For s As Integer = 0 To top
+            cum += ways(n1, s)
+            If ways(n1, s) > 0 AndAlso cum * 200 <= total Then l01 = s
+            If ways(n1, s) > 0 AndAlso cum * 40 <= total Then l05 = s
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Critical numbers of runs of n1 and n2 values of two kinds at two-sided .05, as in the published
+    ''' Swed-Eisenhart table: LowG is the largest r with P(R &lt;= r) &lt; .025, HighG the smallest
+    ''' possible r with P(R &gt;= r) &lt; .025; 0 where none.
+    ''' </summary>
+    Sub RunsTest(ByVal n1 As Integer, ByVal n2 As Integer, ByRef LowG As Integer, ByRef HighG As Integer)
+        Dim C = Function(n As Integer, k As Integer) MathNet.Numerics.SpecialFunctions.Binomial(n, k)
+        Dim ways(n1 + n2) As Double ' ways(r): orderings with r runs
+        For r As Integer = 2 To n1 + n2
+            Dim k As Integer = r \ 2
+            If r Mod 2 = 0 Then
+                ways(r) = 2 * C(n1 - 1, k - 1) * C(n2 - 1, k - 1)
+            Else
+                ways(r) = C(n1 - 1, k) * C(n2 - 1, k - 1) + C(n1 - 1, k - 1) * C(n2 - 1, k)
+            End If
+        Next
+        Dim total As Double = C(n1 + n2, n1), cum As Double = 0
+        LowG = 0
+        HighG = 0
+        For r As Integer = 2 To n1 + n2
+            cum += ways(r)
+            If ways(r) > 0 AndAlso cum * 40 < total Then LowG = r
+        Next
+        cum = 0
+        For r As Integer = n1 + n2 To 2 Step -1
+            cum += ways(r)
+            If ways(r) > 0 AndAlso cum * 40 < total Then HighG = r
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Critical T of the Wilcoxon signed-rank test (T &lt;= value is significant), in column 0: rows
+    ''' 0-15 are n = 5..20 at one-tailed .05, rows 16-31 the same n at two-tailed .05; 0 where none.
+    ''' </summary>
+    Public WilcoxonCriticalValues(,) As Integer = {
+        {0}, {2}, {3}, {5}, {8}, {10}, {13}, {17}, {21}, {25}, {30}, {35}, {41}, {47}, {53}, {60},
+        {0}, {0}, {2}, {3}, {5}, {8}, {10}, {13}, {17}, {21}, {25}, {29}, {34}, {40}, {46}, {52}}
 End Module
