@@ -205,8 +205,10 @@ Public Class frmSignTestLarge
                     MessageBox.Show("You must select a single variable.", "Input Error")
                     Exit Sub
                 End If
-                ' The variable is found by matching the highlighted name in the selected list. If
-                ' names repeat, the last match is used.
+                ' The variable is found by matching the highlighted name in the selected list, the
+                ' first one when nothing is highlighted (as after >). If names repeat, the last
+                ' match is used.
+                If lstSelected.Text = "" Then lstSelected.SelectedIndex = 0
                 For i = 0 To MyHeader.VariableCount - 1
                     If MyHeader.VariableInfo(i).Name = lstSelected.Text Then
                         position = i
@@ -257,7 +259,7 @@ Public Class frmSignTestLarge
             ' Worked example with n = 100, 60 positives and p0 = .50: val1 = 50, val2 = Sqrt(25) =
             ' 5, so z = (60 - 50) / 5 = 2.
             val1 = p0 * sigma
-            val2 = Sqrt(0.25 * sigma)
+            val2 = Sqrt(p0 * (1 - p0) * sigma)
             z = (mean - val1) / val2
             prob1 = Functions.gauss(z)
             cases = CInt(sigma)

@@ -178,8 +178,9 @@ Public Class frmSignsTest
             Dim maxval, minv, temp As Double
             Dim neg1v, neg2v, pos1v, pos2v As Integer
 
-            ' If no name matches, as when nothing in lstSelected is highlighted, index1 stays 0
-            ' and the first variable is used. With duplicate names the last match wins.
+            ' With nothing highlighted (as after >) the first selected name is taken. With
+            ' duplicate names the last match wins.
+            If lstSelected.Text = "" Then lstSelected.SelectedIndex = 0
             For i = 0 To MyHeader.VariableCount - 1
                 If MyHeader.VariableInfo(i).Name = lstSelected.Text Then
                     index1 = i
@@ -230,10 +231,9 @@ Public Class frmSignsTest
             txtN.Text = String.Format("{0, 8}", total)
             txtPositiveN.Text = String.Format("{0, 8}", pos1v)
             txtNegativeN.Text = String.Format("{0, 8}", neg1v)
-            ' If the summed entries come to .0546875, this box shows .9453125 and the two-tail box
-            ' shows 1.8906250.
+            ' The two-tail value is twice the smaller tail, P(K >= neg) or P(K <= neg), at most 1.
             txtProb1.Text = String.Format("{0, 10}", Format(1 - maxval, ".0000000"))
-            txtProb2.Text = String.Format("{0, 10}", Format(2 * (1 - maxval), ".0000000"))
+            txtProb2.Text = String.Format("{0, 10}", Format(Math.Min(1, 2 * Math.Min(1 - maxval, maxval + ProbList(neg1v).Prob)), ".0000000"))
             ' The lower bounds are shown one above the stored index; the upper bounds are shown as
             ' stored.
             txt1.Text = String.Format("{0, 6}", Format(test1 + 1, "####"))

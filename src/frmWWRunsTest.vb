@@ -56,6 +56,7 @@ Public Class frmWWRunsTest
             TotCases = MyHeader.VariableInfo(VarNum).TotalCases
             If TotCases > 20 Then
                 MessageBox.Show("There are greater than 20 observations. Use large-sample test.", "Data Error")
+                MyData.CloseData()
                 Exit Sub
             End If
 
@@ -89,6 +90,7 @@ Public Class frmWWRunsTest
                     Exit Sub
                 End If
             Next ix
+            MyData.CloseData()
         Catch excep As Exception
             Dim ErrLog As New clsErrorLog
             MessageBox.Show("Error: " & excep.Message, "Process Error")
@@ -106,8 +108,10 @@ Public Class frmWWRunsTest
         ErrorFlag = 1 'starts out with found tag
         Try
             ' The alias whose value matches the minimum goes in Value 1, so the names line up with
-            ' the counts.
-            If holdval1 = MyHeader.VariableInfo(VarNum).ThisAlias(0).Value Then
+            ' the counts. Without two aliases the numbers are shown.
+            If MyHeader.VariableInfo(VarNum).AliasCount < 2 Then
+                ErrorFlag = 0
+            ElseIf holdval1 = MyHeader.VariableInfo(VarNum).ThisAlias(0).Value Then
                 Atest = MyHeader.VariableInfo(VarNum).ThisAlias(0).Name
                 Btest = MyHeader.VariableInfo(VarNum).ThisAlias(1).Name
             Else

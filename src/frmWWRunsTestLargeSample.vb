@@ -148,9 +148,11 @@ Public Class frmWWRunsTestLargeSample
             ' display falls back to the raw MinVal and b4 values instead of the alias names.
             flag = 1
             ' Val1 is always the alias of the smaller value, which lines up with n1 counting the
-            ' values below the centre. The two aliases are read by position, so the variable needs
-            ' both entries.
-            If (MinVal = MyHeader.VariableInfo(cmbVariables.SelectedIndex).ThisAlias(0).Value) Then
+            ' values below the centre. The two aliases are read by position; without both the
+            ' numbers are shown.
+            If MyHeader.VariableInfo(cmbVariables.SelectedIndex).AliasCount < 2 Then
+                flag = 0
+            ElseIf (MinVal = MyHeader.VariableInfo(cmbVariables.SelectedIndex).ThisAlias(0).Value) Then
                 Val1 = MyHeader.VariableInfo(cmbVariables.SelectedIndex).ThisAlias(0).Name
                 Val2 = MyHeader.VariableInfo(cmbVariables.SelectedIndex).ThisAlias(1).Name
             Else

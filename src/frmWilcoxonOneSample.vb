@@ -122,12 +122,12 @@ Public Class frmWilcoxonOneSample
                 ' is reported by the Catch below.
                 hypoMedian = txtHypoMedian.Text
             Else
-                Array.Sort(a)
+                Array.Sort(a, 0, totalCases)
                 If totalCases Mod 2 = 0 Then
                     index2 = CInt(totalCases / 2)
-                    hypoMedian = (a(index2) + a(index2 + 1)) / 2
+                    hypoMedian = (a(index2 - 1) + a(index2)) / 2
                 Else
-                    index2 = CInt((totalCases + 1) / 2)
+                    index2 = CInt((totalCases - 1) / 2)
                     hypoMedian = a(index2)
                 End If
                 lblHypoMedian.Text = "Calculated Median:"
