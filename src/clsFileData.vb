@@ -230,12 +230,12 @@ Public Class clsFileData
 
             For k = 1 To mHeaderCopy.CaseCount(index)
                 FileGet(mFileNumber, p, k + position)
-                ' The two ranges are tried in order, so a value in both counts only in count1.
-                ' Overlap is counted on its own for values from lo2 to hi1, and those values may
-                ' also be in count1.
+                ' Each range is counted in full, so a value in both counts in count1 and count2.
+                ' Overlap is counted on its own for values from lo2 to hi1.
                 If (p >= lo1 And p <= hi1) Then
                     count1 += 1
-                ElseIf (p >= lo2 And p <= hi2) Then
+                End If
+                If (p >= lo2 And p <= hi2) Then
                     count2 += 1
                 End If
                 '--------get the overlap---------------------

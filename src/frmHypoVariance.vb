@@ -45,7 +45,7 @@ Public Class frmHypoVariance
                 ' standard error.
                 SE = SD * SD
             Else
-                N = CInt(txtDOF.Text)
+                N = CInt(txtDOF.Text) + 1
                 SE = CDbl(txtSampleVar.Text)
                 SD = Math.Sqrt(SE)
             End If

@@ -110,8 +110,11 @@ Public Class frmHypotLargeSample
                 diff = mean1 - mean2
                 s1 = txtSD1.Text
                 n1 = CInt(txtCases1.Text)
+                s2 = txtSD2.Text
+                n2 = CInt(txtCases2.Text)
                 se1 = ComputeStandardError(s1, n1)
-                tvalue = (mean1 - mean2) / (s1 / System.Math.Sqrt(n1))
+                df = System.Math.Sqrt(s1 * s1 / n1 + s2 * s2 / n2)
+                tvalue = diff / df
             End If
             ' Standard normal critical values at .05: 1.96 for two tails, 1.645 for one tail.
             tvalue2 = 1.95996398454005

@@ -27,6 +27,8 @@ Public Class frmHypotMP
 
         Dim SS1 As Double
         Dim LL, UL As Double
+        Dim SE As Double
+        Dim dof As Integer
 
         ' The data file is read only when the mean, cases 1, DOF 1 and SD boxes are all empty. A
         ' run fills those boxes, so the next Calculate takes the summary path unless Clear is
@@ -120,6 +122,7 @@ Public Class frmHypotMP
 
                 Mean = txtMean.Text		'Use this average of differences'
                 P2Mean = Mean
+                Var = txtHypotVal.Text
                 cases = txtCases1.Text
                 Mean2 = txtSD.Text
                 ' Summary figures always take the one-sample path.
@@ -138,7 +141,8 @@ Public Class frmHypotMP
 
                     ' This is the one-sample t. For mean 5, hypothesized 3, SD 4 and 16 cases: SE
                     ' = 1, so t = 2.
-                    rslt = (Mean - Var) / (Mean2 / Math.Sqrt(cases))
+                    SE = Mean2 / Math.Sqrt(cases)
+                    rslt = (Mean - Var) / SE
 
                     txtSE.Text = String.Format("{0,15}", Functions.FormatANumber(8, Mean2 / Math.Sqrt(cases)))
                     txtVar.Text = String.Format("{0,15}", Functions.FormatANumber(8, Mean2 * Mean2))
@@ -159,7 +163,8 @@ Public Class frmHypotMP
 
                     ' Each sample keeps its own variance in the SE. For SDs 4 and 3 with 16 and 9
                     ' cases: sqrt(1 + 1) = 1.414.
-                    rslt = (Mean - SSMean - Var) / Math.Sqrt((Mean2 * Mean2 / cases) + (Var2 * Var2 / n2))
+                    SE = Math.Sqrt((Mean2 * Mean2 / cases) + (Var2 * Var2 / n2))
+                    rslt = (Mean - SSMean - Var) / SE
 
                     txtMean.Text = String.Format("{0,15}", Functions.FormatANumber(8, P2Mean))
                     txtSD.Text = String.Format("{0,15}", Functions.FormatANumber(8, Mean2))
@@ -187,11 +192,14 @@ Public Class frmHypotMP
                 lblZorT.Text = "Z:  "
                 lblProb.Text = "Probabilities, Given Z"
 
-                d2 = Functions.NormalDev(0.025)    'in the normal case'
+                d2 = Functions.NormalDev(0.025) * SE    'in the normal case'
 
             Else
 
-                zScore = Functions.TTest(rslt, cases + n2 - 2)
+                ' One variable of differences is a one-sample t on cases - 1 DOF.
+                dof = cases + n2 - 2
+                If choice = 1 Then dof = cases - 1
+                zScore = Functions.TTest(rslt, dof)
                 If zScore > 0.5 Then
                     zScore = 1.0 - zScore
                 End If
@@ -200,15 +208,19 @@ Public Class frmHypotMP
                 txt2Tail.Text = String.Format("{0,15}", Functions.FormatANumber(8, zScore * 2))
                 lblZorT.Text = "Student t:  "
                 lblProb.Text = "Probabilities, Given t"
-                txtDOF.Text = String.Format("{0,15}", Functions.FormatANumber(0, cases + n2 - 2))
+                txtDOF.Text = String.Format("{0,15}", Functions.FormatANumber(0, dof))
 
                 'or not in the normal case'
                 Var = ((cases - 1) * Mean2 * Mean2 + (n2 - 1) * Var2 * Var2) / (cases - 1 + (n2 - 1))
-                rslt = Functions.InverseTTest(0.025, cases + n2 - 2)
+                rslt = Functions.InverseTTest(0.025, dof)
 
                 ' For pooled variance 4, 10 and 10 cases, and a critical t of 2.1: margin = 2.1 *
                 ' sqrt(0.8) = 1.88.
-                d2 = rslt * Math.Sqrt(Var * ((1.0 / cases) + (1.0 / n2)))
+                If choice = 1 Then
+                    d2 = rslt * SE
+                Else
+                    d2 = rslt * Math.Sqrt(Var * ((1.0 / cases) + (1.0 / n2)))
+                End If
             End If
 
             ' the MOE and interval is symmetric but could be asymetric if used against a'

@@ -85,9 +85,10 @@ Public Class frmHypotValue
                     Exit Sub
                 End If
                 Mean = CDbl(txtSampleMean.Text)
-                ' In this branch the box is read as the case count N. The t path below subtracts
-                ' one to get the degrees of freedom.
+                ' The box holds the DOF on the t path (N = DOF + 1) and N on the Z path, as the
+                ' paths below write it back.
                 thisCount = CInt(txtDOF.Text)
+                If rbUset.Checked Then thisCount = thisCount + 1
                 ' At 30 or more cases the box is labelled as N instead of DOF.
                 If thisCount >= 30 Then
                     lblDOF.Text = "N:  "
@@ -224,6 +225,7 @@ Public Class frmHypotValue
         'find the standard error
         thissde = thissteiner / thissde
         txtSampleSE.Text = FormatANumber(8, thissde)
+        If rbUset.Checked Then thisCount = thisCount - 1
         txtDOF.Text = CStr(thisCount)
     End Sub
 

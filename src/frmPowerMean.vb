@@ -140,8 +140,11 @@ Public Class frmPowerMean
                         mean_star = shift * i + mean
 
                         z = (mean2 - mean_star) / Avar
-                        ' ShowPower reports this value under Beta and 1 minus it under Power.
+                        ' Beta is the area on the accepting side of the cut-off: below an upper
+                        ' cut-off, above a lower one. ShowPower reports it under Beta and 1
+                        ' minus it under Power.
                         power = gauss(z)
+                        If shift < 0 Then power = 1.0 - power
 
                         results(i, 0) = mean_star
                         results(i, 1) = power
@@ -162,8 +165,10 @@ Public Class frmPowerMean
 
                         mean_star = shift * i + Amean
 
+                        ' Beta is the area between the lower cut-off mean2 and the upper one,
+                        ' bottom.
                         z = (mean2 - mean_star) / Avar
-                        power = gauss(z)
+                        power = gauss((bottom - mean_star) / Avar) - gauss(z)
 
                         results(i, 0) = mean_star
                         results(i, 1) = power

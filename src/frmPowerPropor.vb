@@ -130,7 +130,10 @@ Public Class frmPowerPropor
                         ' This is the distance from the true proportion to highcut in standard
                         ' errors. For example, (0.58 - 0.55) / 0.04975 ≈ 0.603.
                         temp = (highcut - NewProp) / stderror
+                        ' Beta is the area on the accepting side of highcut: below it for an
+                        ' upper cut-off, above it for a lower one.
                         beta = gauss(temp)
+                        If shift < 0 Then beta = 1 - beta
                         results(i, 0) = NewProp
                         results(i, 1) = beta
                         ' Stop once beta is within 1e-8 of 0 or 1. Rows past this point keep their
@@ -138,11 +141,13 @@ Public Class frmPowerPropor
                         If beta > 0.99999999 Or 1 - beta > 0.99999999 Then Exit For
                     Next
                 Case 2
+                    ' temp is negative here, so highcut is the lower cut-off and lowcut the upper.
                     lowcut = center - temp * stderror
                     For i As Integer = 0 To iterations
                         NewProp = shift * i + center
-                        temp = (highcut - NewProp) / stderror
-                        beta = gauss(temp)
+                        stderror = Math.Sqrt(NewProp * (1 - NewProp) / items)
+                        ' Beta is the area between the two cut-offs.
+                        beta = gauss((lowcut - NewProp) / stderror) - gauss((highcut - NewProp) / stderror)
                         results(i, 0) = NewProp
                         results(i, 1) = beta
                         If beta > 0.99999999 Or 1 - beta > 0.99999999 Then Exit For
@@ -171,8 +176,8 @@ Public Class frmPowerPropor
             ' 0) from the hypothesized proportion.
             MyDataTable.Rows(i)(0) = Ralvovan.Functions.FormatANumber(6, i * shift)
             MyDataTable.Rows(i)(1) = Ralvovan.Functions.FormatANumber(6, results(i, 0))
-            MyDataTable.Rows(i)(2) = Ralvovan.Functions.FormatANumber(6, results(i, 1))
-            MyDataTable.Rows(i)(3) = Ralvovan.Functions.FormatANumber(6, 1 - results(i, 1))
+            MyDataTable.Rows(i)(2) = Ralvovan.Functions.FormatANumber(6, 1 - results(i, 1))
+            MyDataTable.Rows(i)(3) = Ralvovan.Functions.FormatANumber(6, results(i, 1))
             ' This uses the same cutoff as the calculation loop, so the grid ends on the last
             ' computed row.
             If results(i, 1) > 0.99999999 Or 1 - results(i, 1) > 0.99999999 Then Exit For

@@ -51,7 +51,8 @@ Public Class frmSampleSizeMean
             Precision = CDbl(txtPrecision.Text)
             StandardDev = CDbl(txtSD.Text)
             Probability = CDbl(txtSignificance.Text)
-            Sigma = Functions.NormalDev(Probability)
+            ' The precision path takes the two-sided z (1.96 at .05).
+            Sigma = Functions.NormalDev(Probability / 2.0#)
 
             If rbNoPower.Checked Then
                 ' With Sigma 1.96, standard deviation 10 and precision 2: 1.96 * 10 / 2 = 9.8,

@@ -47,7 +47,8 @@ Public Class frmSampleSizeProportion
             Else
                 Precision = CType(txtPrecision.Text, Double)
                 SigLevel = CType(txtSignificance.Text, Double)
-                DN = Functions.NormalDev(SigLevel)
+                ' The precision path takes the two-sided z (1.96 at .05).
+                DN = Functions.NormalDev(SigLevel / 2)
                 If rbNoPower.Checked = True Then
                     'No power
                     SampLen = 0.25 * DN * DN / (Precision * Precision)
@@ -72,9 +73,9 @@ Public Class frmSampleSizeProportion
                     SampLen = SampLen * SampLen
 
                 End If
-                ' CType rounds to the nearest whole number. A whole result is kept; otherwise one
-                ' is added. For example, 96.04 converts to 96 and becomes 97.
-                Nwhole = CType(SampLen, Integer)
+                ' Int drops the fraction. A whole result is kept; otherwise one is added. For
+                ' example, 96.04 becomes 96 and then 97.
+                Nwhole = CType(Int(SampLen), Integer)
                 If Nwhole <> SampLen Then Nwhole = Nwhole + 1
                 ' Inputs are written back as 10-wide, five-decimal fields, which is the text the
                 ' printed report shows.
