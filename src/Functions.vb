@@ -247,4 +247,108 @@ Module Functions
         Loop
         Return ties
     End Function
+
+    '------------Non-parametric critical values (KS, Lilliefors, Smirnov)------------
+    ''' <summary>
+    ''' P(D &lt; d) for the one-sample Kolmogorov-Smirnov statistic D of n values, computed exactly
+    ''' by the matrix method of Marsaglia, Tsang and Wang (2003).
+    ''' </summary>
+    Private Function KolmogorovCDF(ByVal n As Integer, ByVal d As Double) As Double
+        Dim k As Integer = CInt(Math.Floor(n * d)) + 1
+        Dim m As Integer = 2 * k - 1
+        Dim h As Double = k - n * d
+        Dim hm(m - 1, m - 1) As Double, q(m - 1, m - 1) As Double
+        For i As Integer = 0 To m - 1
+            For j As Integer = 0 To m - 1
+                hm(i, j) = If(i - j + 1 < 0, 0, 1)
+            Next
+            q(i, i) = 1
+        Next
+        For i As Integer = 0 To m - 1
+            hm(i, 0) -= h ^ (i + 1)
+            hm(m - 1, i) -= h ^ (m - i)
+        Next
+        If 2 * h - 1 > 0 Then hm(m - 1, 0) += (2 * h - 1) ^ m
+        For i As Integer = 0 To m - 1
+            For j As Integer = 0 To i
+                For g As Integer = 1 To i - j + 1
+                    hm(i, j) /= g
+                Next
+            Next
+        Next
+        ' q = hm^n by repeated squaring.
+        Dim e As Integer = n
+        Do While e > 0
+            If (e And 1) = 1 Then q = MatrixProduct(q, hm)
+            e >>= 1
+            If e > 0 Then hm = MatrixProduct(hm, hm)
+        Loop
+        Dim s As Double = q(k - 1, k - 1)
+        For i As Integer = 1 To n
+            s = s * i / n
+        Next
+        Return s
+    End Function
+
+    Private Function MatrixProduct(ByVal a(,) As Double, ByVal b(,) As Double) As Double(,)
+        Dim m As Integer = a.GetLength(0)
+        Dim c(m - 1, m - 1) As Double
+        For i As Integer = 0 To m - 1
+            For k As Integer = 0 To m - 1
+                If a(i, k) <> 0 Then
+                    For j As Integer = 0 To m - 1
+                        c(i, j) += a(i, k) * b(k, j)
+                    Next
+                End If
+            Next
+        Next
+        Return c
+    End Function
+
+    ''' <summary>
+    ''' Critical D of the one-sample Kolmogorov-Smirnov test at two-sided level alpha: exact for
+    ''' n &lt;= 40, else the asymptotic sqrt(-ln(alpha/2)/2)/sqrt(n) (1.36/sqrt(n) at .05).
+    ''' </summary>
+    Function get_critical_ks(ByVal n As Integer, ByVal alpha As Double) As Double
+        If n > 40 Then Return Math.Sqrt(-Math.Log(alpha / 2) / 2) / Math.Sqrt(n)
+        ' P(D >= d) falls from 1 at d = 1/(2n) to 0 at d = 1.
+        Dim lo As Double = 0.5 / n, hi As Double = 1
+        For iter As Integer = 1 To 50
+            Dim mid As Double = (lo + hi) / 2
+            If 1 - KolmogorovCDF(n, mid) > alpha Then lo = mid Else hi = mid
+        Next
+        Return hi
+    End Function
+
+    ''' <summary>
+    ''' Critical D of the Lilliefors test (mean and sd estimated) at two-sided level alpha &lt;= .10,
+    ''' from the Dallal-Wilkinson (1986) approximation, with their scaling (100/n)^0.49 for n &gt; 100.
+    ''' </summary>
+    Function get_critical_lilli(ByVal n As Integer, ByVal alpha As Double) As Double
+        If n > 100 Then Return get_critical_lilli(100, alpha) * (100 / n) ^ 0.49
+        ' Solves ln(alpha) = -7.01256 D^2 m + 2.99587 D sqrt(m) - 0.122119 + 0.974598/sqrt(n) + 1.67997/n
+        ' for D, with m = n + 2.78019.
+        Dim m As Double = n + 2.78019
+        Dim c As Double = Math.Log(alpha) + 0.122119 - 0.974598 / Math.Sqrt(n) - 1.67997 / n
+        Return (2.99587 * Math.Sqrt(m) + Math.Sqrt(2.99587 ^ 2 * m - 4 * 7.01256 * m * c)) / (2 * 7.01256 * m)
+    End Function
+
+    ''' <summary>
+    ''' Critical D (a fraction) of the two-sample Smirnov test at two-sided .05: for equal sizes up to
+    ''' 40 the exact K/n, the smallest with P(D &gt;= K/n) &lt;= .05; otherwise 1.36 sqrt((n1+n2)/(n1 n2)),
+    ''' which is above 1 (never reached) where no exact value exists.
+    ''' </summary>
+    Function SmirnovTwoSample(ByVal n1 As Integer, ByVal n2 As Integer) As Double
+        If n1 = n2 And n1 <= 40 Then
+            For K As Integer = 1 To n1
+                ' P(D >= K/n) = 2 * sum over j >= 1 of (-1)^(j+1) C(2n, n - jK) / C(2n, n)
+                Dim p As Double = 0
+                For j As Integer = 1 To n1 \ K
+                    p += (-1) ^ (j + 1) * 2 * MathNet.Numerics.SpecialFunctions.Binomial(2 * n1, n1 - j * K) / MathNet.Numerics.SpecialFunctions.Binomial(2 * n1, n1)
+                Next
+                If p <= 0.05 Then Return K / n1
+            Next
+        End If
+        Return 1.36 * Math.Sqrt((CDbl(n1) + n2) / (CDbl(n1) * n2))
+    End Function
 End Module

@@ -211,9 +211,9 @@ Public Class frmFriedman
             For i = 0 To NumVar - 1
                 SumSqu = SumSqu + (sumrank(i) * sumrank(i))
             Next
-            ' Worked example: with 5 cases, 3 variables and rank sums 8, 10 and 12, 308 / 5 - 900
-            ' / 15 = 61.6 - 60 = 1.6.
-            rank = SumSqu / casearr(0) - ((sum2 * sum2) / Sum1rank2)
+            ' Worked example: with 5 cases, 3 variables and rank sums 8, 10 and 12, 12 / (3 * 4) *
+            ' (308 / 5 - 900 / 15) = 61.6 - 60 = 1.6.
+            rank = 12 / (NumVar * (NumVar + 1)) * (SumSqu / casearr(0) - ((sum2 * sum2) / Sum1rank2))
 
             temp = 0
             ' The tie correction is applied only when DoRank reported ties. For example, with

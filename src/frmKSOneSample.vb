@@ -58,6 +58,8 @@ Public Class frmKSOneSample
             Exit Sub
         End If
         lstSelected.Items.Add(lstAvailable.Text)
+        ' The variable moved across is highlighted, because Calculate tests the highlighted one.
+        lstSelected.SelectedIndex = lstSelected.Items.Count - 1
         lstAvailable.Items.Remove(lstAvailable.Text)
         If lstAvailable.Items.Count > 0 Then
             lstAvailable.SelectedIndex = 0
@@ -158,13 +160,15 @@ Public Class frmKSOneSample
 
             ' Each row's empirical cumulative fraction is (i+1)/n, the top of the step at x(i).
             ' With n = 4 it runs 0.25, 0.50, 0.75, 1.00, and deviation is that fraction minus the
-            ' normal CDF of the Z score.
+            ' normal CDF of the Z score, or the bottom of the step, i/n, minus it when that is
+            ' farther away.
             For i = 0 To n1 - 1
                 alpha += alphas
                 actualFreq(i) = alpha
                 Zs(i) = (x(i) - mean) / sd
                 expectedCum(i) = gauss(Zs(i))
                 deviation(i) = actualFreq(i) - expectedCum(i)
+                If Math.Abs(actualFreq(i) - alphas - expectedCum(i)) > Math.Abs(deviation(i)) Then deviation(i) = actualFreq(i) - alphas - expectedCum(i)
                 ' The >= means that on ties, index2 ends on the last row holding the maximum.
                 If Math.Abs(deviation(i)) >= dMax Then
                     dMax = Math.Abs(deviation(i))

@@ -96,10 +96,10 @@ Public Class frmKSTwoSample
             lblVar2.Text = lstSelected.Items(1).ToString
             n1 = MyHeader.VariableInfo(index1).TotalCases
             n2 = MyHeader.VariableInfo(index2).TotalCases
-            ' ReDim takes the upper bound, so raw and combo have exactly n1 + n2 rows. Combo
-            ' columns hold the value (0), the sample 1 and sample 2 step sums (1, 2) and their gap
-            ' (3).
-            ReDim x1(n1), x2(n2), r1(n1), r2(n2), raw(n1 + n2 - 1), combo(n1 + n2 - 1, 3)
+            ' ReDim takes the upper bound, so x1, x2 hold exactly n1, n2 values and raw and combo
+            ' have exactly n1 + n2 rows. Combo columns hold the value (0), the sample 1 and sample
+            ' 2 step sums (1, 2) and their gap (3).
+            ReDim x1(n1 - 1), x2(n2 - 1), r1(n1), r2(n2), raw(n1 + n2 - 1), combo(n1 + n2 - 1, 3)
             For i = 0 To n1 - 1
                 x1(i) = MyData.ReadOneValue(index1, i, 1)
                 raw(i) = x1(i)
@@ -116,18 +116,17 @@ Public Class frmKSTwoSample
             inc1 = 1 / n1
             inc2 = 1 / n2
             ' These locals are reused as read positions into the sorted x1 and x2 arrays.
-            index1 = 1
-            index2 = 1
+            index1 = 0
+            index2 = 0
             s1 = inc1
             s2 = inc2
             ' The merged values are walked in order. Only the sample with more cases, or sample 1
             ' when the sizes are equal, is matched against its own sorted array. Any value that
-            ' does not match it is credited to the other sample, so a value that appears in both
-            ' samples counts for the matched sample.
+            ' does not match it, or comes after all of its values, is credited to the other sample.
             For i = 0 To n1 + n2 - 1 'Do the cumulative sums for each N
                 combo(i, 0) = raw(i)
                 If n1 >= n2 Then
-                    If raw(i) = x1(index1) Then
+                    If index1 < n1 AndAlso raw(i) = x1(index1) Then
                         combo(i, 1) = s1
                         s1 = s1 + inc1
                         index1 = index1 + 1
@@ -136,7 +135,7 @@ Public Class frmKSTwoSample
                         s2 = s2 + inc2
                     End If
                 Else
-                    If raw(i) = x2(index2) Then
+                    If index2 < n2 AndAlso raw(i) = x2(index2) Then
                         combo(i, 2) = s2
                         s2 = s2 + inc2
                         index2 = index2 + 1

@@ -148,7 +148,7 @@ Public Class frmNonParmPoisson
 
             ' The critical value uses the total number of events (the sum of frequencies), not the
             ' number of rows. It is rounded to the nearest integer, so 49.6 becomes 50.
-            criticalD = (get_critical_ks(CInt(total + 0.5), alpha))
+            criticalD = (get_critical_ks(CInt(total), alpha))
             ShowResults()
         Catch ex As Exception
             Dim elog As New clsErrorLog

@@ -181,6 +181,8 @@ Public Class frmSpearmanRank
             ts = rs / v
 
             prb = gauss(ts)
+            ' The tail beyond the statistic: the upper tail for a positive correlation.
+            If ts > 0 Then prb = 1 - prb
 
             txtRankSum.Text = String.Format("{0,15}", diff)
             txtSquaredRanks.Text = String.Format("{0,15}", diffSquared)
