@@ -169,18 +169,22 @@ Public Class NonParametricD1Tests
     End Sub
 
     <Fact>
-    Public Sub KSTwoSampleWithNegativeValuesAndTheMaximumInTheOtherSample()
-        WriteDataSet("ks2", New DataVar("S2", {-3.8, -3.1, -2.4, -2.0, -1.2, -0.9, 0.0, 1.1}),
-                     New DataVar("S1", {-2.9, -1.6, -0.2, 0.5, 1.7, 2.2, 3.9, 4.5}))
-        Using d As New Dialogs(), f As New frmKSTwoSample()
-            f.Show()
-            f.btnCalc.PerformClick()
-            Assert.Empty(d.Messages)
-            Assert.Equal({"8", "8"}, {f.txtN1.Text.Trim(), f.txtN2.Text.Trim()})
-            Near(0.125, f.txtRankSum1.Text)
-            Near(0.5, f.txtMean.Text)
-            Near(0.75, f.txtZ.Text)
-        End Using
+    Public Sub KSTwoSampleWithTheMaximumInTheOtherSampleOrNegativeValues()
+        Dim s1 = {2.1, 3.4, 4.8, 5.5, 6.7, 7.2, 8.9, 9.5}, s2 = {1.2, 1.9, 2.6, 3.0, 3.8, 4.1, 5.0, 6.1}
+        Dim sets = {New DataVar() {New DataVar("S2", s2), New DataVar("S1", s1)},
+                    New DataVar() {New DataVar("S1", s1.Select(Function(x) x - 5).ToArray()), New DataVar("S2", s2.Select(Function(x) x - 5).ToArray())}}
+        For Each vars In sets
+            WriteDataSet("ks2", vars)
+            Using d As New Dialogs(), f As New frmKSTwoSample()
+                f.Show()
+                f.btnCalc.PerformClick()
+                Assert.Empty(d.Messages)
+                Assert.Equal({"8", "8"}, {f.txtN1.Text.Trim(), f.txtN2.Text.Trim()})
+                Near(0.125, f.txtRankSum1.Text)
+                Near(0.5, f.txtMean.Text)
+                Near(0.75, f.txtZ.Text)
+            End Using
+        Next
     End Sub
 
     <Fact>
