@@ -143,19 +143,27 @@ Public Class clsGraph
             pMyYData(i) = d(i, 1)
         Next i
 
+        ' A new graph replaces the window opened for the previous one.
+        CloseMe()
         Select Case mGraphStyle
             Case 1:
-
+                MyStackedGraph = New frmStackedBar
+                MyStackedGraph.Show()
             Case 3
-
+                MyStackedGraph = New frmStackedBar
+                MyStackedGraph.Show()
             Case 4
-
+                MyBarGraph = New frmBarGraph
+                MyBarGraph.Show()
         End Select
 
     End Sub
 
     Public Sub CloseMe()
-
+        If Not MyStackedGraph Is Nothing Then MyStackedGraph.Close()
+        If Not MyBarGraph Is Nothing Then MyBarGraph.Close()
+        MyStackedGraph = Nothing
+        MyBarGraph = Nothing
     End Sub
 
     ''' <summary>

@@ -47,7 +47,7 @@ Public Class frmChiSquare
                 txtOneMinusProb.Text = Format(prob, "0.########")
                 txtProb.Text = Format(1.0 - prob, "0.########")
             Else
-                curCSV = DoInverseChi(curProb, curDOF)
+                curCSV = DoInverseChi(1 - curProb, curDOF)
                 txtCSV.Text = Format(curCSV, "0.########")
             End If
         Catch e1 As System.Exception

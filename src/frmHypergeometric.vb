@@ -66,9 +66,11 @@ Public Class frmHypergeometric
 					MaxSubscript = MaxColumn
 				End If
 				CumProb += EventProb
-				' Rows stop at the first outcome whose probability is at most 1E-8 or whose
-				' running total reaches 0.99999999. That last row is still kept, with its
-				' cumulative value forced to 1.
+				' Outcomes of at most 1E-8 before the first row shown (the left tail) are
+				' skipped. After that, rows stop at the first outcome whose probability is at
+				' most 1E-8 or whose running total reaches 0.99999999. That last row is still
+				' kept, with its cumulative value forced to 1.
+				If EventProb <= 0.00000001 And CntY = 0 Then Continue For
 				If EventProb > 0.00000001 And CumProb < 0.99999999 Then
 					MaxColumn += 1
 					ProbList(CntY).ThisEvent = I

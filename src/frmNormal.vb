@@ -265,7 +265,7 @@ Public Class frmNormal
                 Else
                     'XVal < 0
                     P1 = gauss(XVal)
-                    ptc = P1 - PlotData(Count - 1, 1)
+                    ptc = P1 - gauss(XVal - Step_Renamed)
                 End If
 
                 PlotData(Count, 1) = CDbl(Format(ptc, "#.00000000"))

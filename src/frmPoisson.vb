@@ -106,11 +106,12 @@ Public Class frmPoisson
         ' The name "FileData" must match the table name given at its declaration.
         DataGrid1.SetDataBinding(MyDataset, "FileData")
     End Sub
-    Private Sub txtMRO_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtMRO_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMRO.Leave
 
         If txtMRO.Text = "" Then
             MessageBox.Show("Enter a positive number")
             txtMRO.Focus()
+            Exit Sub
         End If
 
         Dim ProbOfEvent As Double = CDbl(txtMRO.Text)
