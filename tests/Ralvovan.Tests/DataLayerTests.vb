@@ -14,7 +14,7 @@ Public Class DataLayerTests
         Assert.Equal({1L, 4L}, {h(0), h(1)})
         Assert.Equal(3, h.GetCases(1))
         Assert.Equal(1, h.GetMissing(1))
-        Dim a As Aliases
+        Dim a As Aliases = Nothing
         h.GetAlias(1, 1, a)
         Assert.Equal("Female", a.Name)
         Assert.Equal(2.0, a.Value)
