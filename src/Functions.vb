@@ -247,4 +247,69 @@ Module Functions
         Loop
         Return ties
     End Function
+
+    '------------ANOVA multiple comparisons------------
+    ''' <summary>
+    ''' Post hoc ranges for effect n (0 = column means, Answers(indices(n)) its DOF) over k means of
+    ''' m = N/k values each: lsd(n, 0), tukey(n), and in newman(n, p - 1) and duncans(n, p - 1) the
+    ''' Student-Newman-Keuls and Duncan ranges for p = 2..k means (slot 0 stays 0).
+    ''' </summary>
+    Sub ComputeTables(ByVal Answers() As Double, ByVal n As Integer)
+        Dim k As Integer = CInt(Answers(indices(n))) + 1
+        Dim f As Double = Answers(DOF_ERROR)
+        Dim se As Double = Math.Sqrt(Answers(MEAN_SQ_ERROR) * k / (Answers(DOF_TOTAL) + 1))
+        ReDim lsd(2, 1), tukey(2), duncans(2, k), newman(2, k)
+        lsd(n, 0) = InverseTTest(alpha / 2, f) * Math.Sqrt(2) * se
+        For p As Integer = 2 To k
+            newman(n, p - 1) = StudentizedRangeQuantile(1 - alpha, p, f) * se
+            duncans(n, p - 1) = StudentizedRangeQuantile((1 - alpha) ^ (p - 1), p, f) * se
+        Next
+        tukey(n) = newman(n, k - 1)
+    End Sub
+
+    ''' <summary>The same ranges for the two-way layout with replication (means sorted from slot 20).</summary>
+    Sub ComputeTables2c(ByVal Answers() As Double, ByVal n As Integer)
+        ComputeTables(Answers, n)
+    End Sub
+
+    ''' <summary>The q with P(Q &lt;= q) = prob for the studentized range of k means and df error DOF.</summary>
+    Function StudentizedRangeQuantile(ByVal prob As Double, ByVal k As Integer, ByVal df As Double) As Double
+        If df <= 0 Or k < 2 Then Return Double.NaN
+        Dim hi As Double = 8
+        Do While StudentizedRangeCDF(hi, k, df) < prob
+            hi *= 2
+        Loop
+        Return MathNet.Numerics.RootFinding.Brent.FindRoot(Function(q) StudentizedRangeCDF(q, k, df) - prob, 0, hi, 0.000000000001, 200)
+    End Function
+
+    ''' <summary>
+    ''' P(Q &lt;= q) for the studentized range: the integral over s = sqrt(chi-square(df)/df) of
+    ''' W(q s), where W(w) = k * integral of phi(z) (Phi(z) - Phi(z - w))^(k-1) dz, by Gauss-Legendre panels.
+    ''' </summary>
+    Function StudentizedRangeCDF(ByVal q As Double, ByVal k As Integer, ByVal df As Double) As Double
+        If q <= 0 Then Return 0
+        Dim gl As New MathNet.Numerics.Integration.GaussLegendreRule(-1, 1, 16)
+        Dim x() As Double = gl.Abscissas, w() As Double = gl.Weights
+        ' nodes and weights of the inner integral over z in -8..8, 16 panels of 16 points
+        Dim z(255) As Double, wz(255) As Double, cz(255) As Double
+        For i As Integer = 0 To 255
+            z(i) = -8 + (i \ 16) + (x(i Mod 16) + 1) / 2
+            wz(i) = w(i Mod 16) / 2 * Math.Exp(-z(i) * z(i) / 2) / Math.Sqrt(2 * Math.PI)
+            cz(i) = MathNet.Numerics.Distributions.Normal.CDF(0, 1, z(i))
+        Next
+        ' the density of s is negligible outside lo..top; 40 panels of 16 points
+        Dim lo As Double = Math.Max(0, 1 - 9 / Math.Sqrt(df)), top As Double = 1 + 9 / Math.Sqrt(df)
+        Dim h As Double = (top - lo) / 40
+        Dim logc As Double = (df / 2) * Math.Log(df) - MathNet.Numerics.SpecialFunctions.GammaLn(df / 2) - (df / 2 - 1) * Math.Log(2)
+        Dim total As Double = 0
+        For j As Integer = 0 To 40 * 16 - 1
+            Dim s As Double = lo + h * ((j \ 16) + (x(j Mod 16) + 1) / 2)
+            Dim ww As Double = 0
+            For i As Integer = 0 To 255
+                ww += wz(i) * (cz(i) - MathNet.Numerics.Distributions.Normal.CDF(0, 1, z(i) - q * s)) ^ (k - 1)
+            Next
+            total += w(j Mod 16) * h / 2 * Math.Exp(logc + (df - 1) * Math.Log(s) - df * s * s / 2) * k * ww
+        Next
+        Return Math.Min(total, 1)
+    End Function
 End Module

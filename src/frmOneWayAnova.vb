@@ -75,10 +75,10 @@ Public Class frmOneWayAnova
                 kk = i * 4
                 k = VariableIndexes(i)
                 'loop for mean and stddev
-                count = MyHeader.get_VariableInfo(k).TotalCases
-                avg = MyHeader.get_VariableInfo(k).Sum
+                count = MyHeader.VariableInfo(k).TotalCases
+                avg = MyHeader.VariableInfo(k).Sum
                 varavg = varavg + avg
-                vartest = MyHeader.get_VariableInfo(k).SS
+                vartest = MyHeader.VariableInfo(k).SS
                 varss = varss + vartest
                 ' avg holds the variable's raw sum here, not a mean, so this adds sum squared over
                 ' count. Example: groups 1,2,3 and 4,5,6 give 36/3 + 225/3 = 87. The grand total
@@ -230,7 +230,7 @@ Public Class frmOneWayAnova
                 variable = CType(means(kk), Integer)
                 MyRow = MyDataTable.NewRow
                 MyDataTable.Rows.Add(MyRow)
-                MyDataTable.Rows(i).Item(0) = MyHeader.get_VariableInfo(variable).Name
+                MyDataTable.Rows(i).Item(0) = MyHeader.VariableInfo(variable).Name
                 MyDataTable.Rows(i).Item(1) = FormatANumber(8, means(kk + 1))
                 MyDataTable.Rows(i).Item(2) = FormatANumber(8, means(kk + 3))
                 MyDataTable.Rows(i).Item(3) = FormatANumber(0, i + 1)
@@ -266,10 +266,10 @@ Public Class frmOneWayAnova
                 v = lstSelected.Items.Item(i).ToString
                 ' Matching is by name. With duplicate names the last header match wins, and a name
                 ' with no match leaves VarIndexes(i) at 0.
-                If (MyHeader.get_VariableInfo(j).Name = lstSelected.Items.Item(i).ToString) Then
+                If (MyHeader.VariableInfo(j).Name = lstSelected.Items.Item(i).ToString) Then
                     k = i * 4
                     means(k) = j
-                    means(k + 2) = MyHeader.get_VariableInfo(j).TotalCases
+                    means(k + 2) = MyHeader.VariableInfo(j).TotalCases
                     VarIndexes(i) = j
                     If (means(k + 2) > max) Then max = means(k + 2)
                 End If
@@ -353,7 +353,7 @@ Public Class frmOneWayAnova
         'assign variables to available listbox 
         If (MyHeader.VariableCount > 0) Then
             For i = 0 To MyHeader.VariableCount - 1
-                lstAvailable.Items.Add(MyHeader.get_VariableInfo(i).Name)
+                lstAvailable.Items.Add(MyHeader.VariableInfo(i).Name)
             Next i
             lstAvailable.SelectedIndex = 0
         End If

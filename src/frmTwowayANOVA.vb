@@ -36,6 +36,7 @@ Public Class frmTwowayANOVA
             Dim rsum, rDevSq, TSum, CT, TDevSq, ColCount, Cgt2, temp As Double
             Dim ColCnt, CDevSq, CSum As Double
             Dim VarCntBig, TVarCntBig As Double
+            Dim PooledVar, SumLogVar As Double
 
             Dim a As Boolean
 
@@ -143,6 +144,9 @@ Public Class frmTwowayANOVA
                 ColMeans(i * 4 + 2) = Globals.NumberSelected
                 k = Functions.ComputeStdDev(ColSquares(i), ColAdjust(i), MaxCases, j, temp)
                 ColMeans(i * 4 + 3) = j
+                ' pooled variance and summed log variances for Bartlett's test of the columns
+                PooledVar += j * j / Globals.NumberSelected
+                SumLogVar += Math.Log(j * j)
             Next
 
             ' Slots: 0 total SS, 1 column SS, 2 error SS, 3 column DOF, 4 error DOF, 5 total DOF,
@@ -190,7 +194,7 @@ Public Class frmTwowayANOVA
             '13 row F ratio 
             Answers(13) = Answers(12) / Answers(7)
             'Compute probability given F ratio
-            CalcDist.DF1 = Answers(3)
+            CalcDist.DF1 = Answers(11)
             CalcDist.DF2 = Answers(4)
             CalcDist.Stat = Answers(13)
             ' a is overwritten by this call, so only this result decides whether the output boxes
@@ -216,7 +220,8 @@ Public Class frmTwowayANOVA
                 txtBlockF.Text = Functions.FormatANumber(4, Answers(13))
                 txtProb.Text = Functions.FormatANumber(8, Answers(9))
                 txtBlockProb.Text = Functions.FormatANumber(8, Answers(14))
-                txtBartlett.Text = Functions.FormatANumber(8, Answers(10))
+                txtBartlett.Text = Functions.FormatANumber(8, (VarCntBig - 1) * (Globals.NumberSelected * Math.Log(PooledVar) - SumLogVar) _
+                    / (1 + (Globals.NumberSelected + 1) / (3 * Globals.NumberSelected * (VarCntBig - 1))))
             End If
 
             ' Globals.LSD, Globals.Tukey and the duncans and newman values used in FillTable are
@@ -396,6 +401,7 @@ Public Class frmTwowayANOVA
             "Double-click background for file-variable list." & ControlChars.CrLf & _
             "Use File-Open menu options or Ctrl-O")
             Me.Dispose()
+            Exit Sub
         End If
         Globals.ErrorFlag = MyHeader.ReadHeaderFile(Globals.CurrentFile)
         If Globals.ErrorFlag <> 0 Then

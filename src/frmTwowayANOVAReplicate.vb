@@ -319,6 +319,7 @@ Public Class frmTwowayANOVAReplicate
         If CurrentFile = "" Then
             MessageBox.Show("No file is currently open." & vbCrLf & "Double-click background for file-variable list." & vbCrLf & "Use File-Open menu options or Ctrl-O")
             Me.Dispose()
+            Exit Sub
         End If
 
         ' A nonzero result closes the form before the data file is opened.
@@ -438,6 +439,31 @@ Public Class frmTwowayANOVAReplicate
 
     Private Sub lstSelected_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstSelected.DoubleClick
         btnUnselectOne_Click(sender, e)
+    End Sub
+
+    Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
+        btnUnselecteAll_Click(sender, e)
+        txtReplicates.Text = ""
+        txtTreatmentSS.Text = ""
+        txtBlockSS.Text = ""
+        txtInteractionSS.Text = ""
+        txtErrorSS.Text = ""
+        txtTotalSS.Text = ""
+        txtTreatmentDOF.Text = ""
+        txtBlockDOF.Text = ""
+        txtInteractionDOF.Text = ""
+        txtErrorDOF.Text = ""
+        txtTotalDOF.Text = ""
+        txtTreatmentMS.Text = ""
+        txtBlockMS.Text = ""
+        txtInteractionMS.Text = ""
+        txtErrorMS.Text = ""
+        txtF.Text = ""
+        txtBlockF.Text = ""
+        txtInteractionF.Text = ""
+        txtProb.Text = ""
+        txtBlockProb.Text = ""
+        txtInteractionProb.Text = ""
     End Sub
 
 End Class

@@ -2,7 +2,6 @@ Option Strict On
 Option Explicit On 
 
 Imports System.Math
-Imports Ralvovan.RainbowReportingNET.clsPrinting
 
 ''' <summary>
 ''' Two-way analysis of variance with replication: the columns are the selected variables, and the
@@ -61,6 +60,7 @@ Public Class frmTwowayAnovaControl
         Dim idx, ithis, r_index As Integer
         Dim r_adjust As Double
         Dim rowsUsed, answerElements As Integer
+        Dim PooledVar, SumLogVar As Double
 
         Try
             ' NumberSelected is shared. FillTable and printing read it later, so it must still
@@ -189,6 +189,9 @@ Public Class frmTwowayAnovaControl
                 ' From here on this slot holds the column's standard deviation, not its sum of
                 ' squares; hold reads it back as SD below.
                 ColAdjust(ithis * NumberSelected + 1) = c_adj
+                ' pooled variance and summed log variances for Bartlett's test of the columns
+                PooledVar += c_adj * c_adj / NumberSelected
+                SumLogVar += Log(c_adj * c_adj)
             Next
 
             temp_num = k
@@ -312,7 +315,8 @@ Public Class frmTwowayAnovaControl
                 txtProb.Text = FormatANumber(8, Answers(9))
                 txtBlockProb.Text = FormatANumber(8, Answers(14))
                 txtInteractionProb.Text = FormatANumber(4, Answers(19))
-                txtBartlett.Text = FormatANumber(8, Answers(10))
+                txtBartlett.Text = FormatANumber(8, (locate - 1) * (NumberSelected * Log(PooledVar) - SumLogVar) _
+                    / (1 + (NumberSelected + 1) / (3.0 * NumberSelected * (locate - 1))))
             End If
 
 
@@ -508,6 +512,7 @@ Public Class frmTwowayAnovaControl
             "Double-click background for file-variable list." & vbCrLf & _
             "Use File-Open menu options or Ctrl-O")
             Me.Dispose()
+            Exit Sub
         End If
         ' A non-zero ErrorFlag closes the form before the data file is opened or the lists are
         ' filled.
