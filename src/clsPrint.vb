@@ -85,6 +85,9 @@ Public Class clsPrint
         'Prints the diagnostics to the page and checks for more pages
         Dim i As Integer
         Try
+            ' On Unix, libgdiplus draws a printer page unit (1/100 inch) as one point, so the page came
+            ' out 100/72 too large and lost its bottom and right parts.
+            If Environment.OSVersion.Platform = PlatformID.Unix Then e.Graphics.ScaleTransform(0.72F, 0.72F)
             mLeftMargin = e.MarginBounds.Left
             mTopMargin = e.MarginBounds.Top
 
@@ -180,6 +183,9 @@ Public Class clsPrint
                     num = num + 1
                     start = length
 
+                Else
+                    ' A report that begins with a line break (an empty header) counts as empty.
+                    Exit While
                 End If
 
             End While
