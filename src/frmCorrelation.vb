@@ -237,9 +237,7 @@ Public Class frmCorrelation
         Dim MyVarNames(cmbSelect.Items.Count + 1) As String
 
         Try
-            ' InitFlag means the columns and rows are built only once. A later Calculate leaves
-            ' the grid as it was first filled.
-            If InitFlag <> 0 Then Exit Sub
+            MyDataTableCorr = New DataTable("Corr")
 
             Cases = 0
 

@@ -87,7 +87,6 @@ Public Class frmCrosstabs
     Private Sub InitGrid(ByVal rows As Integer, ByVal cols As Integer, ByVal rowvar As Integer, ByVal colvar As Integer)
         Dim Col_ As Integer
         Dim tempstyle As New DataGridTableStyle
-        Static EntryFlag As Integer
         Dim count, i, j As Integer
         Dim newcolumn As DataColumn
         Dim trow As DataRow
@@ -96,14 +95,7 @@ Public Class frmCrosstabs
         tempstyle.MappingName = "FileData"
 
         Try
-            'Prevent reentrance in this routine
-            If EntryFlag Then
-                Exit Sub
-            Else
-                EntryFlag = 1
-            End If
-
-            MyDataTable.Clear()
+            MyDataTable = New DataTable("FileData")
             VarData = MyHeader.VariableInfo(colvar)
             count = MyHeader.VariableInfo(colvar).aliascount
             newCol1 = New DataGridTextBoxColumn
@@ -304,8 +296,10 @@ Public Class frmCrosstabs
                 cols = MyHeader.VariableCount
                 ReDim Expected((rows + 1) * (cols + 1) + 2)
 				cols -= 1
+                ReDim RowValues(rows)
+                MyData.ReadOneVariable(RowValues, varrow, 0)
                 num = BuildTable(RowValues, varrow, RowCounts)
-                If num = 1 Then Exit Sub
+                If num = 0 Then Exit Sub
 			End If
             InitGrid(rows, cols, varrow, varcol)
 			FillInTable()

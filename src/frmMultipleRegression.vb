@@ -1,5 +1,4 @@
 Imports System.Windows.Forms.DataGridTableStyle
-Imports System.Windows.Forms.DataGridTextBoxColumn
 Imports System.Data.DataRelation
 Imports System.IO.File
 ''' <summary>
@@ -81,6 +80,7 @@ Public Class frmMultipleRegression
                   "Double-click background for file-variable list." & vbCrLf & _
                   "Use File-Open menu options or Ctrl-O")
             Dispose()
+            Exit Sub
         End If
 
         HitTest = 0 : CurStep = 0
@@ -713,12 +713,12 @@ Public Class frmMultipleRegression
         CurStep += 1
 
         ' With CurrentChoice 20, only the step where the count reaches IndVarCount is printed. The
-        ' line that follows replaces ans(10) with 1 - (1 - R^2)(n - 1)/(n - k - 1) using all k
-        ' selected variables. For example, R^2 0.6, n 20, k 3 gives 0.525.
+        ' line that follows replaces ans(10) with 1 - (1 - R^2)(n - 1)/(n - k - 1) using the k
+        ' variables entered so far. For example, R^2 0.6, n 20, k 3 gives 0.525.
         If CurrentChoice = 20 And CurStep < IndVarCount Then Exit Sub
 
         'adjust for degrees of freedom 
-        ans(10) = 1.0 - CDbl((1.0 - ans(4)) * (cases - 1) / (cases - IndVarCount - 1))
+        ans(10) = 1.0 - CDbl((1.0 - ans(4)) * (cases - 1) / (cases - nstep(4) - 1))
 
         'if currentchoice = stepwise regression then we add extra 
         'information into the database 
@@ -769,7 +769,7 @@ Public Class frmMultipleRegression
             txtResult.Text &= txtline & vbCrLf
             'do the data from each variable 
             For item = 1 To nstep(4)
-                tclub = TTest(t(item), cases)
+                tclub = TTest(t(item), cases - nstep(4) - 1)
                 If tclub < 1.0E-07 Then
                     proby = "<0.000001"
                 Else
@@ -813,7 +813,7 @@ Public Class frmMultipleRegression
             txtResult.Text &= txtline & vbCrLf
             'do the data from each variable 
             For item = 1 To nstep(4)
-                tclub = TTest(t(item), cases)
+                tclub = TTest(t(item), cases - nstep(4) - 1)
                 If tclub < 1.0E-07 Then
                     proby = "<0.000001"
                 Else
@@ -1207,9 +1207,9 @@ Public Class frmMultipleRegression
             Pesgo1.PeData.UsingYDataii = True
             For i = 1 To n
                 ' x is the case number and y is that case's residual. Residuals is 1-based, like
-                ' the loop.
-                Pesgo1.PeData.Xii(0, i) = i
-                Pesgo1.PeData.Yii(0, i) = Residuals(i)
+                ' the loop; chart points are 0-based.
+                Pesgo1.PeData.Xii(0, i - 1) = i
+                Pesgo1.PeData.Yii(0, i - 1) = Residuals(i)
             Next
             Pesgo1.PeColor.BitmapGradientMode = True
             Pesgo1.PeColor.QuickStyle = Gigasoft.ProEssentials.Enums.QuickStyle.LightNoBorder
@@ -1244,6 +1244,7 @@ Public Class frmMultipleRegression
             Pesgo1.PeConfigure.RenderEngine = Gigasoft.ProEssentials.Enums.RenderEngine.GdiPlus
             Pesgo1.PeConfigure.AntiAliasGraphics = True
             Pesgo1.PeConfigure.AntiAliasText = True
+            Pesgo1.Refresh()
         Catch exc As Exception
             Dim errlog As New clsErrorLog
             MessageBox.Show("Error: " & exc.Message, "Process Error")
@@ -1411,7 +1412,7 @@ Public Class frmMultipleRegression
             ' Reads rows from MyDataTableCorr, so a Calculate since the last Clear must have
             ' filled it.
             For r = 0 To NumVar - 1
-                For c As Integer = 0 To NumVar - 1
+                For c As Integer = 0 To NumVar
                     RegTxt &= String.Format("{0,-13}", MyDataTableCorr.Rows(r)(c))
                 Next
                 RegTxt &= vbCrLf
