@@ -85,10 +85,10 @@ Public Class clsFileData
         formatr = "000000000000000"
         formath = "#######0"
 
-        callData = mHeaderCopy.VariableInfo(k)
+        callData = mHeaderCopy.VariableInfo(var)
 
         ll = callData.DigitsLeft
-        callData = mHeaderCopy.VariableInfo(k)
+        callData = mHeaderCopy.VariableInfo(var)
         rr = callData.DigitsRight
 
         If rr < 4 Then rr = 4

@@ -326,15 +326,15 @@ IOerror:
 
     Public Function GetMean(ByVal index As Integer) As Double
         Dim mean As Double
-        ' Example: Sum 30, TotalCases 10 and TotalMissing 4 give 30 / 6 = 5. A zero divisor gives
-        ' Infinity or NaN, not an exception.
-        mean = mVariables(index).Sum / (mVariables(index).TotalCases - mVariables(index).TotalMissing)
+        ' TotalCases counts only the values present: Sum 30 and TotalCases 6 give 30 / 6 = 5. A zero
+        ' divisor gives Infinity or NaN, not an exception.
+        mean = mVariables(index).Sum / mVariables(index).TotalCases
         Return mean
     End Function
 
     Public Function GetSD(ByVal index As Integer) As Double
         Dim mean, SD, temp As Double
-        temp = (mVariables(index).TotalCases - mVariables(index).TotalMissing)
+        temp = mVariables(index).TotalCases
         mean = mVariables(index).Sum / temp
         ' Sample deviation from the stored deviation sum of squares: DSS 20 with a case count of 6
         ' gives Sqrt(20 / 5) = 2.

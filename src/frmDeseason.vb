@@ -14,10 +14,10 @@ Public Class frmDeseason
     '          CMA(i + m//2 - 1) = sum_{0 <= j <m} x(i + j) / m
     '
     '     5. Calculate raw(i) as
-    '        for m//2 <= i <= n - m + 1
+    '        for m//2 <= i <= n - m//2 - 1
     '          raw(i) =    CMA(i-1) + CMA(i)
     '                   -------------------------
-    '                             m//2
+    '                               2
 
 
 #Region "Local Variables"
@@ -252,15 +252,21 @@ Public Class frmDeseason
         Dim InputData As clsFileData
 
         Try
-            ' The cycle length comes from DataPeriods, which only FillTextboxes assigns (4 or 12)
-            ' after an index file loads.
-            term = DataPeriods
-
             ' Only the first four index boxes are checked, even for monthly indexes.
             If Me.txt1.Text = "" Or Me.txt2.Text = "" Or Me.txt3.Text = "" Or Me.txt4.Text = "" Then
                 MessageBox.Show("Indexes missing. Enter manually or from file.", "Input error")
                 Exit Sub
             End If
+            ' The cycle length is 4 or 12: FillTextboxes sets it from an index file; typed indexes
+            ' take it from Quarterly/Annual and are read from the boxes.
+            If rbManual.Checked Then
+                DataPeriods = If(rbAnnual.Checked, 12, 4)
+                Dim boxes() As TextBox = {txt1, txt2, txt3, txt4, txt5, txt6, txt7, txt8, txt9, txt10, txt11, txt12}
+                For i = 0 To DataPeriods - 1
+                    Indexes(i) = CDbl(boxes(i).Text)
+                Next i
+            End If
+            term = DataPeriods
 
             'Fills up list of variables and cases
             index = cmbVariables.SelectedIndex
@@ -331,7 +337,7 @@ Public Class frmDeseason
         Dim half As Integer
         Dim sum As Double
 
-        ' raw, adjusted and CenteredMA get n+1 slots; the highest index written is n-m+1 for raw
+        ' raw, adjusted and CenteredMA get n+1 slots; the highest index written is n-half-1 for raw
         ' and n-m+half-1 for CenteredMA, both within n.
         ReDim raw(n), adjusted(n), CenteredMA(n)
         half = CInt(DataPeriods / 2)
@@ -346,10 +352,9 @@ Public Class frmDeseason
         Next i
 
         'Calculate raw set
-        For i = half To n - DataPeriods + 1
-            ' The sum of two neighbouring windows is divided by half, which is 2 for quarterly
-            ' data.
-            raw(i) = (CenteredMA(i - 1) + CenteredMA(i)) / half
+        For i = half To n - half - 1
+            ' The mean of two neighbouring windows centres the average on case i.
+            raw(i) = (CenteredMA(i - 1) + CenteredMA(i)) / 2
         Next i
 
 

@@ -49,6 +49,7 @@ Public Class frmFDistInterval
             "Double-click background for file-variable list." & ControlChars.CrLf & _
             "Use File-Open menu options or Ctrl-O")
             Me.Dispose()
+            Exit Sub
         End If
         ErrorFlag = MyHeader.ReadHeaderFile(CurrentFile)
         If ErrorFlag Then
@@ -137,9 +138,9 @@ Public Class frmFDistInterval
             nCount = cmbVariables.SelectedIndex
 
             k = MyHeader.VariableInfo(nCount).TotalMissing
-            ' The total includes missing cases, so ThisData holds every case and percents divide
-            ' by this full count.
-            j = MyHeader.CaseCount(nCount) + k
+            ' CaseCount includes the missing cases, so the total is the values present; ThisData
+            ' holds them and percents divide by this count.
+            j = MyHeader.CaseCount(nCount) - k
 
             If (MyHeader.VariableInfo(nCount).MaxValue > endI) Then
                 ' The interval count reaches the larger of the ending value and the variable's
@@ -180,6 +181,8 @@ Public Class frmFDistInterval
                 RowFreq = MyDataTable.NewRow()
                 MyDataTable.Rows.Add(RowFreq) 'get a new empty row
                 MyDataTable.Rows(GridRow).Item(0) = Format(MovingPercent, ".00") & "  <  " & Format(MovingPercent + intervalI, ".00")
+                ' X is the 1-based interval number and Y is the count for that interval.
+                PlotData(GridRow, 0) = CSng(GridRow + 1)
                 ' A value equal to the upper bound passes this test, but the inner loop counts
                 ' only values strictly below it. Ln stays 0 here and the value is counted in the
                 ' next interval.
@@ -196,8 +199,6 @@ Public Class frmFDistInterval
                         If n = j Then Exit While
                     End While
 
-                    ' X is the 1-based interval number and Y is the count for that interval.
-                    PlotData(GridRow, 0) = CSng(GridRow + 1)
                     PlotData(GridRow, 1) = CSng(Ln)
 
                     CumPercent += thisCase
@@ -211,7 +212,7 @@ Public Class frmFDistInterval
                     inti = n - 1
                 Else
                     MyDataTable.Rows(GridRow).Item(1) = "0"
-                    MyDataTable.Rows(GridRow).Item(2) = Format(thisCase * 100, "###.0000")
+                    MyDataTable.Rows(GridRow).Item(2) = Format(0, "###.0000")
                     MyDataTable.Rows(GridRow).Item(3) = CStr(CumFreq)
                     MyDataTable.Rows(GridRow).Item(4) = Format(CumPercent * 100, "###.0000")
                 End If
@@ -243,7 +244,7 @@ Public Class frmFDistInterval
         PrintBuf = PrintBuf & String.Format("{0,15}", "Cum. Freq.")
         PrintBuf = PrintBuf & String.Format("{0,15}", "Cum. Percent") & ControlChars.CrLf
 
-        For angle = 0 To GridRow - 2
+        For angle = 0 To GridRow - 1
             If MyDataTable.Rows(angle).Item(0).ToString = "" Then Exit For
             PrintBuf = PrintBuf & String.Format("{0,20}   ", MyDataTable.Rows(angle).Item(0).ToString)
             PrintBuf = PrintBuf & String.Format("{0,10}", MyDataTable.Rows(angle).Item(1).ToString)

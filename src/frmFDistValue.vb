@@ -108,7 +108,7 @@ Public Class frmFDistValue
         Try
             With MyHeader
                 Index = cmbVariables.SelectedIndex
-                Total = .CaseCount(Index) + .VariableInfo(Index).TotalMissing
+                Total = .CaseCount(Index) - .VariableInfo(Index).TotalMissing
                 ' Stops here so ThisData(0) below is never read from an empty array.
                 If Total = 0 Then  'there are no cases
                     Beep()
