@@ -5,11 +5,12 @@ Public Class TimeSeriesExportFrequencyTests
         Return c.Controls.Cast(Of Control)().SelectMany(Function(k) {k}.Concat(AllControls(k)))
     End Function
 
-    ''' <summary>Types a path into Mono's file dialog form and presses its Open/Save button.</summary>
+    ''' <summary>Types a path into Mono's file dialog form and presses its Open/Save button (Cancel for Nothing).</summary>
     Private Shared Sub PickFile(w As Form, path As String)
         Dim all = AllControls(w).ToList()
-        all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-        all.OfType(Of Button)().First(Function(b) b.Text.Contains("Open") OrElse b.Text.Contains("Save")).PerformClick()
+        Dim names = If(path Is Nothing, {"Cancel"}, {"Open", "Save"})
+        If path IsNot Nothing Then all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+        all.OfType(Of Button)().First(Function(b) names.Any(Function(n) b.Text.Contains(n))).PerformClick()
     End Sub
 
     Private Shared Function Row(lst As ListBox, i As Integer) As String()
@@ -117,8 +118,11 @@ Public Class TimeSeriesExportFrequencyTests
     Public Sub DeseasonalizeWithIndexesFromAFile()
         WriteDataSet("ds", New DataVar("Sales", Sales))
         AddDataSet("qindex", New DataVar("QIndex", {0.9, 1.05, 1.15, 0.9}))
-        Using d As New Dialogs() With {.OnWindow = Sub(w) PickFile(w, Path.Combine(DataPath.TrimEnd("\"c), "qindex.hdr"))},
-              f As New frmDeseason()
+        Dim picks As New Queue(Of String)({Nothing, Path.Combine(DataPath.TrimEnd("\"c), "qindex.hdr")})
+        Using d As New Dialogs() With {.OnWindow = Sub(w) PickFile(w, picks.Dequeue())}, c As New frmDeseason(), f As New frmDeseason()
+            c.Show()
+            c.rbFile.Checked = True ' cancelled: nothing is read and the open file stays
+            Assert.Equal({"ds.hdr", ""}, {CurrentFile, c.txt1.Text})
             f.Show()
             f.rbFile.Checked = True
             Assert.Equal({"0.9", "1.05", "1.15", "0.9"}, {f.txt1.Text, f.txt2.Text, f.txt3.Text, f.txt4.Text})
