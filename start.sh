@@ -5,6 +5,8 @@ set -euo pipefail
 cd "$(dirname "$0")"
 . .ci/install
 dotnet build src -c Release -nologo -v q
+# At the first start the sample data set is the one remembered, so it opens without a dialog.
+[ -f LastFile.txt ] || echo sample > LastFile.txt
 cmd=(mono src/bin/Release/net48/Ralvovan.exe)
 [ -n "${DISPLAY:-}" ] || cmd=(xvfb-run -a -s "-screen 0 1280x1024x24" "${cmd[@]}")
 MONO_IOMAP=all exec "${cmd[@]}"

@@ -46,7 +46,7 @@ Public Class frmCorrelation
         If CurrentFile = "" Then
             MessageBox.Show("No file is currently open." + ControlChars.CrLf + "Double-click background for file-variable list." + ControlChars.CrLf + "Use File-Open menu options or Ctrl-O")
             ' Dispose closes the form during Load, so nothing below runs without an open file.
-            Me.Dispose()
+            Me.Close()
             Exit Sub
         End If
 

@@ -46,8 +46,8 @@ Public Class frmCreateNewFile
         txtCreator.Text = CurrentUser
         rbUnsecure.Checked = True
         MessageBox.Show("New data files cannot be created with trial version.", "Process Error")
-        ' Disposing during Load closes the window before the user can reach the Create button.
-        Dispose()
+        ' Closing during Load closes the window before the user can reach the Create button.
+        Close()
     End Sub
 
     Private Sub txtNewFileName_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNewFileName.Leave

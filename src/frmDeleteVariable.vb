@@ -12,10 +12,10 @@ Public Class frmDeleteVariable
             'Set the caption of this form to the current filename in use
             Me.Text = Me.Text & ":   " & CurrentFile
 
-            ' The trial edition stops here: the message shows and the form is disposed before any
+            ' The trial edition stops here: the message shows and the form is closed before any
             ' variable can be picked.
             MessageBox.Show("You cannot delete variables with trial version.", "Process Error")
-            Me.Dispose()
+            Me.Close()
 
         Catch exc As Exception
             MessageBox.Show("Init error: " & exc.Message, "Process Error")

@@ -48,7 +48,7 @@ Public Class frmFDistInterval
             MessageBox.Show("No file is currently open." & ControlChars.CrLf & _
             "Double-click background for file-variable list." & ControlChars.CrLf & _
             "Use File-Open menu options or Ctrl-O")
-            Me.Dispose()
+            Me.Close()
             Exit Sub
         End If
         ErrorFlag = MyHeader.ReadHeaderFile(CurrentFile)

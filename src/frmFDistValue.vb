@@ -33,7 +33,7 @@ Public Class frmFDistValue
         If CurrentFile = "" Then
             MessageBox.Show("No file is currently open." & vbCrLf & "Double-click background for file-variable list." & vbCrLf & _
                               "Use File-Open menu options or Ctrl-O")
-            Me.Dispose()
+            Me.Close()
             Exit Sub
         End If
         ' A nonzero result means the file exceeds the case or variable limits.

@@ -30,7 +30,8 @@ Public Class frmFriedman
             MessageBox.Show("No file is currently open." & ControlChars.CrLf & _
             "Double-click background for file-variable list." & ControlChars.CrLf & _
             "Use File-Open menu options or Ctrl-O")
-            Dispose()
+            Close()
+            Exit Sub
         End If
 
         'Read file header

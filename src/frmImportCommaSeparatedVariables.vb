@@ -433,6 +433,6 @@ Public Class frmImportCommaSeparatedVariables
         ' In the trial build the form always closes on load, so neither Open nor Save can run.
         btnSave.Enabled = False
         MessageBox.Show("Trial version cannot import files.", "Process Error")
-        Me.Dispose()
+        Me.Close()
     End Sub
 End Class

@@ -352,7 +352,7 @@ Public Class frmImportTabSeparatedVariables
     Private Sub frmImportTabSeparatedVariables_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Every load disposes the form at once, so no import can be started from it.
         MessageBox.Show("Trial version cannot import files.", "Process Error")
-        Dispose()
+        Close()
     End Sub
 
 End Class

@@ -14,7 +14,8 @@ Public Class frmKSTwoSample
             MessageBox.Show("No file is currently open." + vbCrLf + _
             "Double-click background for file-variable list." + vbCrLf + _
             "Use File-Open menu options or Ctrl-O")
-            Me.Dispose()
+            Me.Close()
+            Exit Sub
         End If
         lblWarning.Visible = False
         ErrorFlag = MyHeader.ReadHeaderFile(CurrentFile)

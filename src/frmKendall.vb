@@ -24,7 +24,7 @@ Public Class frmKendall
             MessageBox.Show("No file is currently open." & vbCrLf & _
                 "Double-click background for file-variable list." & vbCrLf & _
                 "Use File-Open menu options or Ctrl-O")
-            Me.Dispose()
+            Me.Close()
             Exit Sub
         End If
 

@@ -38,7 +38,8 @@ Public Class frmKruskalWallis
             MessageBox.Show("No file is currently open." & Chr(13) & Chr(10) _
             & "Double-click background for file-variable list." & Chr(13) & Chr(10) _
             & "Use File-Open menu options or Ctrl-O")
-            Me.Dispose()
+            Me.Close()
+            Exit Sub
         End If
         ErrorFlag = MyHeader.ReadHeaderFile(CurrentFile)
         If ErrorFlag <> 0 Then

@@ -42,7 +42,8 @@ Public Class frmMannWhitneyU
             MessageBox.Show("No file is currently open." + vbCrLf + _
             "Double-click background for file-variable list." + vbCrLf + _
             "Use File-Open menu options or Ctrl-O")
-            Dispose()
+            Close()
+            Exit Sub
         End If
         gbSmallSample.Visible = False
         '== Read header file into memory

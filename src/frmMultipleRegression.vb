@@ -79,7 +79,7 @@ Public Class frmMultipleRegression
             MessageBox.Show("No file is currently open." & vbCrLf & _
                   "Double-click background for file-variable list." & vbCrLf & _
                   "Use File-Open menu options or Ctrl-O")
-            Dispose()
+            Close()
             Exit Sub
         End If
 

@@ -21,7 +21,8 @@ Public Class frmNormalScores
             MessageBox.Show("No file is currently open." & Chr(13) & Chr(10) & _
                             "Double-click background for file-variable list." & Chr(13) & Chr(10) & _
                             "Use File-Open menu options or Ctrl-O")
-            Dispose()
+            Close()
+            Exit Sub
         End If
 
         '  ... read in the header data first.

@@ -24,7 +24,8 @@ Public Class frmSignTestLarge
         Me.Text = Me.Text + ":   " + CurrentFile
         If CurrentFile = "" Then
             MessageBox.Show("No file is currently open." + vbCrLf + "Double-click background for file-variable list." + vbCrLf + "Use File-Open menu options or Ctrl-O")
-            Me.Dispose()
+            Me.Close()
+            Exit Sub
         End If
         ErrorFlag = MyHeader.ReadHeaderFile(CurrentFile)
 

@@ -63,7 +63,7 @@ Public Class frmSignsTest
             MessageBox.Show("No file is currently open." & Chr(13) & Chr(10) & _
                             "Double-click background for file-variable list." & Chr(13) & Chr(10) & _
                             "Use File-Open menu options or Ctrl-O")
-            Me.Dispose()
+            Me.Close()
             Return
         End If
         ' A nonzero result stops the form before the data file is opened.

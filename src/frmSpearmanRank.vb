@@ -27,7 +27,8 @@ Public Class frmSpearmanRank
         Me.Text = Me.Text & ":   " & CurrentFile
         If CurrentFile = "" Then
             MessageBox.Show("No file is currently open." & vbNewLine & "Double-click background for file-variable list." & vbNewLine & "Use File-Open menu options or Ctrl-O")
-            Me.Dispose()
+            Me.Close()
+            Exit Sub
         End If
         ErrorFlag = MyHeader.ReadHeaderFile(CurrentFile)
         If ErrorFlag Then

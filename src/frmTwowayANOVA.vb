@@ -400,7 +400,7 @@ Public Class frmTwowayANOVA
             MessageBox.Show("No file is currently open." & ControlChars.CrLf & _
             "Double-click background for file-variable list." & ControlChars.CrLf & _
             "Use File-Open menu options or Ctrl-O")
-            Me.Dispose()
+            Me.Close()
             Exit Sub
         End If
         Globals.ErrorFlag = MyHeader.ReadHeaderFile(Globals.CurrentFile)

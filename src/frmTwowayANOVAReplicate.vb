@@ -318,7 +318,7 @@ Public Class frmTwowayANOVAReplicate
         'READ THE HEADER INFO
         If CurrentFile = "" Then
             MessageBox.Show("No file is currently open." & vbCrLf & "Double-click background for file-variable list." & vbCrLf & "Use File-Open menu options or Ctrl-O")
-            Me.Dispose()
+            Me.Close()
             Exit Sub
         End If
 

@@ -511,7 +511,7 @@ Public Class frmTwowayAnovaControl
             MessageBox.Show("No file is currently open." & vbCrLf & _
             "Double-click background for file-variable list." & vbCrLf & _
             "Use File-Open menu options or Ctrl-O")
-            Me.Dispose()
+            Me.Close()
             Exit Sub
         End If
         ' A non-zero ErrorFlag closes the form before the data file is opened or the lists are

@@ -27,7 +27,8 @@ Public Class frmWilcoxonOneSample
         Me.Text = Me.Text & ":   " & Globals.CurrentFile
         If Globals.CurrentFile = "" Then
             MessageBox.Show("No file is currently open." & vbCrLf & "Double-click background for file-variable list." & vbCrLf & "Use File-Open menu options or Ctrl-O")
-            Me.Dispose()
+            Me.Close()
+            Exit Sub
         End If
         Globals.ErrorFlag = MyHeader.ReadHeaderFile(Globals.CurrentFile)
         If Globals.ErrorFlag <> 0 Then

@@ -37,7 +37,8 @@ Public Class frmWilcoxonTwoSample
             MessageBox.Show("No file is currently open." & vbCrLf & _
                             "Double-click background for file-variable list." & vbCrLf & _
                             "Use File-Open menu options or Ctrl-O")
-            Me.Dispose()
+            Me.Close()
+            Exit Sub
         End If
 
         ErrorFlag = MyHeader.ReadHeaderFile(CurrentFile)
