@@ -10,14 +10,6 @@ Public Class CrosstabRegressionTests
         Return list.ToArray()
     End Function
 
-    Private Shared Function Cell(g As DataGrid, row As Integer, col As Integer) As String
-        Return g(row, col).ToString().Trim()
-    End Function
-
-    Private Shared Sub Near(expected As Double, actual As Double, Optional tol As Double = 0.000000015)
-        Assert.InRange(actual, expected - tol, expected + tol)
-    End Sub
-
     <Fact>
     Public Sub CrossTabFromValues2x2ThenRecalculated2x3()
         WriteDataSet("ct", New DataVar("Treat", Runs(1, 10, 2, 10)), New DataVar("Outcome", Runs(1, 6, 2, 4, 1, 1, 2, 9)),
@@ -32,7 +24,7 @@ Public Class CrosstabRegressionTests
             Assert.Equal({"5.49450549", "1", ".01907632"}, {f.txtCSWithout.Text.Trim(), f.txtDOFCSWO.Text.Trim(), f.txtCSWOProb.Text.Trim()})
             Assert.Equal({"3.51648352", "1", ".06076124"}, {f.txtCSWith.Text.Trim(), f.txtDOFCSW.Text.Trim(), f.txtCSWProb.Text.Trim()})
             Assert.Equal({".05727554", ".80000000", "5.49450549"}, {f.txtFisher.Text.Trim(), f.txtMcNemer.Text.Trim(), f.txtPhiCS.Text.Trim()})
-            Near(0.52414242, Math.Abs(CDbl(f.txtPhiCoef.Text)))
+            Near(0.52414242, Math.Abs(CDbl(f.txtPhiCoef.Text)), 0.000000015)
 
             ' A second Calculate on another pair builds a new grid: 2 x 3, table [[5,3,2],[2,6,7]].
             f.cmbVariableRow.SelectedIndex = 2

@@ -4,14 +4,6 @@ Imports System.Reflection
 Imports Gigasoft.ProEssentials.Enums
 
 Public Class DistributionTests
-    Private Shared Function Rows(grid As DataGrid) As Integer
-        Return CType(grid.DataSource, DataSet).Tables(0).Rows.Count
-    End Function
-
-    Private Shared Function Cell(grid As DataGrid, r As Integer, c As Integer) As String
-        Return CStr(grid(r, c)).Trim()
-    End Function
-
     ''' <summary>Raises the Leave event of a text box, as when the user tabs out of it.</summary>
     Private Shared Sub Leave(box As TextBox)
         GetType(Control).GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
@@ -29,7 +21,7 @@ Public Class DistributionTests
             f.txtEvents.Text = "10"
             f.txtProb.Text = ".3"
             f.btnCalc.PerformClick()
-            Assert.Equal(11, Rows(f.DataGrid1))
+            Assert.Equal(11, RowCount(f.DataGrid1))
             Assert.Equal({"3", ".26682793", ".64961072"}, {Cell(f.DataGrid1, 3, 0), Cell(f.DataGrid1, 3, 1), Cell(f.DataGrid1, 3, 2)})
             Assert.Equal(".02824752", Cell(f.DataGrid1, 0, 1))
             Assert.Equal("1.00000000", Cell(f.DataGrid1, 10, 2))
@@ -93,7 +85,7 @@ Public Class DistributionTests
             f.txtSuccess.Text = "10"
             f.txtSample.Text = "5"
             f.btnCalc.PerformClick()
-            Assert.Equal(6, Rows(f.DataGrid1))
+            Assert.Equal(6, RowCount(f.DataGrid1))
             Assert.Equal({".31056278", ".43133720", ".00011894"}, {Cell(f.DataGrid1, 0, 1), Cell(f.DataGrid1, 1, 1), Cell(f.DataGrid1, 5, 1)})
             Assert.Equal({".74189998", "1.00000000"}, {Cell(f.DataGrid1, 1, 2), Cell(f.DataGrid1, 5, 2)})
             Assert.Equal({"1.00000000", ".73469388", ".85714286"}, {f.txtExpected.Text, f.txtVariance.Text, f.txtStdDev.Text})
@@ -101,7 +93,7 @@ Public Class DistributionTests
             f.txtPopulation.Text = "10"
             f.txtSuccess.Text = "8"
             f.btnCalc.PerformClick()
-            Assert.Equal(3, Rows(f.DataGrid1))
+            Assert.Equal(3, RowCount(f.DataGrid1))
             Assert.Equal({"3", ".22222222", "4", ".55555556", "5", ".22222222"},
                          {Cell(f.DataGrid1, 0, 0), Cell(f.DataGrid1, 0, 1), Cell(f.DataGrid1, 1, 0), Cell(f.DataGrid1, 1, 1), Cell(f.DataGrid1, 2, 0), Cell(f.DataGrid1, 2, 1)})
             Assert.Empty(d.Messages)
@@ -114,7 +106,7 @@ Public Class DistributionTests
         Using d As New Dialogs(), f As New frmNormal()
             f.Show()
             ' Load builds the table for step .01 and graphs the density.
-            Assert.Equal(113, Rows(f.DataGrid1))
+            Assert.Equal(113, RowCount(f.DataGrid1))
             Assert.Equal({"0.000", ".500000000", ".503989356"}, {Cell(f.DataGrid1, 0, 0), Cell(f.DataGrid1, 0, 1), Cell(f.DataGrid1, 0, 2)})
             Assert.Equal({"5.600", "1.00000000", "", ""}, {Cell(f.DataGrid1, 112, 0), Cell(f.DataGrid1, 112, 3), Cell(f.DataGrid1, 112, 4), Cell(f.DataGrid1, 112, 5)})
             ' Each point is the probability of one step: Phi(-1) - Phi(-1.01), then Phi(-.99) - Phi(-1).
@@ -147,7 +139,7 @@ Public Class DistributionTests
             f.Show()
             f.txtMRO.Text = "4"
             f.btnCalc.PerformClick()
-            Assert.Equal(21, Rows(f.DataGrid1))
+            Assert.Equal(21, RowCount(f.DataGrid1))
             Assert.Equal({".018315639", ".195366815", ".628836935"}, {Cell(f.DataGrid1, 0, 1), Cell(f.DataGrid1, 4, 1), Cell(f.DataGrid1, 4, 2)})
             Assert.Equal({"4.00000000", "2.00000000", "4.00000000"}, {f.txtExpected.Text, f.txtStdDev.Text, f.txtVariance.Text})
             Assert.Empty(d.Messages)

@@ -8,10 +8,6 @@ Public Class HypothesisTests
         WriteDataSet("sample", New DataVar("Score", Score), New DataVar("Weight", Weight))
     End Sub
 
-    Private Shared Sub Near(expected As Double, text As Object, Optional tol As Double = 0.000001)
-        Assert.InRange(CDbl(text), expected - tol, expected + tol)
-    End Sub
-
     Private Shared Sub Calc(b As Button, ParamArray boxes As Object())
         For k = 0 To boxes.Length - 1 Step 2
             CType(boxes(k), TextBox).Text = CStr(boxes(k + 1))

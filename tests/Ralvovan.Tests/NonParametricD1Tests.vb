@@ -2,10 +2,6 @@
 ' two sample, Kruskal-Wallis, Spearman, Poisson; and the critical-value routines they use.
 ' Expected values are the hand-checked ones of notes D or computed independently (mpmath).
 Public Class NonParametricD1Tests
-    Private Shared Sub Near(expected As Double, text As String, Optional tol As Double = 0.000001)
-        Assert.InRange(Val(text), expected - tol, expected + tol)
-    End Sub
-
     Private Shared Sub SelectAll(lst As ListBox, btn As Button)
         Do While lst.Items.Count > 0
             lst.SelectedIndex = 0

@@ -21,10 +21,6 @@ Public Class TimeSeriesExportFrequencyTests
         Return Enumerable.Range(0, 5).Select(Function(c) grid(r, c).ToString()).ToArray()
     End Function
 
-    Private Shared Function RowCount(grid As DataGrid) As Integer
-        Return CType(grid.DataSource, DataSet).Tables(0).Rows.Count
-    End Function
-
     <Fact>
     Public Sub ExportWritesCommaAndTabFiles()
         Dim folder = WriteDataSet("ex", New DataVar("Group", {1, 2}), New DataVar("Score", {72.5, 65}))
