@@ -169,7 +169,7 @@ Public Class frmBarGraph
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         ' Disposing closes the form and releases its controls, so this instance cannot be shown
         ' again.
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Public Sub DoScatterPlot()

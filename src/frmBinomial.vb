@@ -192,7 +192,7 @@ Partial Public Class frmBinomial
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        Dispose()
+        Close()
     End Sub
 
 End Class

@@ -13,7 +13,7 @@ Public Class frmChiSquare
 #End Region
 
     Private Sub btnExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        Dispose()
+        Close()
     End Sub
     Private Sub btnCalc_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCalc.Click
         Dim curCSV As Double

@@ -152,7 +152,7 @@ Public Class frmCoxStuart
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        Dispose()
+        Close()
     End Sub
 
 End Class

@@ -12,7 +12,7 @@ Public Class frmCreateNewFile
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        Dispose()
+        Close()
     End Sub
 
     Private Sub btnFileCreate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFileCreate.Click

@@ -195,7 +195,7 @@ Public Class frmCrosstabs
 	End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     ''' <summary>

@@ -92,14 +92,14 @@ Public Class frmData
     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         MyData.CloseData()
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     ''''''''''''''''''''''''''''''
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         MessageBox.Show("You cannot save data with trial version.", "Process Error")
         ' The form closes after the notice, so grid edits are dropped.
-        Me.Dispose()
+        Me.Close()
         Exit Sub
 
     End Sub

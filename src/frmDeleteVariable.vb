@@ -225,7 +225,7 @@ Public Class frmDeleteVariable
             MessageBox.Show("Variable " & txtSelected.Text & " has been deleted.", "Variable Deleted")
             ' Later dialogs pick up the new header as the current file.
             CurrentFile = OutHEADERFilename
-            Me.Dispose()
+            Me.Close()
 
         Catch exc As Exception
             MessageBox.Show("Error deleting file:" & exc.Message, "Disk Write Error")
@@ -236,6 +236,6 @@ Public Class frmDeleteVariable
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles btnClose.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 End Class

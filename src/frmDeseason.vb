@@ -201,7 +201,7 @@ Public Class frmDeseason
 
     End Sub
     Private Sub btnClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClose.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     ''' <summary>

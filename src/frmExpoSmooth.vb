@@ -97,7 +97,7 @@ Public Class frmExpoSmooth
     Private Sub btnClose_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnClose.Click
         ' The header file is closed before the form is disposed.
         MyHeader.CloseFileHeader()
-        Me.Dispose()
+        Me.Close()
 	End Sub
 	
 	Private Sub btnCalc_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCalc.Click

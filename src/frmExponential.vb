@@ -37,7 +37,7 @@ Public Class frmExponential
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 

@@ -35,7 +35,7 @@ Public Class frmFDistInterval
         InitializeComponent()
     End Sub
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub cmbVariables_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbVariables.SelectedIndexChanged

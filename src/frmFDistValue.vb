@@ -96,7 +96,7 @@ Public Class frmFDistValue
     End Sub
 
     Private Sub btnExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnExit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
 

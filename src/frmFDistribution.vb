@@ -73,6 +73,6 @@ Public Class frmFDistribution
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         ' Disposing closes the form, so this instance cannot be shown again.
-        Me.Dispose()
+        Me.Close()
     End Sub
 End Class

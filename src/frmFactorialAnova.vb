@@ -628,7 +628,7 @@ anyother:
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         ' Disposing closes the form, and the data table goes with it.
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click

@@ -46,7 +46,7 @@ Public Class frmFileCopy
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
 
         'closes this form
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btnCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopy.Click

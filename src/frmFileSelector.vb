@@ -95,7 +95,7 @@ Public Class frmFileSelector
 
 
     Private Sub btnExit_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub lstFiles_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstFiles.DoubleClick
@@ -113,7 +113,7 @@ Public Class frmFileSelector
             CurrentFile = CurrentFile.Substring(0, iPos)
         End If
 
-        Me.Dispose()
+        Me.Close()
         frmMainMenu.Text = "Miveria 7.0  Open File: " & CurrentFile
     End Sub
 End Class

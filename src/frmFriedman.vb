@@ -110,7 +110,7 @@ Public Class frmFriedman
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
-        Dispose()
+        Close()
     End Sub
 
     Private Function SetVariableIndexes(ByVal NumVar As Integer) As Integer

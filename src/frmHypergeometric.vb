@@ -200,7 +200,7 @@ Public Class frmHypergeometric
 	End Sub
 
 	Private Sub btnExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.Click
-		Me.Dispose()
+		Me.Close()
 	End Sub
 
 	Private Sub Graphit()

@@ -27,7 +27,7 @@ Public Class frmHypotProporIndSamp
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub frmHypotProporIndSamp_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -15,7 +15,7 @@ Public Class frmHypotProporOverlap
 #Region " Windows Form Designer generated code "
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 #End Region
 

@@ -426,7 +426,7 @@ Public Class frmImportCommaSeparatedVariables
     End Function
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub frmImportCommaSeparatedVariables_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

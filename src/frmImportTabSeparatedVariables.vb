@@ -345,7 +345,7 @@ Public Class frmImportTabSeparatedVariables
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
 
-        Dispose()
+        Close()
 
     End Sub
 

@@ -79,7 +79,7 @@ Public Class frmKSTwoSample
         End If
     End Sub
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
     Private Sub btnCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalc.Click
         Dim index1 As Integer, index2 As Integer 'for user selected variable numbers

@@ -131,7 +131,7 @@ Public Class frmKendall
     Private Sub btnClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
         Handles btnClose.Click
 
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 

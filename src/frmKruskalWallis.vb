@@ -130,7 +130,7 @@ Public Class frmKruskalWallis
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
     Private Function SetVariableIndexes(ByVal NumVar As Integer) As Integer
         ' Gives NumVar + 1 slots; each slot gets the column of the first variable whose name

@@ -146,7 +146,7 @@ Public Class frmMannWhitneyU
 
     Private Sub btnClose_Click(ByVal sender As System.Object, _
     ByVal e As System.EventArgs) Handles btnClose.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btnCalc_Click(ByVal sender As System.Object, _

@@ -110,7 +110,7 @@ Public Class frmMovingAverage
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         ' The header file is closed before the form is disposed.
         MyHeader.CloseFileHeader()
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btnCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalc.Click

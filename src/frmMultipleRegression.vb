@@ -121,7 +121,7 @@ Public Class frmMultipleRegression
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        Dispose()
+        Close()
     End Sub
 
     Private Sub btnControlUnselect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnControlUnselect.Click

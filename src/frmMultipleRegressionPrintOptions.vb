@@ -35,7 +35,7 @@ Public Class frmMultipleRegressionPrintOptions
         Else
             Globals.PrinterOptions(3) = 0
         End If
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     ''' <summary>
@@ -46,7 +46,7 @@ Public Class frmMultipleRegressionPrintOptions
         Globals.PrinterOptions(1) = 0
         Globals.PrinterOptions(2) = 0
         Globals.PrinterOptions(3) = 0
-        Me.Dispose()
+        Me.Close()
     End Sub
 
 End Class

@@ -86,7 +86,7 @@ Public Class frmNormal
 #Region "Button Functions"
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         'Exit button: Close form
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     ''' <summary>

@@ -126,7 +126,7 @@ Public Class frmPermuComboFact
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         ' Disposing the form closes the window.
-        Me.Dispose()
+        Me.Close()
     End Sub
 
 End Class

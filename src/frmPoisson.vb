@@ -123,7 +123,7 @@ Public Class frmPoisson
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
     Private Sub Graphit()
         DoGraph.Style = GraphType

@@ -91,7 +91,7 @@ Public Class frmPooledVariance
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub frmPooledVariance_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

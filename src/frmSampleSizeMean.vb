@@ -106,7 +106,7 @@ Public Class frmSampleSizeMean
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
 
         'Exit the form.
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 

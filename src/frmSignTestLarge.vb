@@ -127,7 +127,7 @@ Public Class frmSignTestLarge
     End Sub
 
     Private Sub btnClose_Click(sender As System.Object, e As System.EventArgs) Handles btnClose.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub rbManual_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rbManual.CheckedChanged

@@ -429,7 +429,7 @@ Public Class frmTwowayANOVA
         End If
     End Sub
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        Dispose()
+        Close()
     End Sub
     Private Sub InitGrid()
         Dim MyDataColumn As DataColumn

@@ -357,7 +357,7 @@ Public Class frmTwowayANOVAReplicate
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btnControlUnselect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -537,7 +537,7 @@ Public Class frmTwowayAnovaControl
         End If
     End Sub
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btnControlUnselect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnControlUnselect.Click

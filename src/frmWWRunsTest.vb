@@ -34,7 +34,7 @@ Public Class frmWWRunsTest
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles btnClose.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
 
