@@ -112,6 +112,36 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub MainWindowIsEnabledAfterAFormsOwnCloseButton()
+        StartFolder("sample")
+        Dim enabled = False, closed = False
+        Dim opener As New Timer With {.Interval = 50}, closer As New Timer With {.Interval = 50}
+        AddHandler closer.Tick, Sub()
+                                    Dim f = Application.OpenForms.OfType(Of frmDescriptive)().FirstOrDefault()
+                                    If f Is Nothing OrElse Not f.Visible Then Return
+                                    closer.Stop()
+                                    f.btnExit.PerformClick()
+                                End Sub
+        AddHandler opener.Tick, Sub()
+                                    Dim m = Application.OpenForms.OfType(Of frmMainMenu)().FirstOrDefault()
+                                    If m Is Nothing OrElse Not m.Visible Then Return
+                                    opener.Stop()
+                                    closer.Start()
+                                    m.mnuDescriptive.PerformClick()
+                                    enabled = m.Enabled
+                                    m.mnuExit.PerformClick()
+                                    closed = m.IsDisposed
+                                    If Not closed Then Application.ExitThread()
+                                End Sub
+        opener.Start()
+        frmMainMenu.Main()
+        opener.Dispose()
+        closer.Dispose()
+        Assert.True(enabled)
+        Assert.True(closed)
+    End Sub
+
+    <Fact>
     Public Sub GraphItemsCheckOneAnother()
         Using d As New Dialogs(), m = MainWindow()
             Dim items = {m.MenuItem21, m.MenuItem24, m.MenuItem25, m.MenuItem26}
