@@ -104,9 +104,9 @@ Module Functions
         Return MathNet.Numerics.Distributions.Normal.InvCDF(0, 1, p)
     End Function
 
-    ''' <summary>Upper one-tail probability P(T &gt; t).</summary>
+    ''' <summary>One-tail probability beyond the statistic's size, P(T &gt; |t|).</summary>
     Function TTest(ByVal t As Double, ByVal df As Double) As Double
-        Return MathNet.Numerics.Distributions.StudentT.CDF(0, 1, df, -t)
+        Return MathNet.Numerics.Distributions.StudentT.CDF(0, 1, df, -Math.Abs(t))
     End Function
 
     ''' <summary>The t whose upper one-tail probability is p.</summary>

@@ -171,6 +171,18 @@ Public Class DistributionTests
     End Sub
 
     <Fact>
+    Public Sub StudentTTwoTailsOfANegativeT()
+        Using d As New Dialogs(), f As New frmStudentT()
+            f.Show()
+            f.txtDOF.Text = "15"
+            f.txtT.Text = "-2.131"
+            f.txtTail.Text = "2"
+            f.btnCalc.PerformClick()
+            Near(0.0500425, f.txtProb.Text, 0.0000001)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PermutationsCombinationsFactorials()
         Using d As New Dialogs(), f As New frmPermuComboFact()
             f.Show()
