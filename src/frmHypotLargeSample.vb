@@ -125,7 +125,7 @@ Public Class frmHypotLargeSample
                 tfactor = tfactor * -1
                 tvalue2 = tvalue2 * -1
             End If
-            p = gauss(tvalue)
+            p = gauss(-Math.Abs(tvalue))
             txtCriticalD1.Text = FormatANumber(6, tfactor * df)
             txtCriticalD2.Text = FormatANumber(6, tvalue2 * df)
             txtZ.Text = FormatANumber(8, tvalue)

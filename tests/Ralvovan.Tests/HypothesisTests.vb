@@ -126,7 +126,7 @@ Public Class HypothesisTests
             f.btnCalc.PerformClick()
             Near(7.055, f.txtDiff1.Text)
             Near(2.199055, f.txtZ.Text)
-            Near(0.986063, f.txtProb.Text)
+            Near(0.013937, f.txtProb.Text)
             Near(5.277014, f.txtCriticalD1.Text)
             Near(6.28795, f.txtCriticalD2.Text)
             ' The boxes the file run filled now go through the typed branch: the same test.
@@ -136,7 +136,7 @@ Public Class HypothesisTests
             f.btnClear.PerformClick()
             Calc(f.btnCalc, f.txtMean1, "53", f.txtSD1, "10", f.txtCases1, "100", f.txtMean2, "50", f.txtSD2, "20", f.txtCases2, "400")
             Near(2.12132, f.txtZ.Text)
-            Near(0.983053, f.txtProb.Text)
+            Near(0.016947, f.txtProb.Text)
             Near(2.326174, f.txtCriticalD1.Text)
             Near(2.771808, f.txtCriticalD2.Text)
             Assert.Empty(d.Messages)
