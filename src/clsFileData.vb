@@ -200,13 +200,14 @@ Public Class clsFileData
 
         For k = 1 To mHeaderCopy.CaseCount(n)
             FileGet(mFileNumber, p, k + position)
+            If p = MISSING Then Continue For
             If (p >= LowerLimit And p <= UpperLimit) Then
                 count += 1
             End If
         Next
 
         FileClose(mFileNumber)
-        ' Counts cases in the closed range LowerLimit to UpperLimit, with no missing values
+        ' Counts cases in the closed range LowerLimit to UpperLimit, missing values (MISSING)
         ' skipped. The same count is also passed back in count.
         Return count
     End Function
@@ -230,6 +231,7 @@ Public Class clsFileData
 
             For k = 1 To mHeaderCopy.CaseCount(index)
                 FileGet(mFileNumber, p, k + position)
+                If p = MISSING Then Continue For
                 ' Each range is counted in full, so a value in both counts in count1 and count2.
                 ' Overlap is counted on its own for values from lo2 to hi1.
                 If (p >= lo1 And p <= hi1) Then

@@ -248,6 +248,16 @@ Public Class HypothesisTests
     End Sub
 
     <Fact>
+    Public Sub HypothesizedProportionLeavesOutAMissingValue()
+        WriteDataSet("gap", New DataVar("X", {5, 12, 18, 30, 40, MISSING}))
+        Using d As New Dialogs(), f As New frmHypoValPropor()
+            f.Show()
+            Calc(f.btnCalc, f.txtHypotPropor, ".5", f.txtLower1, "0", f.txtUpper1, "20")
+            Assert.Equal("3", f.txtCount.Text.Trim())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub IndependentProportions()
         Sample()
         Using d As New Dialogs(), f As New frmHypotProporIndSamp()
