@@ -233,7 +233,7 @@ Public Class clsFileData
                 FileGet(mFileNumber, p, k + position)
                 If p = MISSING Then Continue For
                 ' Each range is counted in full, so a value in both counts in count1 and count2.
-                ' Overlap is counted on its own for values from lo2 to hi1.
+                ' Overlap is counted on its own for values from Max(lo1, lo2) to Min(hi1, hi2).
                 If (p >= lo1 And p <= hi1) Then
                     count1 += 1
                 End If
@@ -241,7 +241,7 @@ Public Class clsFileData
                     count2 += 1
                 End If
                 '--------get the overlap---------------------
-                If (p >= lo2 And p <= hi1) Then
+                If (p >= Math.Max(lo1, lo2) And p <= Math.Min(hi1, hi2)) Then
                     overlap += 1
                 End If
             Next

@@ -76,10 +76,10 @@ Public Class frmHypotProporOverlap
                     Exit Sub
                 End If
 
-                ' The overlap is shown as Lower2 to Upper1, which assumes range 1 starts below
-                ' range 2.
-                txtOverlapLo.Text = String.Format("{0,10}", Lower2)
-                txtOverlapHi.Text = String.Format("{0,10}", Upper1)
+                ' The overlap is shown from the higher lower limit to the lower upper limit,
+                ' whichever range starts first.
+                txtOverlapLo.Text = String.Format("{0,10}", Math.Max(Lower1, Lower2))
+                txtOverlapHi.Text = String.Format("{0,10}", Math.Min(Upper1, Upper2))
 
                 VarCol1 = cmbVariable1.SelectedIndex
                 VarN = MyHeader.VariableInfo(VarCol1).TotalCases

@@ -297,6 +297,17 @@ Public Class HypothesisTests
     End Sub
 
     <Fact>
+    Public Sub OverlappingProportionsWithRange2Below()
+        Sample()
+        Using d As New Dialogs(), f As New frmHypotProporOverlap()
+            f.Show()
+            Calc(f.btnCalc, f.txtLower1, "70", f.txtUpper1, "95", f.txtLower2, "55", f.txtUpper2, "75")
+            Assert.Equal({"70", "75", "3"}, {f.txtOverlapLo.Text.Trim(), f.txtOverlapHi.Text.Trim(), f.txtOverlapCount.Text.Trim()})
+            Near(0.737432, f.txtZ.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PowerOfMean()
         Using d As New Dialogs(), f As New frmPowerMean()
             f.Show()
