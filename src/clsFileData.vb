@@ -200,13 +200,14 @@ Public Class clsFileData
 
         For k = 1 To mHeaderCopy.CaseCount(n)
             FileGet(mFileNumber, p, k + position)
+            If p = MISSING Then Continue For
             If (p >= LowerLimit And p <= UpperLimit) Then
                 count += 1
             End If
         Next
 
         FileClose(mFileNumber)
-        ' Counts cases in the closed range LowerLimit to UpperLimit, with no missing values
+        ' Counts cases in the closed range LowerLimit to UpperLimit, missing values (MISSING)
         ' skipped. The same count is also passed back in count.
         Return count
     End Function
@@ -230,8 +231,9 @@ Public Class clsFileData
 
             For k = 1 To mHeaderCopy.CaseCount(index)
                 FileGet(mFileNumber, p, k + position)
+                If p = MISSING Then Continue For
                 ' Each range is counted in full, so a value in both counts in count1 and count2.
-                ' Overlap is counted on its own for values from lo2 to hi1.
+                ' Overlap is counted on its own for values from Max(lo1, lo2) to Min(hi1, hi2).
                 If (p >= lo1 And p <= hi1) Then
                     count1 += 1
                 End If
@@ -239,7 +241,7 @@ Public Class clsFileData
                     count2 += 1
                 End If
                 '--------get the overlap---------------------
-                If (p >= lo2 And p <= hi1) Then
+                If (p >= Math.Max(lo1, lo2) And p <= Math.Min(hi1, hi2)) Then
                     overlap += 1
                 End If
             Next

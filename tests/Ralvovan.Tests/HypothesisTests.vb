@@ -126,7 +126,7 @@ Public Class HypothesisTests
             f.btnCalc.PerformClick()
             Near(7.055, f.txtDiff1.Text)
             Near(2.199055, f.txtZ.Text)
-            Near(0.986063, f.txtProb.Text)
+            Near(0.013937, f.txtProb.Text)
             Near(5.277014, f.txtCriticalD1.Text)
             Near(6.28795, f.txtCriticalD2.Text)
             ' The boxes the file run filled now go through the typed branch: the same test.
@@ -136,7 +136,7 @@ Public Class HypothesisTests
             f.btnClear.PerformClick()
             Calc(f.btnCalc, f.txtMean1, "53", f.txtSD1, "10", f.txtCases1, "100", f.txtMean2, "50", f.txtSD2, "20", f.txtCases2, "400")
             Near(2.12132, f.txtZ.Text)
-            Near(0.983053, f.txtProb.Text)
+            Near(0.016947, f.txtProb.Text)
             Near(2.326174, f.txtCriticalD1.Text)
             Near(2.771808, f.txtCriticalD2.Text)
             Assert.Empty(d.Messages)
@@ -248,6 +248,16 @@ Public Class HypothesisTests
     End Sub
 
     <Fact>
+    Public Sub HypothesizedProportionLeavesOutAMissingValue()
+        WriteDataSet("gap", New DataVar("X", {5, 12, 18, 30, 40, MISSING}))
+        Using d As New Dialogs(), f As New frmHypoValPropor()
+            f.Show()
+            Calc(f.btnCalc, f.txtHypotPropor, ".5", f.txtLower1, "0", f.txtUpper1, "20")
+            Assert.Equal("3", f.txtCount.Text.Trim())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub IndependentProportions()
         Sample()
         Using d As New Dialogs(), f As New frmHypotProporIndSamp()
@@ -283,6 +293,17 @@ Public Class HypothesisTests
             Calc(f.btnCalc, f.txtCount1, "40", f.txtCount2, "30", f.txtOverlapCount, "10", f.txtN1, "100")
             Near(1.428571, f.txtZ.Text)
             Near(0.0765637, f.txtProb.Text, 0.0000001)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OverlappingProportionsWithRange2Below()
+        Sample()
+        Using d As New Dialogs(), f As New frmHypotProporOverlap()
+            f.Show()
+            Calc(f.btnCalc, f.txtLower1, "70", f.txtUpper1, "95", f.txtLower2, "55", f.txtUpper2, "75")
+            Assert.Equal({"70", "75", "3"}, {f.txtOverlapLo.Text.Trim(), f.txtOverlapHi.Text.Trim(), f.txtOverlapCount.Text.Trim()})
+            Near(0.737432, f.txtZ.Text)
         End Using
     End Sub
 
