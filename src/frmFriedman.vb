@@ -189,8 +189,11 @@ Public Class frmFriedman
                 For j = 0 To NumVar - 1
                     ps(j, 0) = raw(j)
                 Next
-                SumTies = SumTies + DoRank(ps, NumVar)
+                DoRank(ps, NumVar)
                 For j = 0 To NumVar - 1
+                    ' The squared gaps between a group of t tied values' mid-rank and the plain
+                    ' ranks it replaces add up to t(t^2 - 1)/12, so this sums t^3 - t per group.
+                    SumTies = SumTies + 12 * (ps(j, 1) - j - 1) ^ 2
                     For k = 0 To NumVar - 1
                         If ps(j, 0) = combo(k, i) Then tempArr(k, i) = CSng(ps(j, 1))
                     Next
@@ -217,13 +220,10 @@ Public Class frmFriedman
             rank = 12 / (NumVar * (NumVar + 1)) * (SumSqu / casearr(0) - ((sum2 * sum2) / Sum1rank2))
 
             temp = 0
-            ' The tie correction is applied only when DoRank reported ties. For example, with
-            ' SumTies = 1, t = 2 gives 8 - 2 = 6, then 1 - 6 / (5 * 3 * 4) = 0.9, so 1.6 becomes
-            ' 1.7778.
+            ' The tie correction is 1 - sum(t^3 - t) / (n * k * (k^2 - 1)). For example, one tied
+            ' pair gives 8 - 2 = 6, then 1 - 6 / (5 * 3 * 8) = 0.95, so 1.6 becomes 1.6842.
             If SumTies <> 0 Then
-                SumTies = SumTies + 1
-                temp = (SumTies * SumTies * SumTies) - SumTies
-                temp = 1.0 - (temp / (casearr(0) * NumVar * (casearr(0) - 1)))
+                temp = 1.0 - (SumTies / (casearr(0) * NumVar * (NumVar * NumVar - 1)))
                 rank = rank / temp
             End If
 

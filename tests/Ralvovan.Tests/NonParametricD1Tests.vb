@@ -72,6 +72,20 @@ Public Class NonParametricD1Tests
     End Sub
 
     <Fact>
+    Public Sub FriedmanCorrectsForEachTieGroupWithinACase()
+        ' cases 1 and 5 each hold one tied pair: rank sums 8, 11, 17, chi 7 / (1 - 12 / (6 * 3 * 8)) = 84 / 11
+        WriteDataSet("frt", New DataVar("F1", {7, 5, 9, 6, 8, 4}), New DataVar("F2", {7, 6, 8, 9, 8, 6}), New DataVar("F3", {9, 8, 10, 8, 9, 7}))
+        Using d As New Dialogs(), f As New frmFriedman()
+            f.Show()
+            f.btnSelectAll.PerformClick()
+            f.btnCalc.PerformClick()
+            Near(7.63636364, f.txtChi.Text)
+            Near(0.02196771, f.txtProb.Text)
+            Assert.Empty(d.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub KendallConcordance()
         WriteDataSet("ken", New DataVar("V1", {10, 12, 11, 14, 13}), New DataVar("V2", {20, 18, 22, 19, 21}),
                      New DataVar("V3", {15, 25, 16, 30, 12}), New DataVar("V4", {30, 28, 35, 27, 40}))
