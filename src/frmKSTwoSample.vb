@@ -156,8 +156,9 @@ Public Class frmKSTwoSample
             dMax = 0.0
             For i = 0 To n1 + n2 - 1 'get dMax (like Kolmogorov diff, at each sample's raw data value)
                 combo(i, 3) = Math.Abs(combo(i, 1) - combo(i, 2))
-                ' Because of >=, dMax stays at zero or above.
-                If combo(i, 3) >= dMax Then dMax = combo(i, 3)
+                ' Because of >=, dMax stays at zero or above. The gap counts only at the last row
+                ' of a run of equal values, where both sums have taken all of them.
+                If (i = n1 + n2 - 1 OrElse raw(i + 1) <> raw(i)) AndAlso combo(i, 3) >= dMax Then dMax = combo(i, 3)
             Next i
             temp = SmirnovTwoSample(n1, n2)
             txtN1.Text = String.Format("{0,5}", n1)

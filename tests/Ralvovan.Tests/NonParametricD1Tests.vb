@@ -198,6 +198,18 @@ Public Class NonParametricD1Tests
     End Sub
 
     <Fact>
+    Public Sub KSTwoSampleMeasuresOnlyAfterARunOfEqualValues()
+        ' D = .4 after the 2s (.6 - .2) and after 4 (1 - .6); inside the run of 2s the gap is .6 - 0
+        WriteDataSet("ks2t", New DataVar("S1", {2, 1, 3, 2, 4}), New DataVar("S2", {3, 2, 6, 3, 5}))
+        Using d As New Dialogs(), f As New frmKSTwoSample()
+            f.Show()
+            f.btnCalc.PerformClick()
+            Near(0.4, f.txtMean.Text)
+            Assert.Empty(d.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PoissonPassesTheEventTotalToTheCriticalValue()
         ' frequencies of X = 0..6, 51 events in all
         WriteDataSet("poi", New DataVar("F", {8, 14, 12, 9, 5, 2, 1}))
