@@ -211,21 +211,14 @@ Public Class frmSignsTest
             ' 0, and the boxes show 1 and 2.
             For i = 0 To neg1v - 1
                 maxval += ProbList(i).Prob
-                ' The total never falls, so each bound keeps the last index that still meets its
-                ' test. A bound stays 0 if no index does. Only indices below neg1v are checked.
-                If maxval <= 0.025 Then
-                    test1 = i
-                End If
-                If maxval >= 0.9725 Then
-                    test2 = i
-                End If
-                If maxval <= 0.05 Then
-                    pos2v = i
-                End If
-
-                If maxval >= 0.95 Then
-                    neg2v = i
-                End If
+            Next
+            ' The limits depend on n and p alone: walking down, each keeps the first index whose
+            ' cumulative is above .05 or reaches .95 (1-tail row), or .025 and .975 (2-tail row).
+            For i = total To 0 Step -1
+                If ProbList(i).CumProb > 0.05 Then test1 = i
+                If ProbList(i).CumProb >= 0.95 Then test2 = i
+                If ProbList(i).CumProb > 0.025 Then pos2v = i
+                If ProbList(i).CumProb >= 0.975 Then neg2v = i
             Next
 
             txtN.Text = String.Format("{0, 8}", total)
@@ -234,11 +227,9 @@ Public Class frmSignsTest
             ' The two-tail value is twice the smaller tail, P(K >= neg) or P(K <= neg), at most 1.
             txtProb1.Text = String.Format("{0, 10}", Format(1 - maxval, ".0000000"))
             txtProb2.Text = String.Format("{0, 10}", Format(Math.Min(1, 2 * Math.Min(1 - maxval, maxval + ProbList(neg1v).Prob)), ".0000000"))
-            ' The lower bounds are shown one above the stored index; the upper bounds are shown as
-            ' stored.
-            txt1.Text = String.Format("{0, 6}", Format(test1 + 1, "####"))
+            txt1.Text = String.Format("{0, 6}", Format(test1, "####"))
             txt2.Text = String.Format("{0, 6}", Format(test2, "####"))
-            txt3.Text = String.Format("{0, 6}", Format(pos2v + 1, "####"))
+            txt3.Text = String.Format("{0, 6}", Format(pos2v, "####"))
             txt4.Text = String.Format("{0, 6}", Format(neg2v, "####"))
         Catch ex As Exception
             Dim logfile As New clsErrorLog

@@ -124,6 +124,19 @@ Public Class RankSignRunsTests
     End Sub
 
     <Fact>
+    Public Sub SignTestLimitsAreTheBinomialCriticalCountsForEachLevel()
+        ' n 11, p .5: P(K <= 2) = .0327, P(K <= 8) = .9673, so .05 gives K < 3 or K > 8 and .025 gives K < 2 or K > 9
+        WriteDataSet("sgl", New DataVar("X", {1, 1, 0, 1, 1, 1, 0, 1, 1, 0, 1}))
+        Using d As New Dialogs(), f As New frmSignsTest()
+            f.Show()
+            f.btnSelectOne.PerformClick()
+            f.btnCalc.PerformClick()
+            Assert.Equal({"3", "8", "2", "9"}, {T(f.txt1), T(f.txt2), T(f.txt3), T(f.txt4)})
+            Assert.Empty(d.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RunsTestLargeSampleAboutTheMeanAndATypedCentre()
         WriteDataSet("rl", New DataVar("R", {12, 15, 9, 22, 18, 7, 25, 30, 11, 14, 28, 26, 8, 6, 19, 21, 24, 10, 13, 27, 29, 5, 16, 23, 20, 17, 31, 4, 33, 3}))
         Using d As New Dialogs(), f As New frmWWRunsTestLargeSample()
