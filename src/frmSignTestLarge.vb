@@ -257,11 +257,11 @@ Public Class frmSignTestLarge
                 mean = CDbl(txtTestValue.Text)
                 low_N = CInt(sigma - mean)
             End If
-            ' Worked example with n = 100, 60 positives and p0 = .50: val1 = 50, val2 = Sqrt(25) =
-            ' 5, so z = (60 - 50) / 5 = 2.
+            ' p0 is the probability of a negative sign. Worked example with n = 100, 60 positives
+            ' and p0 = .50: val1 = 50, val2 = Sqrt(25) = 5, so z = (40 - 50) / 5 = -2.
             val1 = p0 * sigma
             val2 = Sqrt(p0 * (1 - p0) * sigma)
-            z = (mean - val1) / val2
+            z = (sigma - mean - val1) / val2
             prob1 = Functions.gauss(z)
             cases = CInt(sigma)
             positive_N = CInt(mean)

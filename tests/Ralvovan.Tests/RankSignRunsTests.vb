@@ -83,19 +83,19 @@ Public Class RankSignRunsTests
             f.lstAvailable.SelectedIndex = 1
             f.btnSelectOne.PerformClick()
             f.btnCalc.PerformClick()
-            Assert.Equal({"23", "18", "5", "2.71068738", ".00335719", ".00671439"},
+            Assert.Equal({"23", "18", "5", "-2.71068738", ".00335719", ".00671439"},
                          {T(f.txtN), T(f.txtPositiveN), T(f.txtNegativeN), T(f.txtZ), T(f.txtProb1), T(f.txtProb2)})
             f.btnSelectOne.PerformClick()
             f.lstSelected.SelectedIndex = 1
             f.btnCalc.PerformClick()
             Assert.Equal({"You must select a single variable.", "Sample size: 3 is too small for large sample test. Use small sample."}, d.Messages)
-            ' Typed n 100, 60 positives, p .4: z = 20 / Sqrt(.4 * .6 * 100)
+            ' Typed n 100, 60 positives, p .4 for a negative: z = (40 - 40) / Sqrt(.4 * .6 * 100)
             f.rbManual.Checked = True
             f.txtSize.Text = "100"
             f.txtTestValue.Text = "60"
             f.txtProb.Text = ".4"
             f.btnCalc.PerformClick()
-            Assert.Equal({"100", "60", "40", "4.08248290", ".00002228", ".00004456"},
+            Assert.Equal({"100", "60", "40", ".00000000", ".50000000", "1.00000000"},
                          {T(f.txtN), T(f.txtPositiveN), T(f.txtNegativeN), T(f.txtZ), T(f.txtProb1), T(f.txtProb2)})
         End Using
     End Sub
@@ -132,6 +132,22 @@ Public Class RankSignRunsTests
             f.btnSelectOne.PerformClick()
             f.btnCalc.PerformClick()
             Assert.Equal({"3", "8", "2", "9"}, {T(f.txt1), T(f.txt2), T(f.txt3), T(f.txt4)})
+            Assert.Empty(d.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SignTestLargeComparesTheNegativesWithPTimesN()
+        ' 30 signs, 9 negative, p .3: 9 - .3 * 30 = 0
+        WriteDataSet("slp", New DataVar("S", Enumerable.Range(0, 30).Select(Function(i) If(i Mod 10 < 3, 0.0, 1.0)).ToArray()))
+        Using d As New Dialogs(), f As New frmSignTestLarge()
+            f.Show()
+            f.btnSelectOne.PerformClick()
+            f.txtProb.Text = ".3"
+            f.btnCalc.PerformClick()
+            Assert.Equal({"30", "21", "9"}, {T(f.txtN), T(f.txtPositiveN), T(f.txtNegativeN)})
+            Near(0, f.txtZ.Text)
+            Near(0.5, f.txtProb1.Text)
             Assert.Empty(d.Messages)
         End Using
     End Sub
