@@ -153,9 +153,9 @@ Public Class frmNormalScores
                 VariArray(i1) = MyHeader.GetVariableIndex(lstSelected.Items.Item(i1).ToString)
             Next 'i1
 
-            ' i is still 0 here, so n is the case count of header variable 0. Every selected
-            ' variable must have exactly that many cases, or the test stops.
-            n = MyHeader.VariableInfo(i).TotalCases
+            ' n is the case count of the first selected variable. Every selected variable must
+            ' have exactly that many cases, or the test stops.
+            n = MyHeader.VariableInfo(VariArray(0)).TotalCases
             For i1 = 0 To NumVar - 1
                 iSum = MyHeader.VariableInfo(VariArray(i1)).TotalCases
                 If iSum <> n Then

@@ -136,6 +136,21 @@ Public Class NonParametricD1Tests
     End Sub
 
     <Fact>
+    Public Sub NormalScoresWithTheFirstVariableLeftOut()
+        WriteDataSet("ns2", New DataVar("Short", {1, 2}), New DataVar("T1", {3.2, 4.1, 2.8, 3.9, 3.5}),
+                     New DataVar("T2", {4.4, 5.0, 4.7, 3.6, 4.9}), New DataVar("T3", {2.5, 3.0, 2.2, 3.3, 2.9}))
+        Using d As New Dialogs(), f As New frmNormalScores()
+            f.Show()
+            f.btnSelectAll.PerformClick()
+            f.lstSelected.SelectedIndex = 0
+            f.btnUnselectOne.PerformClick()
+            f.btnCalc.PerformClick()
+            Assert.Empty(d.Messages)
+            Near(9.42942577, f.txtK.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SpearmanShowsTheUpperTailForAPositiveCorrelation()
         WriteDataSet("sp", New DataVar("X", {3.1, 4.5, 2.2, 5.8, 4.9, 6.3, 3.7, 5.1}), New DataVar("Y", {10, 14, 9, 13, 16, 18, 11, 12}))
         Using d As New Dialogs(), f As New frmSpearmanRank()
