@@ -97,9 +97,8 @@ Public Class frmWWRunsTestLargeSample
                     r += 1
                     runs1 = MinVal
                 End If        'if run is   > b4 and if this location <> prevoius run point, increment runs by 1
-                ' A value exactly equal to the centre passes neither test, so it never opens or
-                ' breaks a run, yet it is still counted in n2 below.
-                If ((x > prob) And (runs1 <> b4)) Then
+                ' A value equal to the centre counts as above, as it does in n2 below.
+                If ((x >= prob) And (runs1 <> b4)) Then
                     r += 1
                     runs1 = b4
                 End If

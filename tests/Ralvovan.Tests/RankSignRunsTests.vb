@@ -170,6 +170,21 @@ Public Class RankSignRunsTests
     End Sub
 
     <Fact>
+    Public Sub RunsTestLargeSampleCountsValuesAtTheCentreAsAbove()
+        ' centre 5: L H L HHH L H L HH L, 9 runs, 5 below and 7 at or above
+        WriteDataSet("rlc", New DataVar("X", {3, 5, 2, 8, 5, 9, 1, 5, 4, 7, 6, 2}))
+        Using d As New Dialogs(), f As New frmWWRunsTestLargeSample()
+            f.Show()
+            f.rbManual.Checked = True
+            f.txtManual.Text = "5"
+            f.btnCalc.PerformClick()
+            Assert.Equal({"9", "5", "7", "6.83333333", "1.60097824", "1.35333924", ".91202636"},
+                         {T(f.txtRuns), T(f.txtCount1), T(f.txtCount2), T(f.txtMean), T(f.txtSD), T(f.txtZ), T(f.txtProb)})
+            Assert.Empty(d.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub WilcoxonOneSampleWithTypedAndComputedMedian()
         Dim w As Double() = {52, 47, 58, 61, 44, 55, 63, 49, 57, 66, 50}
         WriteDataSet("wt", New DataVar("W", w), New DataVar("Other", {1, 2, 3, 4, 5, 6}))
