@@ -236,8 +236,8 @@ Public Class frmWilcoxonOneSample
             End If
 
             txtProb.Text = String.Format("{0, 12}", Format(Prob, "#.000000"))
-            txtCrit1.Text = String.Format("{0, 8}", Format(WilcoxonCriticalValues(temp, 0), "##"))
-            txtCrit2.Text = String.Format("{0, 8}", Format(WilcoxonCriticalValues(temp + 16, 0), "##"))
+            txtCrit1.Text = If(temp < 0 Or temp > 15, "", String.Format("{0, 8}", Format(WilcoxonCriticalValues(temp, 0), "##")))
+            txtCrit2.Text = If(temp < 0 Or temp > 15, "", String.Format("{0, 8}", Format(WilcoxonCriticalValues(temp + 16, 0), "##")))
 
         Catch ex As Exception
             Dim ErrorLog As New clsErrorLog

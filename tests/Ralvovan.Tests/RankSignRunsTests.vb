@@ -208,4 +208,19 @@ Public Class RankSignRunsTests
             Assert.Empty(d.Messages)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub WilcoxonOneSampleBeyondTheTableLeavesTheLimitsEmpty()
+        ' 21 nonzero differences from 50 (tied magnitudes share mid-ranks): table rows cover n 5 to 20
+        WriteDataSet("w21", New DataVar("W", {52, 47, 58, 61, 44, 55, 63, 49, 57, 66, 50, 41, 59, 62, 45, 53, 68, 48, 56, 64, 43, 60}))
+        Using d As New Dialogs(), f As New frmWilcoxonOneSample()
+            f.Show()
+            f.btnSelectOne.PerformClick()
+            f.txtHypoMedian.Text = "50"
+            f.btnCalc.PerformClick()
+            Assert.Equal({"1 of 22", "184.000000", "-47.000000", "115.500000", "28.770645", "-2.380899", ".008635", "", ""},
+                         {T(f.txtEqual), T(f.txtRankSum1), T(f.txtUntied), T(f.txtMean), T(f.txtSD), T(f.txtZ), T(f.txtProb), T(f.txtCrit1), T(f.txtCrit2)})
+            Assert.Empty(d.Messages)
+        End Using
+    End Sub
 End Class
