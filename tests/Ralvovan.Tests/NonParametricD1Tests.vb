@@ -72,6 +72,20 @@ Public Class NonParametricD1Tests
     End Sub
 
     <Fact>
+    Public Sub FriedmanCorrectsForEachTieGroupWithinACase()
+        ' cases 1 and 5 each hold one tied pair: rank sums 8, 11, 17, chi 7 / (1 - 12 / (6 * 3 * 8)) = 84 / 11
+        WriteDataSet("frt", New DataVar("F1", {7, 5, 9, 6, 8, 4}), New DataVar("F2", {7, 6, 8, 9, 8, 6}), New DataVar("F3", {9, 8, 10, 8, 9, 7}))
+        Using d As New Dialogs(), f As New frmFriedman()
+            f.Show()
+            f.btnSelectAll.PerformClick()
+            f.btnCalc.PerformClick()
+            Near(7.63636364, f.txtChi.Text)
+            Near(0.02196771, f.txtProb.Text)
+            Assert.Empty(d.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub KendallConcordance()
         WriteDataSet("ken", New DataVar("V1", {10, 12, 11, 14, 13}), New DataVar("V2", {20, 18, 22, 19, 21}),
                      New DataVar("V3", {15, 25, 16, 30, 12}), New DataVar("V4", {30, 28, 35, 27, 40}))
@@ -118,6 +132,21 @@ Public Class NonParametricD1Tests
                 Near(means(i), f.lstConover.Items(i).ToString().Substring(20))
             Next
             Assert.Empty(d.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NormalScoresWithTheFirstVariableLeftOut()
+        WriteDataSet("ns2", New DataVar("Short", {1, 2}), New DataVar("T1", {3.2, 4.1, 2.8, 3.9, 3.5}),
+                     New DataVar("T2", {4.4, 5.0, 4.7, 3.6, 4.9}), New DataVar("T3", {2.5, 3.0, 2.2, 3.3, 2.9}))
+        Using d As New Dialogs(), f As New frmNormalScores()
+            f.Show()
+            f.btnSelectAll.PerformClick()
+            f.lstSelected.SelectedIndex = 0
+            f.btnUnselectOne.PerformClick()
+            f.btnCalc.PerformClick()
+            Assert.Empty(d.Messages)
+            Near(9.42942577, f.txtK.Text)
         End Using
     End Sub
 
@@ -181,6 +210,18 @@ Public Class NonParametricD1Tests
                 Near(0.75, f.txtZ.Text)
             End Using
         Next
+    End Sub
+
+    <Fact>
+    Public Sub KSTwoSampleMeasuresOnlyAfterARunOfEqualValues()
+        ' D = .4 after the 2s (.6 - .2) and after 4 (1 - .6); inside the run of 2s the gap is .6 - 0
+        WriteDataSet("ks2t", New DataVar("S1", {2, 1, 3, 2, 4}), New DataVar("S2", {3, 2, 6, 3, 5}))
+        Using d As New Dialogs(), f As New frmKSTwoSample()
+            f.Show()
+            f.btnCalc.PerformClick()
+            Near(0.4, f.txtMean.Text)
+            Assert.Empty(d.Messages)
+        End Using
     End Sub
 
     <Fact>

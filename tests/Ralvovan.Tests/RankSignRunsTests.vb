@@ -83,19 +83,19 @@ Public Class RankSignRunsTests
             f.lstAvailable.SelectedIndex = 1
             f.btnSelectOne.PerformClick()
             f.btnCalc.PerformClick()
-            Assert.Equal({"23", "18", "5", "2.71068738", ".00335719", ".00671439"},
+            Assert.Equal({"23", "18", "5", "-2.71068738", ".00335719", ".00671439"},
                          {T(f.txtN), T(f.txtPositiveN), T(f.txtNegativeN), T(f.txtZ), T(f.txtProb1), T(f.txtProb2)})
             f.btnSelectOne.PerformClick()
             f.lstSelected.SelectedIndex = 1
             f.btnCalc.PerformClick()
             Assert.Equal({"You must select a single variable.", "Sample size: 3 is too small for large sample test. Use small sample."}, d.Messages)
-            ' Typed n 100, 60 positives, p .4: z = 20 / Sqrt(.4 * .6 * 100)
+            ' Typed n 100, 60 positives, p .4 for a negative: z = (40 - 40) / Sqrt(.4 * .6 * 100)
             f.rbManual.Checked = True
             f.txtSize.Text = "100"
             f.txtTestValue.Text = "60"
             f.txtProb.Text = ".4"
             f.btnCalc.PerformClick()
-            Assert.Equal({"100", "60", "40", "4.08248290", ".00002228", ".00004456"},
+            Assert.Equal({"100", "60", "40", ".00000000", ".50000000", "1.00000000"},
                          {T(f.txtN), T(f.txtPositiveN), T(f.txtNegativeN), T(f.txtZ), T(f.txtProb1), T(f.txtProb2)})
         End Using
     End Sub
@@ -124,6 +124,35 @@ Public Class RankSignRunsTests
     End Sub
 
     <Fact>
+    Public Sub SignTestLimitsAreTheBinomialCriticalCountsForEachLevel()
+        ' n 11, p .5: P(K <= 2) = .0327, P(K <= 8) = .9673, so .05 gives K < 3 or K > 8 and .025 gives K < 2 or K > 9
+        WriteDataSet("sgl", New DataVar("X", {1, 1, 0, 1, 1, 1, 0, 1, 1, 0, 1}))
+        Using d As New Dialogs(), f As New frmSignsTest()
+            f.Show()
+            f.btnSelectOne.PerformClick()
+            f.btnCalc.PerformClick()
+            Assert.Equal({"3", "8", "2", "9"}, {T(f.txt1), T(f.txt2), T(f.txt3), T(f.txt4)})
+            Assert.Empty(d.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SignTestLargeComparesTheNegativesWithPTimesN()
+        ' 30 signs, 9 negative, p .3: 9 - .3 * 30 = 0
+        WriteDataSet("slp", New DataVar("S", Enumerable.Range(0, 30).Select(Function(i) If(i Mod 10 < 3, 0.0, 1.0)).ToArray()))
+        Using d As New Dialogs(), f As New frmSignTestLarge()
+            f.Show()
+            f.btnSelectOne.PerformClick()
+            f.txtProb.Text = ".3"
+            f.btnCalc.PerformClick()
+            Assert.Equal({"30", "21", "9"}, {T(f.txtN), T(f.txtPositiveN), T(f.txtNegativeN)})
+            Near(0, f.txtZ.Text)
+            Near(0.5, f.txtProb1.Text)
+            Assert.Empty(d.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RunsTestLargeSampleAboutTheMeanAndATypedCentre()
         WriteDataSet("rl", New DataVar("R", {12, 15, 9, 22, 18, 7, 25, 30, 11, 14, 28, 26, 8, 6, 19, 21, 24, 10, 13, 27, 29, 5, 16, 23, 20, 17, 31, 4, 33, 3}))
         Using d As New Dialogs(), f As New frmWWRunsTestLargeSample()
@@ -137,6 +166,21 @@ Public Class RankSignRunsTests
             f.btnCalc.PerformClick()
             Assert.Equal({"14", "8", "22", "12.73333333", "2.08391026", ".60783167", ".72835044"},
                          {T(f.txtRuns), T(f.txtCount1), T(f.txtCount2), T(f.txtMean), T(f.txtSD), T(f.txtZ), T(f.txtProb)})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RunsTestLargeSampleCountsValuesAtTheCentreAsAbove()
+        ' centre 5: L H L HHH L H L HH L, 9 runs, 5 below and 7 at or above
+        WriteDataSet("rlc", New DataVar("X", {3, 5, 2, 8, 5, 9, 1, 5, 4, 7, 6, 2}))
+        Using d As New Dialogs(), f As New frmWWRunsTestLargeSample()
+            f.Show()
+            f.rbManual.Checked = True
+            f.txtManual.Text = "5"
+            f.btnCalc.PerformClick()
+            Assert.Equal({"9", "5", "7", "6.83333333", "1.60097824", "1.35333924", ".91202636"},
+                         {T(f.txtRuns), T(f.txtCount1), T(f.txtCount2), T(f.txtMean), T(f.txtSD), T(f.txtZ), T(f.txtProb)})
+            Assert.Empty(d.Messages)
         End Using
     End Sub
 
@@ -161,6 +205,21 @@ Public Class RankSignRunsTests
             f.btnCalc.PerformClick()
             Assert.Equal({"-45.000000", "26.000000", "-29.000000", "-.152894", ".439241", "10", "8"},
                          {T(f.txtHypoMedian), T(f.txtRankSum1), T(f.txtUntied), T(f.txtZ), T(f.txtProb), T(f.txtCrit1), T(f.txtCrit2)})
+            Assert.Empty(d.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WilcoxonOneSampleBeyondTheTableLeavesTheLimitsEmpty()
+        ' 21 nonzero differences from 50 (tied magnitudes share mid-ranks): table rows cover n 5 to 20
+        WriteDataSet("w21", New DataVar("W", {52, 47, 58, 61, 44, 55, 63, 49, 57, 66, 50, 41, 59, 62, 45, 53, 68, 48, 56, 64, 43, 60}))
+        Using d As New Dialogs(), f As New frmWilcoxonOneSample()
+            f.Show()
+            f.btnSelectOne.PerformClick()
+            f.txtHypoMedian.Text = "50"
+            f.btnCalc.PerformClick()
+            Assert.Equal({"1 of 22", "184.000000", "-47.000000", "115.500000", "28.770645", "-2.380899", ".008635", "", ""},
+                         {T(f.txtEqual), T(f.txtRankSum1), T(f.txtUntied), T(f.txtMean), T(f.txtSD), T(f.txtZ), T(f.txtProb), T(f.txtCrit1), T(f.txtCrit2)})
             Assert.Empty(d.Messages)
         End Using
     End Sub
