@@ -86,7 +86,9 @@ Public Class clsPrint
         Dim i As Integer
         Try
             ' On Unix, libgdiplus draws a printer page unit (1/100 inch) as one point, so the page came
-            ' out 100/72 too large and lost its bottom and right parts.
+            ' out 100/72 too large and lost its bottom and right parts. The transform carries over from
+            ' the last page under Mono, so it is reset before scaling.
+            e.Graphics.ResetTransform()
             If Environment.OSVersion.Platform = PlatformID.Unix Then e.Graphics.ScaleTransform(0.72F, 0.72F)
             mLeftMargin = e.MarginBounds.Left
             mTopMargin = e.MarginBounds.Top
