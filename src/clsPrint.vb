@@ -60,7 +60,7 @@ Public Class clsPrint
             ' An empty report, or one BreakoutString failed on, shows no dialog.
             If mReportLines = 0 Then Exit Sub
 
-            With mPtr.PrinterSettings
+            With mDoc
                 ' Margins are in hundredths of an inch, so 50 is half an inch.
                 .DefaultPageSettings.Margins.Left = 50
                 .DefaultPageSettings.Margins.Top = 50
