@@ -244,8 +244,6 @@ Public Class frmPowerMean
         Dim bucket As String
         Dim R As New clsPrint
 
-        txtShift.Text = String.Format("{0,15}", "1")
-
         bucket = String.Format("{0,25} {1,15} {2,25} {3,15}", "Hypothesized Mean:", txtMean.Text, "One or Two Tail:", txtWhichTail.Text) & ControlChars.CrLf
         bucket = bucket & String.Format("{0,25} {1,15} {2,25} {3,15}", "Standard Deviation:", txtSD.Text, "Significance level:", txtSignificance.Text) & ControlChars.CrLf
         bucket = bucket & String.Format("{0,25} {1,15} {2,25} {3,15}", "Sample Size:", txtSize.Text, "Iterations:", txtIterations.Text) & ControlChars.CrLf
