@@ -203,7 +203,7 @@ Public Class frmHypotProporIndSamp
         lstrTextOut = lstrTextOut & String.Format("{0,15} {1,15} {2,15} {3,15}", "Z:", txtZ.Text, "Probability: ", txtProb.Text) & vbNewLine
 
 
-        PrintObj.PrintReport("Exclusive Proportions, File: " & CurrentFile, PrintDialog1, lstrTextOut)
+        PrintObj.PrintReport("Hypothesis Tests on Proportions: Independent Samples, File: " & CurrentFile, PrintDialog1, lstrTextOut)
 
 
     End Sub

@@ -190,7 +190,7 @@ Public Class frmHypotProporOverlap
         PrintString &= String.Format("{0,15} {1,15} {2,15} {3,15} {4,15}", txtLower2.Text, txtUpper2.Text, txtPropor2.Text, txtCount2.Text, txtN2.Text) & ControlChars.CrLf & ControlChars.CrLf
 
         PrintString &= String.Format("{0,15} {1,15} {2,15} {3,15}", "Z:", txtZ.Text, "Probability: ", txtProb.Text) & ControlChars.CrLf
-        MyPrint.PrintReport("Exclusive Proportions, File: " & CurrentFile, PrintDialog1, PrintString)
+        MyPrint.PrintReport("Hypothesis test Proportions, Overlapping Proportions, File: " & CurrentFile, PrintDialog1, PrintString)
 
     End Sub
 End Class

@@ -248,7 +248,7 @@ Public Class frmHypotValue
         ThisReport = ThisReport & String.Format("{0,20} {1,15}", "Lower Limit:", txtLowerLimit.Text) & vbCrLf
         ThisReport = ThisReport & String.Format("{0,20} {1,15}", "Upper Limit:", txtUpperLimit.Text) & vbCrLf
 
-        myprint.PrintReport("Frequency Distribution by Value, File: " & CurrentFile, PrintDialog1, ThisReport)
+        myprint.PrintReport("Hypothesized Value, File: " & CurrentFile, PrintDialog1, ThisReport)
 
     End Sub
 
