@@ -117,9 +117,8 @@ Public Class frmCrosstabs
                         ' Catch below.
                         newcolumn.ColumnName = ColValues(Col_)
                     Else
-                        ' Aliases are taken by position, so alias k labels the k-th distinct value
-                        ' in order of first appearance.
-                        newcolumn.ColumnName = MyHeader.VariableInfo(colvar).ThisAlias(Col_).Name
+                        ' Each level is labelled by the alias whose value equals it.
+                        newcolumn.ColumnName = Array.Find(MyHeader.VariableInfo(colvar).ThisAlias, Function(a) a.Value = ColValues(Col_)).Name
                     End If
                     newcolumn.Unique = False
                     MyDataTable.Columns.Add(newcolumn)
@@ -165,7 +164,7 @@ Public Class frmCrosstabs
                 Select Case (i Mod 5)
                     Case 0
                         If count > 0 Then
-                            MyDataTable.Rows(i).Item(0) = MyHeader.VariableInfo(rowvar).ThisAlias(Col_).Name
+                            MyDataTable.Rows(i).Item(0) = Array.Find(MyHeader.VariableInfo(rowvar).ThisAlias, Function(a) a.Value = RowValues(Col_)).Name
                         Else
                             MyDataTable.Rows(i).Item(0) = "Value:  " & RowValues(Col_)
                         End If

@@ -71,6 +71,20 @@ Public Class CrosstabRegressionTests
     End Sub
 
     <Fact>
+    Public Sub CrossTabLabelsLevelsByAliasValue()
+        ' First cases 2 and 2: the levels run 2, 1, 3 (rows) and 2, 1 (columns); Mid (2) counts No 2, Yes 1.
+        WriteDataSet("ctalias", New DataVar("Group", {2, 1, 3, 2, 1, 2}, "Low", "Mid", "High"), New DataVar("Out", {2, 1, 2, 2, 2, 1}, "Yes", "No"))
+        Using d As New Dialogs(), f As New frmCrosstabs()
+            f.Show()
+            f.btnCalc.PerformClick()
+            Dim g = f.DataGrid1, t = CType(g.DataSource, System.Data.DataSet).Tables(0)
+            Assert.Equal({"No", "Yes"}, {t.Columns(1).ColumnName, t.Columns(2).ColumnName})
+            Assert.Equal({"Mid", "2.00000", "1.00000", "Low", "High"}, {Cell(g, 0, 0), Cell(g, 0, 1), Cell(g, 0, 2), Cell(g, 5, 0), Cell(g, 10, 0)})
+            Assert.Empty(d.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub StepwiseRegressionOnFourVariables()
         WriteDataSet("reg4", New DataVar("Y", {12, 13, 19, 18, 27, 26, 33, 31, 39, 38}), New DataVar("A", {1, 4, 2, 5, 3, 6, 4, 7, 5, 8}),
                      New DataVar("B", {5, 3, 6, 2, 7, 4, 8, 3, 9, 5}), New DataVar("C", {2, 3, 5, 7, 9, 11, 12, 14, 15, 18}))
