@@ -254,8 +254,8 @@ Public Class frmCrosstabs
                 Expected(j * (cols + 1) + i) = coldata
             Next
 
-            Expected((rows + 1) * (cols + 1) - 1) = Count
-            grandtotal = Count
+            Expected((rows + 1) * (cols + 1) - 1) = Count - MissingData
+            grandtotal = Count - MissingData
 
 		Catch b As Exception
             MessageBox.Show("Error: " + b.Message, "Processing Error")
@@ -322,12 +322,13 @@ Public Class frmCrosstabs
 		Dim value As Double
 		Dim i, j As Integer
 		Try
-            actualvalues = MyData.ReadOneVariable(data, Index, 1)
+            actualvalues = MyData.ReadOneVariable(data, Index, 0)
             ReDim tempdata(actualvalues)
             total = 0
 
             'Read data values.  If a value is not in list then add it.  Keep counts for each.
             For i = 0 To actualvalues - 1
+                If data(i) = 1.0E-308 Then Continue For
                 For j = 0 To total - 1
                     If tempdata(j) = data(i) Then
                         MyCounts(j) += 1

@@ -85,6 +85,19 @@ Public Class CrosstabRegressionTests
     End Sub
 
     <Fact>
+    Public Sub CrossTabLeavesOutACaseWithAMissingValue()
+        ' Case 3 has no Trt: the other 9 cases give [[3, 1], [1, 4]], chi-square 9 * 11^2 / (4 * 5 * 4 * 5) = 2.7225 by hand.
+        WriteDataSet("ctmiss", New DataVar("Trt", {1, 1, MISSING, 1, 2, 2, 1, 2, 2, 2}), New DataVar("Out", {1, 1, 2, 2, 2, 2, 1, 1, 2, 2}))
+        Using d As New Dialogs(), f As New frmCrosstabs()
+            f.Show()
+            f.btnCalc.PerformClick()
+            Dim g = f.DataGrid1
+            Assert.Equal({"3.00000", "1.00000", "1.00000", "4.00000", "9.00000"}, {Cell(g, 0, 1), Cell(g, 0, 2), Cell(g, 5, 1), Cell(g, 5, 2), Cell(g, 10, 3)})
+            Assert.Equal("2.72250000", f.txtCSWithout.Text.Trim())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub StepwiseRegressionOnFourVariables()
         WriteDataSet("reg4", New DataVar("Y", {12, 13, 19, 18, 27, 26, 33, 31, 39, 38}), New DataVar("A", {1, 4, 2, 5, 3, 6, 4, 7, 5, 8}),
                      New DataVar("B", {5, 3, 6, 2, 7, 4, 8, 3, 9, 5}), New DataVar("C", {2, 3, 5, 7, 9, 11, 12, 14, 15, 18}))
