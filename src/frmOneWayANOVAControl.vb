@@ -92,7 +92,7 @@ Public Class frmOneWayAnovaControl
             ' control level.
             NumberSelected = MyData2.ReadControlVariable(ControlGroupings, IndexGroup2, 1)
 
-            ' Each level takes four slots: variable index, mean, count and std dev. Level 2 sits
+            ' Each level takes four slots: control value, mean, count and std dev. Level 2 sits
             ' at 8 to 11.
             ReDim means(NumberSelected * 4)
             ReDim VariableIndexes(NumberSelected)
@@ -108,9 +108,8 @@ Public Class frmOneWayAnovaControl
                 ' This adds T²/n per level. A sum of 10 over 2 values adds 50.
                 SumOfSquares = SumOfSquares + SumOfValues1 * SumOfValues1 / ValuesUsed
                 NTotal = NTotal + ValuesUsed
-                ' Every level stores the data variable's index, so FillTable shows that variable's
-                ' name on each row.
-                means(index) = IndexGroup1
+                ' Each level stores its control value, which FillTable shows as the row's name.
+                means(index) = ControlGroupings(i)
                 means(index + 1) = SumOfValues1 / ValuesUsed
                 means(index + 2) = ValuesUsed
                 StdDevResult = ComputeStdDev(SumOfValuesSquared, SumOfValues1, ValuesUsed, StDev1, Mean1)
@@ -303,7 +302,7 @@ Public Class frmOneWayAnovaControl
                 For indexb = indexa To (NumberSelected - 1) * 4 Step 4
 
                     ' The mean of level grp is compared with each later level's; index tracks that
-                    ' later level. Variable index and std dev move with the mean, and row 0 of
+                    ' later level. Control value and std dev move with the mean, and row 0 of
                     ' duncans and newman moves in step. The result is ascending by mean.
                     If (means(indexa) > means(indexb + 4)) Then
                         temp = means(indexb + 4)
@@ -346,11 +345,10 @@ Public Class frmOneWayAnovaControl
             MyDataTable.Clear()
             For grp = 0 To NumberSelected - 1
                 indexa = grp * 4
-                ' Slot 0 of each block holds a variable index, used to look up the name.
-                index = CInt(means(indexa))
+                ' Slot 0 of each block holds the level's control value, shown as the row's name.
                 dr = MyDataTable.NewRow()
                 MyDataTable.Rows.Add(dr)
-                MyDataTable.Rows(grp).Item(0) = MyHeader.VariableInfo(index).Name
+                MyDataTable.Rows(grp).Item(0) = CStr(means(indexa))
                 MyDataTable.Rows(grp).Item(1) = FormatANumber(8, means(indexa + 1))
                 MyDataTable.Rows(grp).Item(2) = FormatANumber(8, means(indexa + 3))
                 ' The "#" column shows the row's position after sorting, not the count stored in

@@ -51,8 +51,9 @@ Public Class AnovaTests
             Assert.Equal({"86.0000", "2", "21.0000", "9", "107.0000", "11", "18.428571", "0.00065729", "0.34999536", "2.44340900", "3.01571073"},
                          Texts(f.txtTreatmentSS, f.txtTreatmentDOF, f.txtErrorSS, f.txtErrorDOF, f.txtTotalSS, f.txtTotalDOF,
                                f.txtF, f.txtProb, f.txtBartlett, f.txtLSD, f.txtTukey))
-            Assert.Equal({"Score|5.50000000|1.29099445|1||", "Score|8.00000000|1.41421356|2|2.44340900|2.44340900",
-                          "Score|12.00000000|1.82574186|3|2.55030848|3.01571073"}, Rows(f.DataGrid1))
+            ' Each post hoc row is named by its level's control value (read in the order 2, 1, 3).
+            Assert.Equal({"1|5.50000000|1.29099445|1||", "2|8.00000000|1.41421356|2|2.44340900|2.44340900",
+                          "3|12.00000000|1.82574186|3|2.55030848|3.01571073"}, Rows(f.DataGrid1))
             f.btnClear.PerformClick()
             Assert.Equal({"", ""}, Texts(f.txtF, f.txtTukey))
             Assert.Empty(d.Messages)
