@@ -142,7 +142,7 @@ Public Class frmTwowayANOVA
                 ColMeans(i * 4) = VariableIndexes(i)
                 ColMeans(i * 4 + 1) = ColAdjust(i) / VarCntBig
                 ColMeans(i * 4 + 2) = Globals.NumberSelected
-                k = Functions.ComputeStdDev(ColSquares(i), ColAdjust(i), MaxCases, j, temp)
+                k = Functions.ComputeStdDev(ColSquares(i), ColAdjust(i), VarCntBig, j, temp)
                 ColMeans(i * 4 + 3) = j
                 ' pooled variance and summed log variances for Bartlett's test of the columns
                 PooledVar += j * j / Globals.NumberSelected

@@ -81,6 +81,21 @@ Public Class AnovaTests
     End Sub
 
     <Fact>
+    Public Sub TwowayColumnSdsLeaveOutARowWithAMissingValue()
+        ' The anova3 columns with a third row whose T2 is missing: that row is left out, so the column SDs
+        ' and Bartlett are those of anova3.
+        WriteDataSet("anova3m", New DataVar("T1", {10, 11, 20, 9, 12}), New DataVar("T2", {12, 14, MISSING, 13, 15}), New DataVar("T3", {15, 16, 25, 13, 18}))
+        Using d As New Dialogs(), f As New frmTwowayANOVA()
+            f.Show()
+            f.btnSelectAll.PerformClick()
+            f.btnCalc.PerformClick()
+            Assert.Equal("0.85395060", f.txtBartlett.Text)
+            Assert.Equal({"T1|10.50000000|1.29099445|1||", "T2|13.50000000|1.29099445|2|1.28963578|1.28963578",
+                          "T3|15.50000000|2.08166600|3|1.33660880|1.61712268"}, Rows(f.DataGrid1))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TwowayControlTableAndPostHoc()
         WriteAnova4()
         Using d As New Dialogs(), f As New frmTwowayAnovaControl()
