@@ -86,8 +86,8 @@ Public Class frmTwowayAnovaControl
             'col setup
             SetupVariableIndexes(locate, means, NumberSelected, VariableIndexes)
             ' FindControlIndex replaces locate with the control variable's case count, discarding
-            ' the maximum SetupVariableIndexes found, so it must run second; every row loop and
-            ' divisor below uses that value.
+            ' the maximum SetupVariableIndexes found, so it must run second; the row loop below
+            ' uses that value.
             val_col = FindControlIndex(locate, means, VariableIndexes)
 
 
@@ -111,9 +111,12 @@ Public Class frmTwowayAnovaControl
             'compute row totals - if missing value, set values to 1e-308 - ignore row & also adjust block counts
             For b As Integer = 0 To locate - 1
                 r_ssq = 0.0#
-                ' A missing control value skips the whole row before it is counted in Cases or
-                ' joins any group.
+                ' A missing control value or measurement skips the whole row before it is counted
+                ' in Cases or joins any group.
                 r_adjust = MyData.ReadOneValue(val_col, b, 1)
+                For ithis = 1 To NumberSelected
+                    If MyData.ReadOneValue(VariableIndexes(ithis - 1), b, 1) = 1.0E-308 Then r_adjust = 1.0E-308
+                Next
                 If r_adjust = 1.0E-308 Then
                     Continue For
                 End If
@@ -137,11 +140,6 @@ Public Class frmTwowayAnovaControl
                 For ithis = 1 To NumberSelected
                     r_index = VariableIndexes(ithis - 1)
                     r_adjust = MyData.ReadOneValue(r_index, b, 1)
-                    ' A missing measurement stops reading the rest of this row, but the group's
-                    ' row count below still rises by one.
-                    If r_adjust = 1.0E-308 Then
-                        Exit For
-                    End If
                     RepAdjust(idx).sum += r_adjust
                     ' RowSums holds one cell total per group and variable. Variable positions
                     ' start at 1.
@@ -183,9 +181,8 @@ Public Class frmTwowayAnovaControl
                 sw += (RepAdjust(b).sum * RepAdjust(b).sum) / (RepAdjust(b).count * NumberSelected)
             Next
             For ithis = 1 To NumberSelected
-                ' This divides by locate, the control variable's case count, not by Cases.
-                correction += (ColAdjust(ithis) * ColAdjust(ithis)) / locate
-                ch = ComputeStdDev(ColAdjust(ithis * NumberSelected + 1), ColAdjust(ithis), locate, c_adj, var)
+                correction += (ColAdjust(ithis) * ColAdjust(ithis)) / Cases
+                ch = ComputeStdDev(ColAdjust(ithis * NumberSelected + 1), ColAdjust(ithis), Cases, c_adj, var)
                 ' From here on this slot holds the column's standard deviation, not its sum of
                 ' squares; hold reads it back as SD below.
                 ColAdjust(ithis * NumberSelected + 1) = c_adj
@@ -207,8 +204,7 @@ Public Class frmTwowayAnovaControl
 
             For ithis = 0 To NumberSelected - 1
                 hold(ithis).Who = VariableIndexes(ithis)
-                ' The mean divides the column sum by Cases, the count of rows that had a control
-                ' value.
+                ' The mean divides the column sum by Cases, the count of rows used.
                 hold(ithis).Mean = ColAdjust(ithis + 1) / Cases
                 hold(ithis).SD = ColAdjust((ithis + 1) * NumberSelected + 1)
             Next
@@ -244,8 +240,8 @@ Public Class frmTwowayAnovaControl
             Next
 
             j = k
-            ' n counts locate rows times NumberSelected values.
-            n = locate * NumberSelected
+            ' n counts the rows used times NumberSelected values.
+            n = Cases * NumberSelected
             'row significance tests are all tested against same error
             'col significance tests are all tested against same error
 
@@ -258,11 +254,11 @@ Public Class frmTwowayAnovaControl
             Answers(11) = temp_num - 1
             Answers(3) = NumberSelected - 1
             Answers(16) = (temp_num - 1) * (NumberSelected - 1)
-            ' Error df is NumberSelected * (locate - groups). With 3 variables, 12 rows and 4
+            ' Error df is NumberSelected * (Cases - groups). With 3 variables, 12 rows and 4
             ' groups the df are columns 2, rows 3, interaction 6 and error 3 * 8 = 24, which sum
             ' to the total of 35.
-            Answers(4) = (NumberSelected * (locate - temp_num))            'dof error
-            Answers(5) = (NumberSelected * locate) - 1   'SD total = n-1
+            Answers(4) = (NumberSelected * (Cases - temp_num))            'dof error
+            Answers(5) = (NumberSelected * Cases) - 1   'SD total = n-1
             Answers(12) = Answers(10) / Answers(11)
             Answers(6) = Answers(1) / Answers(3)              'MSQ treatments
             'compute interaction MSQ
@@ -315,8 +311,8 @@ Public Class frmTwowayAnovaControl
                 txtProb.Text = FormatANumber(8, Answers(9))
                 txtBlockProb.Text = FormatANumber(8, Answers(14))
                 txtInteractionProb.Text = FormatANumber(4, Answers(19))
-                txtBartlett.Text = FormatANumber(8, (locate - 1) * (NumberSelected * Log(PooledVar) - SumLogVar) _
-                    / (1 + (NumberSelected + 1) / (3.0 * NumberSelected * (locate - 1))))
+                txtBartlett.Text = FormatANumber(8, (Cases - 1) * (NumberSelected * Log(PooledVar) - SumLogVar) _
+                    / (1 + (NumberSelected + 1) / (3.0 * NumberSelected * (Cases - 1))))
             End If
 
 

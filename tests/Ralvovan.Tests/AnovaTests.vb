@@ -96,6 +96,21 @@ Public Class AnovaTests
     End Sub
 
     <Fact>
+    Public Sub TwowayControlLeavesOutARowWithAMissingMeasurement()
+        ' The anova4 rows with a fourth row (30, missing, 40; Ctl 1) that is left out whole, so the table is anova4's.
+        WriteDataSet("anova4m", New DataVar("V1", {5, 8, 6, 30, 9, 7, 7}), New DataVar("V2", {7, 9, 8, MISSING, 11, 6, 10}),
+                     New DataVar("V3", {9, 14, 10, 40, 12, 11, 13}), New DataVar("Ctl", {1, 2, 1, 1, 2, 1, 2}))
+        Using d As New Dialogs(), f As New frmTwowayAnovaControl()
+            f.Show()
+            Pick(f.lstAvailable, f.btnControlSelect, "Ctl")
+            f.btnSelectAll.PerformClick()
+            f.btnCalc.PerformClick()
+            Assert.Equal({"63.0000", "12.0000", "12", "108.0000", "17", "0.44616007"},
+                         Texts(f.txtTreatmentSS, f.txtErrorSS, f.txtErrorDOF, f.txtTotalSS, f.txtTotalDOF, f.txtBartlett))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TwowayControlTableAndPostHoc()
         WriteAnova4()
         Using d As New Dialogs(), f As New frmTwowayAnovaControl()
