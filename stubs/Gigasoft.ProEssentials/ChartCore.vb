@@ -105,9 +105,9 @@ Namespace Gigasoft.ProEssentials
     End Module
 
     ''' <summary>
-    ''' Paints a chart: titles at the top, a frame with the Y range at its left, point labels (or
-    ''' the X range) below it, the axis labels, and each subset as bars, a line or marks scaled to the
-    ''' data's minimum and maximum.
+    ''' Paints a chart: titles at the top, a frame filled with plotBack (white when none is given) with
+    ''' the Y range at its left, point labels (or the X range) below it, the axis labels, and each
+    ''' subset as bars, a line or marks scaled to the data's minimum and maximum.
     ''' </summary>
     Friend Module Painter
         Private ReadOnly Palette() As Color = {Color.FromArgb(198, 0, 0), Color.RoyalBlue, Color.SeaGreen, Color.DarkOrange, Color.MediumPurple, Color.SaddleBrown}
@@ -117,7 +117,7 @@ Namespace Gigasoft.ProEssentials
         Friend Sub Draw(ByVal g As Graphics, ByVal area As Rectangle, ByVal store As DataStore, ByVal style As PlotStyle,
                         ByVal markPoints As Boolean, ByVal size As FontSize, ByVal title As String, ByVal subTitle As String,
                         ByVal xLabel As String, ByVal yLabel As String, ByVal pointLabels As Dictionary(Of Integer, String),
-                        ByVal colors As Dictionary(Of Integer, Color))
+                        ByVal colors As Dictionary(Of Integer, Color), Optional ByVal plotBack As Color = Nothing)
             g.Clear(Color.White)
             Dim em As Single = 8.0F
             If size = FontSize.Medium Then em = 9.0F
@@ -126,7 +126,8 @@ Namespace Gigasoft.ProEssentials
             Using titleFont As New Font(FontFamily.GenericSansSerif, em + 2, FontStyle.Bold),
                   textFont As New Font(FontFamily.GenericSansSerif, em),
                   ink As New SolidBrush(Color.Black),
-                  frame As New Pen(Color.Gray)
+                  frame As New Pen(Color.Gray),
+                  back As New SolidBrush(If(plotBack.IsEmpty, Color.White, plotBack))
                 Dim lineHeight As Single = textFont.GetHeight(g)
                 Dim top As Single = area.Top + 4
                 top = Centred(g, title, titleFont, ink, area, top)
@@ -135,6 +136,7 @@ Namespace Gigasoft.ProEssentials
                 plot.Width = area.Right - 15 - plot.Left
                 plot.Height = area.Bottom - 2 * lineHeight - 12 - plot.Top
                 If plot.Width < 10 OrElse plot.Height < 10 Then Return
+                g.FillRectangle(back, plot)
                 g.DrawRectangle(frame, plot.X, plot.Y, plot.Width, plot.Height)
                 Centred(g, xLabel, textFont, ink, area, area.Bottom - lineHeight - 4)
                 Dim saved = g.Save()

@@ -44,7 +44,8 @@ Namespace Gigasoft.ProEssentials
             MyBase.OnPaint(e)
             Dim style As PlotStyle = If(PePlot.Method = SGraphPlottingMethod.Line, PlotStyle.Line, PlotStyle.Marks)
             Painter.Draw(e.Graphics, ClientRectangle, mStore, style, PePlot.MarkDataPoints, PeFont.FontSize, PeString.MainTitle,
-                         PeString.SubTitle, PeString.XAxisLabel, PeString.YAxisLabel, Nothing, PeColor.ColorMap)
+                         PeString.SubTitle, PeString.XAxisLabel, PeString.YAxisLabel, Nothing, PeColor.ColorMap,
+                         PeColor.AxisBackColor)
         End Sub
     End Class
 
