@@ -117,9 +117,8 @@ Public Class frmCrosstabs
                         ' Catch below.
                         newcolumn.ColumnName = ColValues(Col_)
                     Else
-                        ' Aliases are taken by position, so alias k labels the k-th distinct value
-                        ' in order of first appearance.
-                        newcolumn.ColumnName = MyHeader.VariableInfo(colvar).ThisAlias(Col_).Name
+                        ' Each level is labelled by the alias whose value equals it.
+                        newcolumn.ColumnName = Array.Find(MyHeader.VariableInfo(colvar).ThisAlias, Function(a) a.Value = ColValues(Col_)).Name
                     End If
                     newcolumn.Unique = False
                     MyDataTable.Columns.Add(newcolumn)
@@ -165,7 +164,7 @@ Public Class frmCrosstabs
                 Select Case (i Mod 5)
                     Case 0
                         If count > 0 Then
-                            MyDataTable.Rows(i).Item(0) = MyHeader.VariableInfo(rowvar).ThisAlias(Col_).Name
+                            MyDataTable.Rows(i).Item(0) = Array.Find(MyHeader.VariableInfo(rowvar).ThisAlias, Function(a) a.Value = RowValues(Col_)).Name
                         Else
                             MyDataTable.Rows(i).Item(0) = "Value:  " & RowValues(Col_)
                         End If
@@ -255,8 +254,8 @@ Public Class frmCrosstabs
                 Expected(j * (cols + 1) + i) = coldata
             Next
 
-            Expected((rows + 1) * (cols + 1) - 1) = Count
-            grandtotal = Count
+            Expected((rows + 1) * (cols + 1) - 1) = Count - MissingData
+            grandtotal = Count - MissingData
 
 		Catch b As Exception
             MessageBox.Show("Error: " + b.Message, "Processing Error")
@@ -323,12 +322,13 @@ Public Class frmCrosstabs
 		Dim value As Double
 		Dim i, j As Integer
 		Try
-            actualvalues = MyData.ReadOneVariable(data, Index, 1)
+            actualvalues = MyData.ReadOneVariable(data, Index, 0)
             ReDim tempdata(actualvalues)
             total = 0
 
             'Read data values.  If a value is not in list then add it.  Keep counts for each.
             For i = 0 To actualvalues - 1
+                If data(i) = 1.0E-308 Then Continue For
                 For j = 0 To total - 1
                     If tempdata(j) = data(i) Then
                         MyCounts(j) += 1

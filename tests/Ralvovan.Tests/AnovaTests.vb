@@ -51,8 +51,9 @@ Public Class AnovaTests
             Assert.Equal({"86.0000", "2", "21.0000", "9", "107.0000", "11", "18.428571", "0.00065729", "0.34999536", "2.44340900", "3.01571073"},
                          Texts(f.txtTreatmentSS, f.txtTreatmentDOF, f.txtErrorSS, f.txtErrorDOF, f.txtTotalSS, f.txtTotalDOF,
                                f.txtF, f.txtProb, f.txtBartlett, f.txtLSD, f.txtTukey))
-            Assert.Equal({"Score|5.50000000|1.29099445|1||", "Score|8.00000000|1.41421356|2|2.44340900|2.44340900",
-                          "Score|12.00000000|1.82574186|3|2.55030848|3.01571073"}, Rows(f.DataGrid1))
+            ' Each post hoc row is named by its level's control value (read in the order 2, 1, 3).
+            Assert.Equal({"1|5.50000000|1.29099445|1||", "2|8.00000000|1.41421356|2|2.44340900|2.44340900",
+                          "3|12.00000000|1.82574186|3|2.55030848|3.01571073"}, Rows(f.DataGrid1))
             f.btnClear.PerformClick()
             Assert.Equal({"", ""}, Texts(f.txtF, f.txtTukey))
             Assert.Empty(d.Messages)
@@ -76,6 +77,36 @@ Public Class AnovaTests
             f.btnClear.PerformClick()
             Assert.Equal({"", "", "0"}, {f.txtBlockProb.Text, f.txtBartlett.Text, Rows(f.DataGrid1).Length.ToString()})
             Assert.Empty(d.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TwowayColumnSdsLeaveOutARowWithAMissingValue()
+        ' The anova3 columns with a third row whose T2 is missing: that row is left out, so the column SDs
+        ' and Bartlett are those of anova3.
+        WriteDataSet("anova3m", New DataVar("T1", {10, 11, 20, 9, 12}), New DataVar("T2", {12, 14, MISSING, 13, 15}), New DataVar("T3", {15, 16, 25, 13, 18}))
+        Using d As New Dialogs(), f As New frmTwowayANOVA()
+            f.Show()
+            f.btnSelectAll.PerformClick()
+            f.btnCalc.PerformClick()
+            Assert.Equal("0.85395060", f.txtBartlett.Text)
+            Assert.Equal({"T1|10.50000000|1.29099445|1||", "T2|13.50000000|1.29099445|2|1.28963578|1.28963578",
+                          "T3|15.50000000|2.08166600|3|1.33660880|1.61712268"}, Rows(f.DataGrid1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TwowayControlLeavesOutARowWithAMissingMeasurement()
+        ' The anova4 rows with a fourth row (30, missing, 40; Ctl 1) that is left out whole, so the table is anova4's.
+        WriteDataSet("anova4m", New DataVar("V1", {5, 8, 6, 30, 9, 7, 7}), New DataVar("V2", {7, 9, 8, MISSING, 11, 6, 10}),
+                     New DataVar("V3", {9, 14, 10, 40, 12, 11, 13}), New DataVar("Ctl", {1, 2, 1, 1, 2, 1, 2}))
+        Using d As New Dialogs(), f As New frmTwowayAnovaControl()
+            f.Show()
+            Pick(f.lstAvailable, f.btnControlSelect, "Ctl")
+            f.btnSelectAll.PerformClick()
+            f.btnCalc.PerformClick()
+            Assert.Equal({"63.0000", "12.0000", "12", "108.0000", "17", "0.44616007"},
+                         Texts(f.txtTreatmentSS, f.txtErrorSS, f.txtErrorDOF, f.txtTotalSS, f.txtTotalDOF, f.txtBartlett))
         End Using
     End Sub
 
