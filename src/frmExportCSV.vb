@@ -44,7 +44,7 @@ Public Class frmExportCSV
                 Next
                 WriteLine(FileID)
                 CurrentFileData.OpenDataFile()
-                For i = 0 To CurrentFileHeader.GetCases(0) - 1
+                For i = 0 To CurrentFileHeader.GetCases(0) + CurrentFileHeader.GetMissing(0) - 1
                     Dim j As Integer
                     For j = 0 To CurrentFileHeader.VariableCount - 1
                         Value = Convert.ToString(CurrentFileData.ReadOneValue(j, i, 0))

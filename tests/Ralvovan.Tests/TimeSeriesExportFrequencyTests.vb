@@ -39,6 +39,20 @@ Public Class TimeSeriesExportFrequencyTests
     End Sub
 
     <Fact>
+    Public Sub ExportWritesEveryRecordWhenVariable0HasAMissingValue()
+        Dim folder = WriteDataSet("em", New DataVar("Group", {1, MISSING, 3}), New DataVar("Score", {4, 5, 6}))
+        CurrentExportType = 1
+        Dim target = Path.Combine(folder, "em.csv")
+        Using d As New Dialogs() With {.OnWindow = Sub(w) PickFile(w, target)}, f As New frmExportCSV()
+            f.Show()
+            f.btnSave.PerformClick()
+        End Using
+        Dim lines = File.ReadAllLines(target)
+        Assert.Equal(4, lines.Length)
+        Assert.Equal("""3"",""6"",", lines(3))
+    End Sub
+
+    <Fact>
     Public Sub ImportTabEndsAtTheTrialMessage()
         WriteDataSet("it", New DataVar("Score", {1}))
         Using d As New Dialogs(), f As New frmImportTabSeparatedVariables()
