@@ -51,10 +51,11 @@ Module Functions
         Return IO.Path.Combine(ExePath, "LastFile.txt")
     End Function
 
-    ''' <summary>Sets CurrentFile to the data set remembered at the last close, or "" when none is.</summary>
+    ''' <summary>Sets CurrentFile to the data set remembered at the last close, or "" when none is or it is gone.</summary>
     Sub GetLastFile()
         Dim name As String = ""
         If IO.File.Exists(LastFileName()) Then name = IO.File.ReadAllText(LastFileName()).Trim()
+        If Not IO.File.Exists(IO.Path.Combine(ExePath, "RalvovanData", name & ".hdr")) Then name = ""
         CurrentFile = If(name = "", "", name & ".hdr")
     End Sub
 

@@ -81,6 +81,21 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub StartWhoseRememberedFileIsGoneAsksForOne()
+        StartFolder("gone")
+        Using d As New Dialogs(), m As New frmMainMenu()
+            Dim asked As Form = Nothing
+            d.OnWindow = Sub(w)
+                             asked = w
+                             w.DialogResult = DialogResult.Cancel
+                         End Sub
+            m.Show()
+            Assert.NotNull(asked)
+            Assert.Empty(d.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub EveryMenuItemOpensItsForm()
         Using d As New Dialogs(), m = MainWindow()
             Dim skip = {m.mnuFileOpen, m.mnuFileClose, m.mnuFilePrint, m.mnuExit, m.MenuItem21, m.MenuItem24, m.MenuItem25, m.MenuItem26}
