@@ -151,6 +151,7 @@ Public Class frmExpoSmooth
                 Smoothed(j) = alpha * x(j - 1) + (1 - alpha) * Smoothed(j - 1)
             Next
 
+            lblVariable.Text = cmbVariables.Text
             Call FillComboBox(cases)
 
             DoGraphSmoothed(cases)
@@ -243,7 +244,7 @@ Public Class frmExpoSmooth
 		txtMSE.Visible = False
 
         InitVariableList(cmbVariables, MyHeader)
-        ' The column heading is set once here from the initial variable selection.
+        ' The column heading starts as the initial variable; Calculate sets it to the variable it uses.
         lblVariable.Text = cmbVariables.Text
         
 		Pesgo1.PeString.MainTitle = "Exponential Smoothing"

@@ -120,6 +120,18 @@ Public Class TimeSeriesExportFrequencyTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ExponentialSmoothingHeadsTheListWithTheChosenVariable()
+        WriteDataSet("eh", New DataVar("Id", {1, 2}), New DataVar("Sales", {10, 20, 30}))
+        Using d As New Dialogs(), f As New frmExpoSmooth()
+            f.Show()
+            f.cmbVariables.SelectedIndex = 1
+            f.txtSmooth.Text = ".5"
+            f.btnCalc.PerformClick()
+            Assert.Equal("Sales", f.lblVariable.Text)
+        End Using
+    End Sub
+
     ' Quarterly sales round((100+2t)*index(t mod 4), 1), indexes .9, 1.05, 1.15, .9, so adjusted = 100+2t.
     ' Case 3: CMA = ((90+107.1+119.6+95.4)/4 + (107.1+119.6+95.4+97.2)/4)/2 = 103.925, ratio 119.6/103.925 = 1.150830.
     Private Shared ReadOnly Sales As Double() = {90, 107.1, 119.6, 95.4, 97.2, 115.5, 128.8, 102.6}
