@@ -170,10 +170,10 @@ Public Class frmDeseason
 
                 'Read Indexes array from file
                 If Index = 1 Then
-                    MyData.ReadOneVariable(Indexes, 0, 1)
                     ' FillTextboxes must run before the header is re-read, because it takes the
                     ' case count from the index file's header.
                     ErrorFlag = FillTextboxes()
+                    If ErrorFlag <> 0 Then DataFileName = txtIndexesFile.Text
                 End If
 
                 CurrentFile = TITLE 'Set CurrentFile to original data file name
@@ -205,8 +205,8 @@ Public Class frmDeseason
     End Sub
 
     ''' <summary>
-    ''' Returns 0 when the index file has 4 or 12 cases, else 1; on failure DataPeriods and the text
-    ''' boxes keep their previous values.
+    ''' Reads the indexes and returns 0 when the index file has 4 or 12 cases, else 1; on failure
+    ''' Indexes, DataPeriods and the text boxes keep their previous values.
     ''' </summary>
     Private Function FillTextboxes() As Integer
         Dim j As Integer
@@ -217,6 +217,7 @@ Public Class frmDeseason
         ' file's first variable is used.
         VarData = MyHeader.VariableInfo(0)
         cases = VarData.TotalCases
+        If cases = 4 Or cases = 12 Then MyData.ReadOneVariable(Indexes, 0, 1)
         Select Case cases
             Case 4
                 Me.txt1.Text = Indexes(0)

@@ -160,6 +160,28 @@ Public Class TimeSeriesExportFrequencyTests
     End Sub
 
     <Fact>
+    Public Sub DeseasonalizeKeepsTheIndexesWhenAnIndexFileIsRefused()
+        Dim folder = WriteDataSet("dr", New DataVar("Sales", Sales))
+        AddDataSet("qindex", New DataVar("QIndex", {0.9, 1.05, 1.15, 0.9}))
+        AddDataSet("three", New DataVar("QIndex", {1, 1, 1}))
+        ' The file dialog's window is shown again for the second file, so each pick has its own Dialogs.
+        Using f As New frmDeseason()
+            Using d As New Dialogs() With {.OnWindow = Sub(w) PickFile(w, Path.Combine(folder, "qindex.hdr"))}
+                f.Show()
+                f.rbFile.Checked = True
+            End Using
+            Using d As New Dialogs() With {.OnWindow = Sub(w) PickFile(w, Path.Combine(folder, "three.hdr"))}
+                f.rbManual.Checked = True
+                f.rbFile.Checked = True
+                Assert.Equal({"The index file must contain one variable with either 4 or 12 cases."}, d.Messages)
+                Assert.Equal("qindex.hdr", f.txtIndexesFile.Text)
+                f.btnCalc.PerformClick()
+                Assert.Equal({"3", "119.60000", "103.925000", "1.150830", "1.150000", "104.000000"}, Row(f.lstResults, 2))
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DeseasonalizeWithTypedIndexesQuarterlyAndMonthly()
         ' Monthly: Trend = 1..24 with all indexes 1; a centred 12-term average of a straight line is the line itself.
         WriteDataSet("dt", New DataVar("Sales", Sales), New DataVar("Trend", Enumerable.Range(1, 24).Select(Function(v) CDbl(v)).ToArray()))
