@@ -39,6 +39,20 @@ Public Class TimeSeriesExportFrequencyTests
     End Sub
 
     <Fact>
+    Public Sub ExportWritesEveryRecordWhenVariable0HasAMissingValue()
+        Dim folder = WriteDataSet("em", New DataVar("Group", {1, MISSING, 3}), New DataVar("Score", {4, 5, 6}))
+        CurrentExportType = 1
+        Dim target = Path.Combine(folder, "em.csv")
+        Using d As New Dialogs() With {.OnWindow = Sub(w) PickFile(w, target)}, f As New frmExportCSV()
+            f.Show()
+            f.btnSave.PerformClick()
+        End Using
+        Dim lines = File.ReadAllLines(target)
+        Assert.Equal(4, lines.Length)
+        Assert.Equal("""3"",""6"",", lines(3))
+    End Sub
+
+    <Fact>
     Public Sub ImportTabEndsAtTheTrialMessage()
         WriteDataSet("it", New DataVar("Score", {1}))
         Using d As New Dialogs(), f As New frmImportTabSeparatedVariables()
@@ -106,6 +120,18 @@ Public Class TimeSeriesExportFrequencyTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ExponentialSmoothingHeadsTheListWithTheChosenVariable()
+        WriteDataSet("eh", New DataVar("Id", {1, 2}), New DataVar("Sales", {10, 20, 30}))
+        Using d As New Dialogs(), f As New frmExpoSmooth()
+            f.Show()
+            f.cmbVariables.SelectedIndex = 1
+            f.txtSmooth.Text = ".5"
+            f.btnCalc.PerformClick()
+            Assert.Equal("Sales", f.lblVariable.Text)
+        End Using
+    End Sub
+
     ' Quarterly sales round((100+2t)*index(t mod 4), 1), indexes .9, 1.05, 1.15, .9, so adjusted = 100+2t.
     ' Case 3: CMA = ((90+107.1+119.6+95.4)/4 + (107.1+119.6+95.4+97.2)/4)/2 = 103.925, ratio 119.6/103.925 = 1.150830.
     Private Shared ReadOnly Sales As Double() = {90, 107.1, 119.6, 95.4, 97.2, 115.5, 128.8, 102.6}
@@ -130,6 +156,28 @@ Public Class TimeSeriesExportFrequencyTests
             Assert.Equal({"3", "119.60000", "103.925000", "1.150830", "1.150000", "104.000000"}, Row(f.lstResults, 2))
             Assert.Equal({"6", "115.50000", "110.125000", "1.048808", "1.050000", "110.000000"}, Row(f.lstResults, 5))
             Assert.Equal(114.0, f.Pesgo1.PeData.Yii(1, 7), 6)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DeseasonalizeKeepsTheIndexesWhenAnIndexFileIsRefused()
+        Dim folder = WriteDataSet("dr", New DataVar("Sales", Sales))
+        AddDataSet("qindex", New DataVar("QIndex", {0.9, 1.05, 1.15, 0.9}))
+        AddDataSet("three", New DataVar("QIndex", {1, 1, 1}))
+        ' The file dialog's window is shown again for the second file, so each pick has its own Dialogs.
+        Using f As New frmDeseason()
+            Using d As New Dialogs() With {.OnWindow = Sub(w) PickFile(w, Path.Combine(folder, "qindex.hdr"))}
+                f.Show()
+                f.rbFile.Checked = True
+            End Using
+            Using d As New Dialogs() With {.OnWindow = Sub(w) PickFile(w, Path.Combine(folder, "three.hdr"))}
+                f.rbManual.Checked = True
+                f.rbFile.Checked = True
+                Assert.Equal({"The index file must contain one variable with either 4 or 12 cases."}, d.Messages)
+                Assert.Equal("qindex.hdr", f.txtIndexesFile.Text)
+                f.btnCalc.PerformClick()
+                Assert.Equal({"3", "119.60000", "103.925000", "1.150830", "1.150000", "104.000000"}, Row(f.lstResults, 2))
+            End Using
         End Using
     End Sub
 
