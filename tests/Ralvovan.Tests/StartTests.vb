@@ -65,34 +65,22 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub StartWithoutRememberedFileAsksForOne()
-        StartFolder(Nothing)
-        Using d As New Dialogs(), m As New frmMainMenu()
-            Dim asked As Form = Nothing
-            d.OnWindow = Sub(w)
-                             asked = w
-                             w.DialogResult = DialogResult.Cancel
-                         End Sub
-            m.Show()
-            Assert.NotNull(asked)
-            Assert.Equal("", CurrentFile)
-            Assert.Equal("0|0|", Status(m))
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub StartWhoseRememberedFileIsGoneAsksForOne()
-        StartFolder("gone")
-        Using d As New Dialogs(), m As New frmMainMenu()
-            Dim asked As Form = Nothing
-            d.OnWindow = Sub(w)
-                             asked = w
-                             w.DialogResult = DialogResult.Cancel
-                         End Sub
-            m.Show()
-            Assert.NotNull(asked)
-            Assert.Empty(d.Messages)
-        End Using
+    Public Sub StartWithoutRememberedFileOrWithAGoneOneAsksForOne()
+        For Each remembered In {Nothing, "gone"}
+            StartFolder(remembered)
+            Using d As New Dialogs(), m As New frmMainMenu()
+                Dim asked As Form = Nothing
+                d.OnWindow = Sub(w)
+                                 asked = w
+                                 w.DialogResult = DialogResult.Cancel
+                             End Sub
+                m.Show()
+                Assert.NotNull(asked)
+                Assert.Equal("", CurrentFile)
+                Assert.Equal("0|0|", Status(m))
+                Assert.Empty(d.Messages)
+            End Using
+        Next
     End Sub
 
     <Fact>
