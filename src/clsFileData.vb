@@ -322,9 +322,9 @@ Public Class clsFileData
             FileGet(mFileNumber, Trialdata, k + position)
             FileGet(mFileNumber, control, k + datapos)
 
-            ' Only cases whose control value equals Target add to the count, the sum and the sum
-            ' of squares.
-            If control = Target Then
+            ' Only cases whose control value equals Target and whose data value is present add to
+            ' the count, the sum and the sum of squares.
+            If control = Target And Trialdata <> 1.0E-308 Then
                 sum = Trialdata + sum
                 ss = Trialdata * Trialdata + ss
                 total = total + 1

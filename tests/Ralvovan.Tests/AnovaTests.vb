@@ -61,6 +61,20 @@ Public Class AnovaTests
     End Sub
 
     <Fact>
+    Public Sub OnewayControlLeavesOutAMissingMeasurement()
+        ' Level 30's third measurement is missing: level 30 has 3 values (mean 14.86666667), not 4 with a 0.
+        WriteDataSet("anova2m", New DataVar("Y", {14.2, 11.8, 13.1, 15.0, 12.3, 12.7, MISSING, 11.1, 13.5, 15.4, 12.0, 13.9, 11.6}),
+                     New DataVar("G", {30, 10, 20, 30, 10, 20, 30, 10, 20, 30, 10, 20, 10}))
+        Using d As New Dialogs(), f As New frmOneWayAnovaControl()
+            f.Show()
+            f.cmbVariable1.SelectedIndex = 0
+            f.btnCalc.PerformClick()
+            Assert.Equal({"2", "9", "35.240673", "0.00005532"}, Texts(f.txtTreatmentDOF, f.txtErrorDOF, f.txtF, f.txtProb))
+            Assert.StartsWith("30|14.86666667|", Rows(f.DataGrid1)(2))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TwowayRowTestUsesRowDof()
         WriteDataSet("anova3", New DataVar("T1", {10, 11, 9, 12}), New DataVar("T2", {12, 14, 13, 15}), New DataVar("T3", {15, 16, 13, 18}))
         Using d As New Dialogs(), f As New frmTwowayANOVA()
