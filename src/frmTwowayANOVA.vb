@@ -56,11 +56,11 @@ Public Class frmTwowayANOVA
             ReDim ColSquares(Globals.NumberSelected + 1)
 
             ReDim VariableIndexes(Globals.NumberSelected)   'save indexes
-            'find max number of cases for variables selected
+            'find the smallest number of records among the variables selected
             SetupVariableIndexes(MaxCases, means, Globals.NumberSelected, VariableIndexes)
 
-            ' MaxCases is the largest TotalCases among the selected variables, so the row loop
-            ' runs to the longest column.
+            ' MaxCases is the smallest CaseCount (present plus missing records) among the selected
+            ' variables, so the row loop runs to the shortest column and never reads past it.
             ReDim RowMeans((MaxCases + 1) * 4)
             ReDim ColAdjust(Globals.NumberSelected + 1)
             ReDim ThisData(MaxCases + 1)
@@ -333,14 +333,14 @@ Public Class frmTwowayANOVA
     End Sub
     ''' <summary>
     ''' Matches each selected name to a header variable. It fills VarIndexes and slots 0 and 2 of
-    ''' each 4-slot means record, and returns the largest TotalCases in max. The arrays are filled
+    ''' each 4-slot means record, and returns the smallest CaseCount in max. The arrays are filled
     ''' in place.
     ''' </summary>
     Private Sub SetupVariableIndexes(ByRef max As Integer, ByVal means() As Double, ByVal selected As Integer, ByVal VarIndexes() As Integer)
         Dim row, i, index As Integer
         Dim tempvariable As String
 
-        max = 0
+        max = Integer.MaxValue
         For row = 0 To selected - 1 'setup indexes from filevariable to treatmentvariable
             For i = 0 To MyHeader.VariableCount - 1
                 tempvariable = lstSelected.Items(row).ToString()
@@ -348,9 +348,9 @@ Public Class frmTwowayANOVA
                 If MyHeader.VariableInfo(i).Name = lstSelected.Items(row).ToString() Then
                     index = row * 4
                     means(index) = i
-                    means(index + 2) = MyHeader.VariableInfo(i).TotalCases
+                    means(index + 2) = MyHeader.CaseCount(i)
                     VarIndexes(row) = i
-                    If means(index + 2) > max Then max = CType(means(index + 2), Integer)
+                    If means(index + 2) < max Then max = CType(means(index + 2), Integer)
                 End If
             Next
         Next

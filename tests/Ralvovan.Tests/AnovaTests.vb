@@ -110,6 +110,31 @@ Public Class AnovaTests
     End Sub
 
     <Fact>
+    Public Sub TwowayRunsRowsToTheShortestColumnsRecords()
+        ' D1, D2: 8 records, 2 with a missing value, so 6 complete rows. F has only 6 records, and G follows it in the file.
+        WriteDataSet("anova3r", New DataVar("D1", {10.5, MISSING, 11.2, 12.0, 10.9, 11.8, 10.7, 12.6}),
+                     New DataVar("D2", {13.3, 14.1, 12.9, 14.6, MISSING, 14.3, 13.0, 15.4}),
+                     New DataVar("E", {20.1, 21.4, 19.8, 22.3, 20.7, 21.9, 20.4, 22.8}), New DataVar("F", {18.2, 19.6, 17.9, 20.5, 18.8, 19.9}),
+                     New DataVar("G", {50, 60, 55, 65, 52, 58, 61, 57}))
+        Using d As New Dialogs()
+            Using f As New frmTwowayANOVA()
+                f.Show()
+                Pick(f.lstAvailable, f.btnSelectOne, "D1", "D2")
+                f.btnCalc.PerformClick()
+                Assert.Equal({"5", "11", "210.614035"}, Texts(f.txtBlockDOF, f.txtTotalDOF, f.txtF))
+            End Using
+            Using f As New frmTwowayANOVA()
+                f.Show()
+                Pick(f.lstAvailable, f.btnSelectOne, "E", "F")
+                f.btnCalc.PerformClick()
+                Assert.Equal({"5", "11", "3755.588235"}, Texts(f.txtBlockDOF, f.txtTotalDOF, f.txtF))
+                Assert.StartsWith("F|19.15000000|", Rows(f.DataGrid1)(0))
+            End Using
+            Assert.Empty(d.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TwowayControlLeavesOutARowWithAMissingMeasurement()
         ' The anova4 rows with a fourth row (30, missing, 40; Ctl 1) that is left out whole, so the table is anova4's.
         WriteDataSet("anova4m", New DataVar("V1", {5, 8, 6, 30, 9, 7, 7}), New DataVar("V2", {7, 9, 8, MISSING, 11, 6, 10}),
