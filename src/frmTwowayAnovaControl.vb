@@ -85,9 +85,9 @@ Public Class frmTwowayAnovaControl
 
             'col setup
             SetupVariableIndexes(locate, means, NumberSelected, VariableIndexes)
-            ' FindControlIndex replaces locate with the control variable's case count, discarding
-            ' the maximum SetupVariableIndexes found, so it must run second; the row loop below
-            ' uses that value.
+            ' FindControlIndex replaces locate with the control variable's CaseCount (missing
+            ' records included), discarding the maximum SetupVariableIndexes found, so it must run
+            ' second; the row loop below uses that value.
             val_col = FindControlIndex(locate, means, VariableIndexes)
 
 
@@ -442,7 +442,7 @@ Public Class frmTwowayAnovaControl
                 If MyHeader.VariableInfo(i).Name = txtControlVariable.Text Then
                     j1 = j * 4
                     means(j1) = i      'index
-                    means(j1 + 2) = MyHeader.VariableInfo(i).TotalCases
+                    means(j1 + 2) = MyHeader.CaseCount(i)
                     j = i
                     If means(j1 + 2) > max Then
                         max = CInt(means(j1 + 2))

@@ -135,6 +135,21 @@ Public Class AnovaTests
     End Sub
 
     <Fact>
+    Public Sub TwowayControlRunsRowsToTheControlsRecords()
+        ' K2's sixth value is missing; the last row (31.9, 34.4; K2 2) must still be read: 11 rows used.
+        WriteDataSet("anova4k", New DataVar("T1", {23.1, 25.4, 22.8, 26.0, 24.7, 23.9, 27.2, 25.1, 24.4, 26.8, 22.5, 31.9}),
+                     New DataVar("T2", {26.3, 27.9, 25.2, 28.8, 27.1, 26.4, 29.5, 28.2, 26.9, 29.9, 25.8, 34.4}),
+                     New DataVar("K2", {2, 1, 3, 1, 2, MISSING, 3, 1, 2, 3, 1, 2}))
+        Using d As New Dialogs(), f As New frmTwowayAnovaControl()
+            f.Show()
+            Pick(f.lstAvailable, f.btnControlSelect, "K2")
+            f.btnSelectAll.PerformClick()
+            f.btnCalc.PerformClick()
+            Assert.Equal({"41.1823", "21", "5.099478", "0.03825545"}, Texts(f.txtTreatmentSS, f.txtTotalDOF, f.txtF, f.txtProb))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TwowayControlLeavesOutARowWithAMissingMeasurement()
         ' The anova4 rows with a fourth row (30, missing, 40; Ctl 1) that is left out whole, so the table is anova4's.
         WriteDataSet("anova4m", New DataVar("V1", {5, 8, 6, 30, 9, 7, 7}), New DataVar("V2", {7, 9, 8, MISSING, 11, 6, 10}),
