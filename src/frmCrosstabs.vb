@@ -281,6 +281,9 @@ Public Class frmCrosstabs
 			ReDim ColCounts(ValuesData + 1)
 
 			If rbValues.Checked Then
+                ' The column data is read first too, so the row levels come only from cases
+                ' where both values are present.
+                MyData.ReadOneVariable(RawColData, varcol, 0)
                 rows = FindUniqueValues(RawRowData, varrow, RowCounts, 0)
                 cols = FindUniqueValues(RawColData, varcol, ColCounts, 1)
                 ' ReDim without Preserve zeroes the array on every Calc, which BuildTableValues
@@ -310,7 +313,8 @@ Public Class frmCrosstabs
 
 #Region "FindUniqueValues(returns filled values array)"
 	''' <summary>
-	''' Collects the distinct values of one variable in order of first appearance, adds one to
+	''' Collects the distinct values of one variable in order of first appearance, from the cases
+	''' where both the row and the column value are present (RawRowData and RawColData), adds one to
 	''' MyCounts per occurrence, and stores them in RowValues (which = 0) or ColValues. Returns the
 	''' number of distinct values, or 0 after a read error. The search is linear, so cost grows with
 	''' cases times distinct values.
@@ -328,7 +332,7 @@ Public Class frmCrosstabs
 
             'Read data values.  If a value is not in list then add it.  Keep counts for each.
             For i = 0 To actualvalues - 1
-                If data(i) = 1.0E-308 Then Continue For
+                If RawRowData(i) = 1.0E-308 Or RawColData(i) = 1.0E-308 Then Continue For
                 For j = 0 To total - 1
                     If tempdata(j) = data(i) Then
                         MyCounts(j) += 1

@@ -98,6 +98,27 @@ Public Class CrosstabRegressionTests
     End Sub
 
     <Fact>
+    Public Sub CrossTabLeavesOutALevelSeenOnlyWithAMissingValue()
+        ' Cee's only case has no R, so both ways round the table is 3 x 2 ([[3, 3], [3, 2], [2, 3]] for R x C), N 16.
+        WriteDataSet("ctlevel", New DataVar("R", {20, 10, 30, 20, MISSING, 10, 30, 20, 10, 20, 30, 10, 20, 30, 10, 20, 30, 10}),
+                     New DataVar("C", {2, 1, 2, 1, 3, 2, 1, 2, MISSING, 1, 2, 1, 2, 1, 2, 1, 2, 1}, "A", "B", "Cee"))
+        Using d As New Dialogs(), f As New frmCrosstabs()
+            f.Show()
+            f.btnCalc.PerformClick()
+            Dim t = CType(f.DataGrid1.DataSource, System.Data.DataSet).Tables(0)
+            Assert.Equal({"B", "A", "Total"}, {t.Columns(1).ColumnName, t.Columns(2).ColumnName, t.Columns(3).ColumnName})
+            Assert.Equal({"Totals:", "8.00000", "8.00000", "16.00000"}, {Cell(f.DataGrid1, 15, 0), Cell(f.DataGrid1, 15, 1), Cell(f.DataGrid1, 15, 2), Cell(f.DataGrid1, 15, 3)})
+            Assert.Equal({".40000000", "2", ".81873075"}, {f.txtCSWithout.Text.Trim(), f.txtDOFCSWO.Text.Trim(), f.txtCSWOProb.Text.Trim()})
+            f.cmbVariableRow.SelectedIndex = 1
+            f.cmbVariableCol.SelectedIndex = 0
+            f.btnCalc.PerformClick()
+            Assert.Equal({"Totals:", "16.00000"}, {Cell(f.DataGrid1, 10, 0), Cell(f.DataGrid1, 10, 4)})
+            Assert.Equal({".40000000", "2", ".81873075"}, {f.txtCSWithout.Text.Trim(), f.txtDOFCSWO.Text.Trim(), f.txtCSWOProb.Text.Trim()})
+            Assert.Empty(d.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub StepwiseRegressionOnFourVariables()
         WriteDataSet("reg4", New DataVar("Y", {12, 13, 19, 18, 27, 26, 33, 31, 39, 38}), New DataVar("A", {1, 4, 2, 5, 3, 6, 4, 7, 5, 8}),
                      New DataVar("B", {5, 3, 6, 2, 7, 4, 8, 3, 9, 5}), New DataVar("C", {2, 3, 5, 7, 9, 11, 12, 14, 15, 18}))
