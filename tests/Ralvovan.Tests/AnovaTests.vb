@@ -61,6 +61,20 @@ Public Class AnovaTests
     End Sub
 
     <Fact>
+    Public Sub OnewayControlLeavesOutAMissingMeasurement()
+        ' Level 30's third measurement is missing: level 30 has 3 values (mean 14.86666667), not 4 with a 0.
+        WriteDataSet("anova2m", New DataVar("Y", {14.2, 11.8, 13.1, 15.0, 12.3, 12.7, MISSING, 11.1, 13.5, 15.4, 12.0, 13.9, 11.6}),
+                     New DataVar("G", {30, 10, 20, 30, 10, 20, 30, 10, 20, 30, 10, 20, 10}))
+        Using d As New Dialogs(), f As New frmOneWayAnovaControl()
+            f.Show()
+            f.cmbVariable1.SelectedIndex = 0
+            f.btnCalc.PerformClick()
+            Assert.Equal({"2", "9", "35.240673", "0.00005532"}, Texts(f.txtTreatmentDOF, f.txtErrorDOF, f.txtF, f.txtProb))
+            Assert.StartsWith("30|14.86666667|", Rows(f.DataGrid1)(2))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TwowayRowTestUsesRowDof()
         WriteDataSet("anova3", New DataVar("T1", {10, 11, 9, 12}), New DataVar("T2", {12, 14, 13, 15}), New DataVar("T3", {15, 16, 13, 18}))
         Using d As New Dialogs(), f As New frmTwowayANOVA()
@@ -92,6 +106,46 @@ Public Class AnovaTests
             Assert.Equal("0.85395060", f.txtBartlett.Text)
             Assert.Equal({"T1|10.50000000|1.29099445|1||", "T2|13.50000000|1.29099445|2|1.28963578|1.28963578",
                           "T3|15.50000000|2.08166600|3|1.33660880|1.61712268"}, Rows(f.DataGrid1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TwowayRunsRowsToTheShortestColumnsRecords()
+        ' D1, D2: 8 records, 2 with a missing value, so 6 complete rows. F has only 6 records, and G follows it in the file.
+        WriteDataSet("anova3r", New DataVar("D1", {10.5, MISSING, 11.2, 12.0, 10.9, 11.8, 10.7, 12.6}),
+                     New DataVar("D2", {13.3, 14.1, 12.9, 14.6, MISSING, 14.3, 13.0, 15.4}),
+                     New DataVar("E", {20.1, 21.4, 19.8, 22.3, 20.7, 21.9, 20.4, 22.8}), New DataVar("F", {18.2, 19.6, 17.9, 20.5, 18.8, 19.9}),
+                     New DataVar("G", {50, 60, 55, 65, 52, 58, 61, 57}))
+        Using d As New Dialogs()
+            Using f As New frmTwowayANOVA()
+                f.Show()
+                Pick(f.lstAvailable, f.btnSelectOne, "D1", "D2")
+                f.btnCalc.PerformClick()
+                Assert.Equal({"5", "11", "210.614035"}, Texts(f.txtBlockDOF, f.txtTotalDOF, f.txtF))
+            End Using
+            Using f As New frmTwowayANOVA()
+                f.Show()
+                Pick(f.lstAvailable, f.btnSelectOne, "E", "F")
+                f.btnCalc.PerformClick()
+                Assert.Equal({"5", "11", "3755.588235"}, Texts(f.txtBlockDOF, f.txtTotalDOF, f.txtF))
+                Assert.StartsWith("F|19.15000000|", Rows(f.DataGrid1)(0))
+            End Using
+            Assert.Empty(d.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TwowayControlRunsRowsToTheControlsRecords()
+        ' K2's sixth value is missing; the last row (31.9, 34.4; K2 2) must still be read: 11 rows used.
+        WriteDataSet("anova4k", New DataVar("T1", {23.1, 25.4, 22.8, 26.0, 24.7, 23.9, 27.2, 25.1, 24.4, 26.8, 22.5, 31.9}),
+                     New DataVar("T2", {26.3, 27.9, 25.2, 28.8, 27.1, 26.4, 29.5, 28.2, 26.9, 29.9, 25.8, 34.4}),
+                     New DataVar("K2", {2, 1, 3, 1, 2, MISSING, 3, 1, 2, 3, 1, 2}))
+        Using d As New Dialogs(), f As New frmTwowayAnovaControl()
+            f.Show()
+            Pick(f.lstAvailable, f.btnControlSelect, "K2")
+            f.btnSelectAll.PerformClick()
+            f.btnCalc.PerformClick()
+            Assert.Equal({"41.1823", "21", "5.099478", "0.03825545"}, Texts(f.txtTreatmentSS, f.txtTotalDOF, f.txtF, f.txtProb))
         End Using
     End Sub
 
