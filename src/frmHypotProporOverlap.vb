@@ -144,12 +144,12 @@ Public Class frmHypotProporOverlap
         End Try
     End Sub
     ''' <summary>
-    ''' Returns 1 when lo2 falls below hi1 and each range has its lower limit under its upper one,
-    ''' and 0 otherwise.
+    ''' Returns 1 when lo2 falls below hi1, lo1 falls below hi2 and each range has its lower limit
+    ''' under its upper one, and 0 otherwise.
     ''' </summary>
     Function checkoverlap(ByVal lo1 As Double, ByVal lo2 As Double, ByVal hi1 As Double, ByVal hi2 As Double) As Integer
 
-        If (lo1 < hi1) And (lo2) < hi1 And (lo2 < hi2) Then
+        If (lo1 < hi1) And (lo2) < hi1 And (lo2 < hi2) And (lo1 < hi2) Then
             Return 1
         Else
             Return 0

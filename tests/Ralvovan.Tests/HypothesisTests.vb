@@ -308,6 +308,17 @@ Public Class HypothesisTests
     End Sub
 
     <Fact>
+    Public Sub OverlappingProportionsRefusesRange2WhollyBelow()
+        Sample()
+        Using d As New Dialogs(), f As New frmHypotProporOverlap()
+            f.Show()
+            Calc(f.btnCalc, f.txtLower1, "50", f.txtUpper1, "65", f.txtLower2, "10", f.txtUpper2, "30")
+            Calc(f.btnCalc, f.txtLower2, "40", f.txtUpper2, "49")
+            Assert.Equal({"Ranges do not overlap.", "Ranges do not overlap."}, d.Messages)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PowerOfMean()
         Using d As New Dialogs(), f As New frmPowerMean()
             f.Show()
