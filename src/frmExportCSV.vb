@@ -33,7 +33,9 @@ Public Class frmExportCSV
             FileOpen(FileID, OutputFileName, OpenMode.Output)
             If CurrentFileHeader.VariableCount > 0 Then
                 Dim i As Integer
+                Dim rows As Integer = 0
                 For i = 0 To CurrentFileHeader.VariableCount - 1
+                    rows = Math.Max(rows, CurrentFileHeader.CaseCount(i))
                     If CurrentExportType = ExportType.TAB Then
                         Print(FileID, CurrentFileHeader.GetVariableName(i) + vbTab)
                     Else
@@ -44,10 +46,10 @@ Public Class frmExportCSV
                 Next
                 WriteLine(FileID)
                 CurrentFileData.OpenDataFile()
-                For i = 0 To CurrentFileHeader.GetCases(0) + CurrentFileHeader.GetMissing(0) - 1
+                For i = 0 To rows - 1
                     Dim j As Integer
                     For j = 0 To CurrentFileHeader.VariableCount - 1
-                        Value = Convert.ToString(CurrentFileData.ReadOneValue(j, i, 0))
+                        Value = If(i < CurrentFileHeader.CaseCount(j), Convert.ToString(CurrentFileData.ReadOneValue(j, i, 0)), "")
 
                         If CurrentExportType = ExportType.TAB Then
                             Print(FileID, Value + vbTab)

@@ -53,6 +53,25 @@ Public Class TimeSeriesExportFrequencyTests
     End Sub
 
     <Fact>
+    Public Sub ExportWritesRowsToTheLongestVariable()
+        ' Comma: variable 0 has 7 records, the others 5; tab: variable 0 has 5, the others 7.
+        Dim a = {1.0, 2, 3, 4, 5, 6, 7}, b = {1.0, 2, 3, 4, 5}
+        For Each kind In {(1, "ul.csv", a, b, """7"","""","""","), (0, "ul.tsv", b, a, vbTab & "7" & vbTab & "7" & vbTab)}
+            Dim folder = WriteDataSet("ul", New DataVar("A", kind.Item3), New DataVar("B", kind.Item4), New DataVar("C", kind.Item4))
+            CurrentExportType = kind.Item1
+            Dim target = Path.Combine(folder, kind.Item2)
+            Using d As New Dialogs() With {.OnWindow = Sub(w) PickFile(w, target)}, f As New frmExportCSV()
+                f.Show()
+                f.btnSave.PerformClick()
+                Assert.Equal({"CSV file written successfully"}, d.Messages)
+            End Using
+            Dim lines = File.ReadAllLines(target)
+            Assert.Equal(8, lines.Length)
+            Assert.Equal(kind.Item5, lines(7))
+        Next
+    End Sub
+
+    <Fact>
     Public Sub ImportTabEndsAtTheTrialMessage()
         WriteDataSet("it", New DataVar("Score", {1}))
         Using d As New Dialogs(), f As New frmImportTabSeparatedVariables()
