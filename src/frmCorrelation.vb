@@ -45,7 +45,7 @@ Public Class frmCorrelation
         Me.Text = Me.Text + ":   " + CurrentFile
         If CurrentFile = "" Then
             MessageBox.Show("No file is currently open." + ControlChars.CrLf + "Double-click background for file-variable list." + ControlChars.CrLf + "Use File-Open menu options or Ctrl-O")
-            ' Dispose closes the form during Load, so nothing below runs without an open file.
+            ' Close closes the form during Load; Exit Sub keeps the rest from running without an open file.
             Me.Close()
             Exit Sub
         End If
@@ -419,9 +419,9 @@ Public Class frmCorrelation
         Dim MyWindow As String
 
         Try
-            MyWindow = "Variable: " + cmbSelect.Items((j)).ToString + ControlChars.CrLf + ControlChars.CrLf
+            MyWindow = "Variable: " + cmbSelect.SelectedItem.ToString + ControlChars.CrLf + ControlChars.CrLf
 
-            MyWindow = "Correlation Matrix: " & vbNewLine
+            MyWindow += "Correlation Matrix: " & vbNewLine
             For i = 0 To NumVar - 1
                 MyWindow += String.Format("{0,15}", MyDataTableCorr.Rows(i).Item(0))
                 For j = 1 To NumVar

@@ -76,6 +76,17 @@ Public Class PrintTests
     End Sub
 
     <Fact>
+    Public Sub CorrelationPrintNamesThePickedVariable()
+        WriteDataSet("pc", New DataVar("Id", {1, 2, 3, 4}), New DataVar("Score", {72.5, 65, 88, 91.5}))
+        Using d As New Dialogs(), f As New frmCorrelation()
+            f.Show()
+            f.cmbSelect.SelectedIndex = 1
+            f.btnCalc.PerformClick()
+            PrintedPages(d, f.btnPrint, "Variable: Score Correlation Matrix:")
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub EmptyReportShowsNoDialog()
         Using d As New Dialogs(), dlg As New PrintDialog()
             Dim shown = False
