@@ -429,7 +429,7 @@ Public Class frmTwowayANOVAReplicate
                 txtTotalSS.Text, txtTotalDOF.Text) & vbCrLf & vbCrLf
 
         ' Report title and body are handed to clsPrint along with PrintDialog1.
-        Report.PrintReport("Two-way ANOVA with Control, File: " & CurrentFile, PrintDialog1, ReportString)
+        Report.PrintReport("Two-way ANOVA with Replicate, File: " & CurrentFile, PrintDialog1, ReportString)
 
     End Sub
 
