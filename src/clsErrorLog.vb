@@ -14,7 +14,7 @@ Public Class clsErrorLog
 
         Try
             mFileNumber = FreeFile()
-            FileOpen(mFileNumber, DataPath & mErrorLogFileName, OpenMode.Append)
+            FileOpen(mFileNumber, System.IO.Path.Combine(DataPath, mErrorLogFileName), OpenMode.Append)
             ' Each entry is the time, the current file name and the message, ended by CR LF; Write
             ' puts the string in quotes.
             temp = Now.ToString & ": " & CurrentFile & ": " & str & ChrW(&HD) & ChrW(&HA)
