@@ -67,7 +67,7 @@ Public Class clsPrint
             End With
             If Not mPtr.ShowDialog = Windows.Forms.DialogResult.OK Then Exit Sub
             'Now we have a string of appropriate length to print
-            mPrintFont = New Font("Courier New", 8.25)
+            If mPrintFont Is Nothing Then mPrintFont = New Font("Courier New", 8.25)
             'assign the print event
             RemoveHandler mDoc.PrintPage, AddressOf PrintDocument_PrintPage
             AddHandler mDoc.PrintPage, AddressOf PrintDocument_PrintPage
@@ -149,8 +149,9 @@ Public Class clsPrint
                 endof = str.IndexOf(vbCrLf, start)
 
                 ' A break two characters after the previous one means the line between was empty.
-                ' In "A" CrLf CrLf "B" the breaks fall at 1 and 3.
-                If endof - lastEndof = 2 Then
+                ' In "A" CrLf CrLf "B" the breaks fall at 1 and 3. Before the first break there is
+                ' no previous one, so a first line of two characters is kept.
+                If endof - lastEndof = 2 And num > 0 Then
                     'Handle an empty line
                     mOutput(num) = vbCrLf
                     num = num + 1
