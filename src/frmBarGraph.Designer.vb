@@ -56,7 +56,7 @@ Partial Class frmBarGraph
         'frmBarGraph
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
-        Me.ClientSize = New System.Drawing.Size(392, 413)
+        Me.ClientSize = New System.Drawing.Size(392, 456)
         Me.Controls.Add(Me.btnExit)
         Me.Controls.Add(Me.btnPrint)
         Me.Controls.Add(Me.Pe3do1)
