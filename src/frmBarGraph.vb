@@ -81,7 +81,7 @@ Public Class frmBarGraph
             l = False
             j = 0
             a = 0
-            Pe3do1.PeData.Subsets = 0
+            Pe3do1.PeData.Subsets = 1
             Pe3do1.PeData.Points = n
             '********stack data********
             PEvsetW(Pe3do1.PeSpecial.HObject(), 2135, DoGraph.pMyXData(0), m)
