@@ -153,7 +153,7 @@ Partial Public Class frmBinomial
         Dim NewNumber As Double
         If txtProb.Text.Length = 0 Then Exit Sub
 
-        NewNumber = CDbl(txtProb.Text)
+        If Not Double.TryParse(txtProb.Text, NewNumber) Then NewNumber = -1
 
         ' Accepts 0 and 1; Calculate still rejects 0.
         If NewNumber > 1 Or NewNumber < 0 Then
