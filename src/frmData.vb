@@ -164,7 +164,7 @@ Public Class frmData
                 ' Splits on single spaces, so the equation must be "operand operator operand": "A
                 ' * 2" gives Eqn = {"A", "*", "2"}.
                 OpLoc = TransEq.IndexOf(" ", count)
-                If OpLoc > 0 Then
+                If OpLoc >= 0 Then
                     Eqn(NextOp) = TransEq.Substring(count, OpLoc - count)
                     count = OpLoc + 1
                     NextOp += 1
