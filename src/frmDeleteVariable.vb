@@ -131,7 +131,7 @@ Public Class frmDeleteVariable
             End If
 
             'Create new header based on current header
-            MyHeader2 = MyHeader
+            MyHeader2.ReadHeaderFile(MyHeader.FileName)
             MyHeader2.VariableCount = MyHeader.VariableCount - 1
             MyHeader2.FileName = OutDATAFilename
 
@@ -228,6 +228,7 @@ Public Class frmDeleteVariable
             Me.Close()
 
         Catch exc As Exception
+            MyData2.CloseData()
             MessageBox.Show("Error deleting file:" & exc.Message, "Disk Write Error")
             ErrorFlag = 1
         End Try
