@@ -563,6 +563,7 @@ Partial Class frmDeseason
         Me.txt9.Name = "txt9"
         Me.txt9.Size = New System.Drawing.Size(59, 20)
         Me.txt9.TabIndex = 36
+        Me.txt9.Visible = False
         '
         'OpenFileDialog1
         '
