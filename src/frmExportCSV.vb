@@ -66,6 +66,9 @@ Public Class frmExportCSV
             Dim log As New clsErrorLog
             MessageBox.Show("Error: " + ex.Message, "Process Error")
             log.WriteLogFile(ex.Message + " File export error, file = " + CurrentFile)
+            If FileID <> 0 Then
+                FileClose(FileID)
+            End If
             Return -1
         End Try
     End Function
