@@ -182,41 +182,41 @@ Public Class frmFactorialAnova
 
 
     ''' <summary>
-    ''' Each filled box writes its level count into a fixed slot (A into 1 through H into 8). The
-    ''' return value counts only the filled boxes.
+    ''' Each filled box writes its level count into the next free slot, starting at 1, so empty
+    ''' boxes leave no gaps. The return value counts only the filled boxes.
     ''' </summary>
     Private Function FindFactors(ByVal flevel() As Integer) As Integer
         Dim nfactors As Integer = 0
         If txtFA.Text <> Nothing Then
-            flevel(1) = CInt(txtFA.Text)
+            flevel(nfactors + 1) = CInt(txtFA.Text)
             nfactors += 1
         End If
         If txtFB.Text <> Nothing Then
-            flevel(2) = CInt(txtFB.Text)
+            flevel(nfactors + 1) = CInt(txtFB.Text)
             nfactors += 1
         End If
         If txtFC.Text <> Nothing Then
-            flevel(3) = CInt(txtFC.Text)
+            flevel(nfactors + 1) = CInt(txtFC.Text)
             nfactors += 1
         End If
         If txtFD.Text <> Nothing Then
-            flevel(4) = CInt(txtFD.Text)
+            flevel(nfactors + 1) = CInt(txtFD.Text)
             nfactors += 1
         End If
         If txtFE.Text <> Nothing Then
-            flevel(5) = CInt(txtFE.Text)
+            flevel(nfactors + 1) = CInt(txtFE.Text)
             nfactors += 1
         End If
         If txtFF.Text <> Nothing Then
-            flevel(6) = CInt(txtFF.Text)
+            flevel(nfactors + 1) = CInt(txtFF.Text)
             nfactors += 1
         End If
         If txtFG.Text <> Nothing Then
-            flevel(7) = CInt(txtFG.Text)
+            flevel(nfactors + 1) = CInt(txtFG.Text)
             nfactors += 1
         End If
         If txtFH.Text <> Nothing Then
-            flevel(8) = CInt(txtFH.Text)
+            flevel(nfactors + 1) = CInt(txtFH.Text)
             nfactors += 1
         End If
         Return nfactors

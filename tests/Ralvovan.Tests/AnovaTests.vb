@@ -220,6 +220,13 @@ Public Class AnovaTests
             Assert.Equal({"A|75.00000|1|75.00000|75.0000000|.00013071", "B|18.50000|2|9.25000|9.2500000|.01468776",
                           "AB|10.50000|2|5.25000|5.2500000|.04808415", "Error|6.00000|6|1.00000|1.0000000|.47151779"}, Rows(f.DataGrid1))
             Assert.Equal({"110.00000", "11", "15.00000"}, Texts(f.txtTotal, f.txtTotalDOF, f.txtGrandMean))
+            ' An empty box between two filled ones leaves no gap: C's levels take B's place.
+            Dim table = Rows(f.DataGrid1)
+            f.txtFB.Text = ""
+            f.txtFC.Text = "3"
+            f.btnCalc.PerformClick()
+            Assert.Empty(d.Messages)
+            Assert.Equal(table, Rows(f.DataGrid1))
             f.rbAllTerms.Checked = True
             f.btnCalc.PerformClick()
             Assert.Equal({"A", "B", "AB", "R|3.00000|1|3.00000|3.0000000|.13397460", "AR|1.33333|1|1.33333|1.3333333|.29212076",
