@@ -48,9 +48,16 @@ Public Class frmFileSelector
             sFile = Dir("*.hdr")
 
             'if initial file name is blank, set it to first header file
-            If CurrentFile = "" Then CurrentFile = sFile
+            If CurrentFile = "" Then
+                CurrentFile = sFile
+                sCurrentFile = sFile
+            End If
             Do While sFile <> vbNullString
                 ErrorFlag = MyHeader.ReadHeaderFile(sFile)
+                If ErrorFlag = 1 Then
+                    sFile = Dir()
+                    Continue Do
+                End If
                 sTemp(0) = ""
                 sTemp(1) = ""
                 sTemp(2) = ""
