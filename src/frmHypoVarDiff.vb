@@ -95,6 +95,10 @@ Public Class frmHypoVarDiff
                 ' infinity instead of throwing.
                 mean1 = sum1 / cases1
                 error_val = ComputeStdDev(SS1, sum1, cases1, std_dev1, calc_mean1)
+                If error_val = 0 Then
+                    MessageBox.Show("Unable to compute the standard deviation for variable 1", "Input Error")
+                    Exit Sub
+                End If
 
                 standard_error1 = ComputeStandardError(std_dev1, cases1)
                 ' Variance is taken as the square of the returned standard deviation.
@@ -112,6 +116,10 @@ Public Class frmHypoVarDiff
                 SS2 = MyHeader.VariableInfo(index2).SS
                 mean2 = sum2 / cases2
                 error_val = ComputeStdDev(SS2, sum2, cases2, std_dev2, calc_mean2)
+                If error_val = 0 Then
+                    MessageBox.Show("Unable to compute the standard deviation for variable 2", "Input Error")
+                    Exit Sub
+                End If
 
                 standard_error2 = ComputeStandardError(std_dev2, cases2)
                 sq2 = std_dev2 * std_dev2
