@@ -334,7 +334,7 @@ Partial Class frmHypotLargeSample
         Me.btnClear.Name = "btnClear"
         Me.btnClear.Size = New System.Drawing.Size(112, 24)
         Me.btnClear.TabIndex = 41
-        Me.btnClear.Text = "C&lear"
+        Me.btnClear.Text = "Cl&ear"
         '
         'btnPrint
         '
