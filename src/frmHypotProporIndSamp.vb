@@ -192,12 +192,12 @@ Public Class frmHypotProporIndSamp
         Dim lstrTextOut As String
         Dim PrintObj As New clsPrint
 
-        lstrTextOut = "Variable: " & cmbVariable1.SelectedItem.ToString & vbNewLine & vbNewLine
+        lstrTextOut = "Variable: " & Convert.ToString(cmbVariable1.SelectedItem) & vbNewLine & vbNewLine
 
         lstrTextOut = lstrTextOut & String.Format("{0,25} {1,15} {2,15} {3,15} {4,15}", "Lower Limit", "Upper Limit", "Proportion", "Count", "Sample Size") & vbNewLine
-        lstrTextOut = lstrTextOut & String.Format("{0,10}", cmbVariable1.SelectedItem.ToString)
+        lstrTextOut = lstrTextOut & String.Format("{0,10}", Convert.ToString(cmbVariable1.SelectedItem))
         lstrTextOut = lstrTextOut & String.Format("{0,15} {1,15} {2,15} {3,15} {4,15}", txtLower1.Text, txtUpper1.Text, txtPropor1.Text, txtCount1.Text, txtN1.Text) & vbNewLine
-        lstrTextOut = lstrTextOut & String.Format("{0,10}", cmbVariable2.SelectedItem.ToString)
+        lstrTextOut = lstrTextOut & String.Format("{0,10}", Convert.ToString(cmbVariable2.SelectedItem))
         lstrTextOut = lstrTextOut & String.Format("{0,15} {1,15} {2,15} {3,15} {4,15}", txtLower2.Text, txtUpper2.Text, txtPropor2.Text, txtCount2.Text, txtN2.Text) & vbNewLine & vbNewLine
 
         lstrTextOut = lstrTextOut & String.Format("{0,15} {1,15} {2,15} {3,15}", "Z:", txtZ.Text, "Probability: ", txtProb.Text) & vbNewLine
