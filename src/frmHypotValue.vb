@@ -193,11 +193,11 @@ Public Class frmHypotValue
         ReDim ThisData(MyHeader.CaseCount(i) + MyHeader.VariableInfo(i).TotalMissing - 1)
         MyData.ReadOneVariable(ThisData, i, 1)
         mCases = MyHeader.VariableInfo(i).TotalCases
-        ' More than 20 cases defaults to t, and 20 or fewer defaults to Z.
+        ' More than 20 cases defaults to Z, and 20 or fewer defaults to t.
         If mCases > 20 Then
-            rbUset.Checked = True
-        Else
             rbUseZ.Checked = True
+        Else
+            rbUset.Checked = True
         End If
         thisCount = MyHeader.VariableInfo(i).TotalCases
         thissde = Math.Sqrt(thisCount)

@@ -44,8 +44,8 @@ Public Class HypothesisTests
         Sample()
         Using d As New Dialogs(), f As New frmHypotValue()
             f.Show()
-            Assert.True(f.rbUseZ.Checked)
-            Assert.Equal("20", f.txtDOF.Text)
+            Assert.True(f.rbUset.Checked)
+            Assert.Equal("19", f.txtDOF.Text)
             f.btnClear.PerformClick()
             f.btnCalc.PerformClick()
             Assert.Equal({"You must supply a hypothesized value to test."}, d.Messages)
@@ -59,14 +59,14 @@ Public Class HypothesisTests
             Near(70.542955, f.txtLowerLimit.Text)
             Near(81.307045, f.txtUpperLimit.Text)
         End Using
-        ' Above 20 cases Load picks t, and the box it fills is the DOF the first Calculate uses.
+        ' Above 20 cases Load picks Z, with the population SD, and the box it fills is the N the first Calculate uses.
         WriteDataSet("n25", New DataVar("X", Enumerable.Range(1, 25).Select(Function(k) CDbl(k)).ToArray()))
         Using d As New Dialogs(), f As New frmHypotValue()
             f.Show()
-            Assert.True(f.rbUset.Checked)
+            Assert.True(f.rbUseZ.Checked)
             Calc(f.btnCalc, f.txtHypotValue, "10")
-            Assert.Equal("24", f.txtDOF.Text)
-            Near(2.038099, f.txtStudentT.Text)
+            Assert.Equal("25", f.txtDOF.Text)
+            Near(2.080126, f.txtStudentT.Text)
         End Using
     End Sub
 
