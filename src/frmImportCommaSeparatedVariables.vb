@@ -57,6 +57,7 @@ Public Class frmImportCommaSeparatedVariables
         ReDim VarNames(VarCount)
 
         ' Populate Variable listbox.  The fields are comma-delimited.
+        lstVariables.Items.Clear()
         For I = 0 To VarCount - 1
             lstVariables.Items.Add(VariableList(I))
             VarNames(I) = VariableList(I)
@@ -148,7 +149,7 @@ Public Class frmImportCommaSeparatedVariables
                 Mean = 0.0
                 ComputedSum = 0.0
                 ComputedSumSquared = 0.0
-                Max = 1.5 * (10 ^ -308)
+                Max = -1.5 * (10 ^ 308)
                 ' Min starts near the largest double so the first non-missing value replaces it.
                 Min = 1.5 * (10 ^ 308)
 
@@ -393,7 +394,15 @@ Public Class frmImportCommaSeparatedVariables
                         If (VariableCount >= MaxListSize) Then
                             MaxListSize += 100
                             ReDim Preserve VariableList(MaxListSize)
-                            ReDim Preserve VariableData(250000, Datacount + 1)
+                            If VariableData.GetUpperBound(0) < 250000 Then
+                                Dim Grown(250000, Datacount + 1) As Double
+                                For GrowRow As Integer = 0 To VariableData.GetUpperBound(0)
+                                    For GrowCol As Integer = 0 To Math.Min(VariableData.GetUpperBound(1), Datacount + 1)
+                                        Grown(GrowRow, GrowCol) = VariableData(GrowRow, GrowCol)
+                                    Next
+                                Next
+                                VariableData = Grown
+                            End If
                         End If
                     Next
                     ' A line skipped by an exception is not counted.
