@@ -53,6 +53,7 @@ Public Class frmImportTabSeparatedVariables
             lblVarCount.Text = "Variables Found in File: " & "(" & VarCount & ")"
             ' The upper bound is VarCount, which leaves one slot more than the names copied below.
             ReDim VarNames(VarCount)
+            lstVariables.Items.Clear()
             For b = 0 To VarCount - 1
                 lstVariables.Items.Add(VariableList(b))
                 VarNames(b) = VariableList(b)
@@ -70,6 +71,7 @@ Public Class frmImportTabSeparatedVariables
 
             ' Must run before CopyVariable, which stores CaseCount as each variable's TotalCases.
             CaseCount = ExtractData(VarCount)
+            If CaseCount < 0 Then Exit Sub
 
             MyHeader.Description = "Import from tab-delimited file " & ImportFileName
             a = ImportFileName.IndexOf(".")
@@ -239,6 +241,7 @@ Public Class frmImportTabSeparatedVariables
                     ReDim Preserve VariableList(ArraySize)
                 End If
             End While
+            Stream.Close()
 
             ' Upper bounds, so the array has one spare row and one spare column.
             ReDim VariableData(CaseCount, count)
@@ -279,6 +282,7 @@ Public Class frmImportTabSeparatedVariables
 
             MessageBox.Show("Error: " & ErrorObject.Message, "Process Error")
             ErrorLogger.WriteLogFile(ErrorObject.Message & " " & "Import Tab file (extract) error" & ", file = " & CurrentFile)
+            ExtractData = -1
 
         End Try
 
@@ -296,6 +300,7 @@ Public Class frmImportTabSeparatedVariables
 
             ReDim VariableList(ArraySize)
 
+            If Stream IsNot Nothing Then Stream.Close()
             Stream = New StreamReader(ImportPath & ImportFileName)
 
             'We will assume that the names are on one line
