@@ -182,6 +182,11 @@ Public Class frmKendall
                     MessageBox.Show("Each variable must have at least 5 cases.", "Input Error")
                     Exit Sub
                 End If
+                If tied(i) <> tied(0) Then
+                    errflag = 1
+                    MessageBox.Show("All selected variables must have the same number of cases.", "Input Error")
+                    Exit Sub
+                End If
                 sum += tied(i)
             Next
 
@@ -243,7 +248,7 @@ Public Class frmKendall
             ' about 0.083.
             dim1 = tied(0) * tied(0)
             varw = 12.0# * sumsq
-            varw = varw / ((dim1 * v) * (v * v - 1))
+            varw = varw / ((CDbl(dim1) * v) * (v * v - 1))
             ' Chi = n·(v−1)·W, tested with v−1 degrees of freedom. In the example that is
             ' 5·2·0.083, about 0.83.
             Chi = tied(0) * (v - 1) * varw

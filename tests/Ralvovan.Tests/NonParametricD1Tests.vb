@@ -98,6 +98,14 @@ Public Class NonParametricD1Tests
             Near(0.01694037, f.txtProb.Text)
             Assert.Empty(d.Messages)
         End Using
+        WriteDataSet("ken3", New DataVar("V1", {10, 12, 11, 14, 13, 15}), New DataVar("V2", {20, 18, 22, 19, 21}), New DataVar("V3", {15, 25, 16, 30, 12, 14}))
+        Using d As New Dialogs(), f As New frmKendall()
+            f.Show()
+            f.btnSelectAll.PerformClick()
+            f.btnCalc.PerformClick()
+            Assert.Equal({"All selected variables must have the same number of cases."}, d.Messages)
+            Assert.Equal("", f.txtW.Text)
+        End Using
     End Sub
 
     <Fact>
