@@ -98,6 +98,7 @@ Public Class frmMovingAverage
             Pesgo1.PeConfigure.RenderEngine = Gigasoft.ProEssentials.Enums.RenderEngine.GdiPlus
             Pesgo1.PeConfigure.AntiAliasGraphics = True
             Pesgo1.PeConfigure.AntiAliasText = True
+            Pesgo1.PeFunction.ReinitializeResetImage()
 
         Catch ex As Exception
             Dim mlog As New clsErrorLog
@@ -182,9 +183,9 @@ Public Class frmMovingAverage
         ' The header uses the same {0,5} {1,19} {2,19} widths as the list rows, so the columns
         ' line up in fixed-width text.
         PrintString = PrintString & String.Format("{0,5} {1, 19} {2, 19}", "Case", lblVariable.Text, "Moving Average") & vbCrLf
-        ' Each row is read by selecting it in the list, so the list must already hold cases rows
-        ' from the last calculation.
-        For i = 0 To cases - 1
+        ' Each row is read by selecting it in the list, so only the rows it holds from the last
+        ' calculation are printed.
+        For i = 0 To lstMovingAve.Items.Count - 1
             lstMovingAve.SelectedIndex = i
             PrintString = PrintString & lstMovingAve.Text & vbCrLf
         Next

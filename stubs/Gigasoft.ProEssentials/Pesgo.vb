@@ -23,6 +23,7 @@ Namespace Gigasoft.ProEssentials
             PeConfigure = New PesgoConfigure()
             PeData = New PesgoData(mStore)
             PeFont = New PeFontProps()
+            PeFunction = New PesgoFunction(mStore)
             PeGrid = New PesgoGrid()
             PeLegend = New PesgoLegend()
             PePlot = New PesgoPlot(mStore)
@@ -34,6 +35,7 @@ Namespace Gigasoft.ProEssentials
         Public ReadOnly Property PeConfigure As PesgoConfigure
         Public ReadOnly Property PeData As PesgoData
         Public ReadOnly Property PeFont As PeFontProps
+        Public ReadOnly Property PeFunction As PesgoFunction
         Public ReadOnly Property PeGrid As PesgoGrid
         Public ReadOnly Property PeLegend As PesgoLegend
         Public ReadOnly Property PePlot As PesgoPlot
@@ -126,6 +128,19 @@ Namespace Gigasoft.ProEssentials
                 Store.SetValue(DataStore.KindYii, subset, point, value)
             End Set
         End Property
+    End Class
+
+    ''' <summary>ReinitializeResetImage keeps all settings and data and paints again.</summary>
+    Public NotInheritable Class PesgoFunction
+        Private ReadOnly mStore As DataStore
+
+        Friend Sub New(ByVal store As DataStore)
+            mStore = store
+        End Sub
+
+        Public Sub ReinitializeResetImage()
+            mStore.Changed()
+        End Sub
     End Class
 
     Public NotInheritable Class PesgoGrid
