@@ -398,9 +398,9 @@ Public Class frmOneWayAnovaControl
         Dim MyPrinting As New clsPrint()
         Dim ReportData As String
         Dim index As Integer
-        ' SelectedItem is Nothing when no variable is chosen, and ToString then throws.
-        ReportData = "Variables: Data - " & cmbVariable1.SelectedItem.ToString _
-        & ", Control - " & cmbVariable2.SelectedItem.ToString() & Chr(13) & Chr(10) & Chr(13) & Chr(10)
+        ' SelectedItem is Nothing when no variable is chosen; Convert.ToString then gives an empty string.
+        ReportData = "Variables: Data - " & Convert.ToString(cmbVariable1.SelectedItem) _
+        & ", Control - " & Convert.ToString(cmbVariable2.SelectedItem) & Chr(13) & Chr(10) & Chr(13) & Chr(10)
         ReportData &= String.Format("             {0,20} {1,10} {2,15} {3,15} {4,15}", _
         "Sum of Squares", "DOF", "Mean Squares", "F Statistic", "Probability") & Chr(13) & Chr(10)
         ReportData &= String.Format("Column Means {0,20} {1,10} {2,15} {3,15} {4,15}", _
@@ -414,9 +414,8 @@ Public Class frmOneWayAnovaControl
         ReportData &= "Post Hoc" & Chr(13) & Chr(10) & Chr(13) & Chr(10)
         ReportData &= String.Format("{0,15} {1,15} {2,15} {3,12} {4,15} {5,15}", _
         "Variable", "Mean", "Std. Dev.", "Control #", "Duncans", "Newman-Keuls") & Chr(13) & Chr(10)
-        ' Rows come from the grid. After Clear the table is empty, so Rows(index) throws unless
-        ' NumberSelected is zero.
-        For index = 0 To NumberSelected - 1
+        ' Rows come from the grid. After Clear the table is empty, so no rows are printed.
+        For index = 0 To MyDataTable.Rows.Count - 1
             ReportData &= String.Format("{0,15} {1,15} {2,15} {3,12} {4,15} {5,15}", _
             MyDataTable.Rows(index).Item(0).ToString(), _
             MyDataTable.Rows(index).Item(1).ToString(), _
