@@ -25,8 +25,11 @@ Public Class frmPermuComboFact
         Dim nx As Double, ny As Double, log10 As Double, permresult As String
 
 
-        nx = txtObjects.Text
-        ny = txtEach.Text
+        If Not Double.TryParse(txtObjects.Text, nx) OrElse Not Double.TryParse(txtEach.Text, ny) Then
+            Beep()
+            MsgBox("You must supply numeric values")
+            Exit Sub
+        End If
         ' For 5 objects taken 2 at a time, log10 is about 1.301, which FormatPCF shows as 20.
         log10 = Log10Perm(nx, ny)       'Result is a logarithm of a permutation
         permresult = FormatPCF(log10)   ' format output from logarithm
@@ -98,8 +101,11 @@ Public Class frmPermuComboFact
         Dim nx As Double, ny As Double, log10 As Double, comresult As String
 
 
-        nx = txtObjects.Text
-        ny = txtEach.Text
+        If Not Double.TryParse(txtObjects.Text, nx) OrElse Not Double.TryParse(txtEach.Text, ny) Then
+            Beep()
+            MsgBox("You must supply numeric values")
+            Exit Sub
+        End If
         log10 = Log10Comb(nx, ny)   'Result is a logarithm of a combination
         comresult = FormatPCF(log10)
 
@@ -116,7 +122,11 @@ Public Class frmPermuComboFact
             MsgBox("You must supply value for Number of Objects")
             Exit Sub
         End If
-        nx = txtObjects.Text
+        If Not Double.TryParse(txtObjects.Text, nx) Then
+            Beep()
+            MsgBox("You must supply a numeric value for Number of Objects")
+            Exit Sub
+        End If
        
         factresult = Log10Fact(nx)       'Result is a logarithm of Factorial
         result = FormatPCF(factresult)

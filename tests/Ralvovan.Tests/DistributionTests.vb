@@ -202,6 +202,10 @@ Public Class DistributionTests
             f.btnFactorials.PerformClick()
             Assert.Equal("7.25741561531E+306", f.txtResult.Text)
             Assert.Empty(d.Messages)
+            f.txtObjects.Text = "five"
+            f.txtEach.Text = "2"
+            f.btnCombinations.PerformClick()
+            Assert.Equal({"You must supply numeric values"}, d.Messages)
         End Using
     End Sub
 
