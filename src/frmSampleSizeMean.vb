@@ -60,7 +60,7 @@ Public Class frmSampleSizeMean
                 Test = Sigma * StandardDev / Precision
                 Test = Test * Test
             Else
-                If txtPower.Text.Length = 0 Or txtActualMean.Text.Length = 0 Or txtHypoMean.Text.Length = 0 Then
+                If txtPower.Text.Trim.Length = 0 Or txtActualMean.Text.Trim.Length = 0 Or txtHypoMean.Text.Trim.Length = 0 Then
                     MessageBox.Show("You must enter values for the means and power.")
                     Exit Sub
                 End If
