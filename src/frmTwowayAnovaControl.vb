@@ -99,7 +99,7 @@ Public Class frmTwowayAnovaControl
             ReDim RepAdjust(NumberSelected * locate)
             ReDim RepAdjust(NumberSelected * locate)
             ReDim RowSums(locate, NumberSelected * locate)
-            ReDim temp((locate + 1) * 3)
+            ReDim temp((locate + 1) * 4)
 
             'Initialize variables
             j = 0

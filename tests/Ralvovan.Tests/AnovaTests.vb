@@ -185,6 +185,17 @@ Public Class AnovaTests
             Assert.Equal({"", "", "", "0"}, {f.txtControlVariable.Text, f.txtInteractionProb.Text, f.txtTukey.Text, Rows(f.DataGrid1).Length.ToString()})
             Assert.Empty(d.Messages)
         End Using
+        ' Eleven control groups in twelve rows: each group's four slots still fit.
+        WriteDataSet("anova4g", New DataVar("T1", {3, 5, 4, 6, 8, 7, 9, 6, 5, 7, 8, 4}), New DataVar("T2", {4, 7, 5, 8, 9, 9, 10, 8, 6, 9, 9, 5}),
+                     New DataVar("K", {1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 1}))
+        Using d As New Dialogs(), f As New frmTwowayAnovaControl()
+            f.Show()
+            Pick(f.lstAvailable, f.btnControlSelect, "K")
+            f.btnSelectAll.PerformClick()
+            f.btnCalc.PerformClick()
+            Assert.Equal({"12.0417", "92.9583", "23"}, Texts(f.txtTreatmentSS, f.txtTotalSS, f.txtTotalDOF))
+            Assert.Empty(d.Messages)
+        End Using
     End Sub
 
     <Fact>
