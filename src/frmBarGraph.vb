@@ -178,7 +178,7 @@ Public Class frmBarGraph
             Pe3do1.PePlot.PolyMode = PolyMode.Scatter
             Pe3do1.PeData.Subsets = 1
             Pe3do1.PeData.Points = DoGraph.Points
-            For i = 0 To DoGraph.Points
+            For i = 0 To DoGraph.Points - 1
                 Pe3do1.PeData.X(0, i) = CSng(DoGraph.pMyXData(i))
                 Pe3do1.PeData.Y(0, i) = CSng(DoGraph.pMyYData(i))
                 ' Every point gets the same Z of 1.0, so the scatter lies in a single plane.
