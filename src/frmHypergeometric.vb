@@ -152,7 +152,7 @@ Public Class frmHypergeometric
 	End Sub
 
 	''' <summary>
-	''' Empty and negative text is rejected here, but zero passes and is rejected only by Calculate.
+	''' Empty, non-numeric and negative text is rejected here, but zero passes and is rejected only by Calculate.
 	''' </summary>
 	Private Sub txtPopulation_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPopulation.Leave
 		Dim Temp As Double
@@ -161,7 +161,7 @@ Public Class frmHypergeometric
 			txtPopulation.Focus()
 			Exit Sub
 		End If
-		Temp = txtPopulation.Text
+		If Not Double.TryParse(txtPopulation.Text, Temp) Then Temp = -1
 		If Temp < 0 Then
 			MessageBox.Show("Enter a positive number")
 			txtPopulation.Focus()
@@ -176,7 +176,7 @@ Public Class frmHypergeometric
 			txtSuccess.Focus()
 			Exit Sub
 		End If
-		Temp = txtSuccess.Text
+		If Not Double.TryParse(txtSuccess.Text, Temp) Then Temp = -1
 		If Temp < 0 Then
 			MessageBox.Show("Enter a positive number")
 			txtSuccess.Focus()
@@ -191,7 +191,7 @@ Public Class frmHypergeometric
 			txtSample.Focus()
 			Exit Sub
 		End If
-		Temp = txtSample.Text
+		If Not Double.TryParse(txtSample.Text, Temp) Then Temp = -1
 		If Temp < 0 Then
 			MessageBox.Show("Enter a positive number")
 			txtSample.Focus()

@@ -114,7 +114,8 @@ Public Class frmPoisson
             Exit Sub
         End If
 
-        Dim ProbOfEvent As Double = CDbl(txtMRO.Text)
+        Dim ProbOfEvent As Double
+        If Not Double.TryParse(txtMRO.Text, ProbOfEvent) Then ProbOfEvent = -1
         If ProbOfEvent < 0 Then
             MessageBox.Show("Enter a positive number")
             txtMRO.Focus()
