@@ -591,9 +591,9 @@ Public Class frmTwowayANOVA
         message = message & String.Format("{0,15} {1,15} {2,15} {3,12} {4,15} {5,15}", _
                "Variable", "Mean", "Std. Dev.", "#", "Duncans", "Newman-Keuls") & ControlChars.CrLf
 
-        ' The post hoc rows are read by position up to NumberSelected, the row count FillTable
-        ' wrote on the last Calculate.
-        For i = 0 To Globals.NumberSelected - 1
+        ' The post hoc rows are read by position from the table FillTable wrote on the last
+        ' Calculate. After Clear the table is empty, so no rows are printed.
+        For i = 0 To MyDataTable.Rows.Count - 1
             message = message & String.Format("{0,15} {1,15} {2,15} {3,12} {4,15} {5,15}", _
             MyDataTable.Rows(i).Item(0).ToString(), MyDataTable.Rows(i).Item(1).ToString, MyDataTable.Rows(i).Item(2).ToString, _
             MyDataTable.Rows(i).Item(3).ToString, MyDataTable.Rows(i).Item(4).ToString, MyDataTable.Rows(i).Item(5).ToString) & ControlChars.CrLf

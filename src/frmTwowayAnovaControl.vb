@@ -692,9 +692,9 @@ Public Class frmTwowayAnovaControl
 
         PrintText = PrintText & "Post Hoc" & vbCrLf & vbCrLf
         PrintText = PrintText & String.Format("{0,15} {1,15} {2,15} {3,12} {4,15} {5,15}", "Variable", "Mean", "Std. Dev.", "#", "Duncans", "Newman-Keuls") & vbCrLf
-        ' Reads NumberSelected rows from MyDataTable, so a calculation must have filled it for the
-        ' same selection.
-        For i As Integer = 0 To NumberSelected - 1
+        ' Reads the rows the last calculation put in MyDataTable. After Clear the table is empty,
+        ' so no rows are printed.
+        For i As Integer = 0 To MyDataTable.Rows.Count - 1
             PrintText = PrintText & String.Format("{0,15} {1,15} {2,15} {3,12} {4,15} {5,15}", _
             MyDataTable.Rows(i)(0).ToString, MyDataTable.Rows(i)(1).ToString, _
             MyDataTable.Rows(i)(2).ToString, MyDataTable.Rows(i)(3).ToString, _
