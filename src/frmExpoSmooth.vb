@@ -212,9 +212,9 @@ Public Class frmExpoSmooth
         ' up.
         temp = temp & System.String.Format("{0,5} {1, 19} {2, 19}", "Case", lblVariable.Text, "Smoothed Value") & vbNewLine
         With lstMovingAve
-            ' The report is read back by selecting each list row in turn, so Calculate must have
-            ' filled the list with cases rows first.
-            For i = 0 To cases - 1
+            ' The report is read back by selecting each list row in turn, so only the rows it holds
+            ' from the last calculation are printed.
+            For i = 0 To .Items.Count - 1
                 .SelectedIndex = i
                 temp = temp & .Text & vbNewLine
             Next
