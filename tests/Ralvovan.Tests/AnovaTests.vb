@@ -1,5 +1,5 @@
-' The ANOVA menu's forms, created as the menu does, on the small sets of the C1 notes; expected
-' values are the notes' hand-checked tables (column Bartlett values computed separately).
+' The ANOVA menu's forms, created as the menu does, on small data sets; expected values are
+' hand-checked tables (column Bartlett values computed separately).
 Public Class AnovaTests
     ''' <summary>The grid's rows, cells trimmed and joined with "|".</summary>
     Private Shared Function Rows(g As DataGrid) As String()

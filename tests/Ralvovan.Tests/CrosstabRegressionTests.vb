@@ -1,5 +1,5 @@
 ' Cross Tab, Multiple and Stepwise Regression and Correlation, each through its form as the menu opens it.
-' Expected values are the hand-checked ones of the C2 notes (or computed by hand where stated).
+' Expected values are hand-checked.
 Public Class CrosstabRegressionTests
     ''' <summary>Value/count pairs spelled out: Runs(1, 2, 5, 1) is {1, 1, 5}.</summary>
     Private Shared Function Runs(ParamArray pairs As Double()) As Double()

@@ -1,5 +1,5 @@
 ' The Distributions menu forms and the graph windows they open. Expected values are computed
-' independently (exact sums and high-precision evaluation), see ../shared/notes/A-distributions.md.
+' independently (exact sums and high-precision evaluation).
 Imports System.Reflection
 Imports Gigasoft.ProEssentials.Enums
 

@@ -1,5 +1,5 @@
 ' Hypothesis tests, power, sample size, Descriptive and Operating Characteristics, each through its form.
-' Expected values are hand-checked (notes B) or computed independently.
+' Expected values are hand-checked or computed independently.
 Public Class HypothesisTests
     Private Shared ReadOnly Score As Double() = {72.5, 65, 88, 91.5, 58, 77, 69.5, 84, 95, 61.5, 73, 80.5, 66, 89, 70, 76.5, 83, 59.5, 92, 67}
     Private Shared ReadOnly Weight As Double() = {61.2, 74.8, 58.3, 82.1, 69.9, 55.4, 77.6, 66, 71.3, 63.7, 80.2, 57.9, 68.4, 75.5, 62.8, 85, 59.6, 72.9, 64.1, 70.7}

@@ -1,4 +1,4 @@
-' Mann-Whitney, sign, runs and Wilcoxon forms (Statistics > Non-parametric), expected values from notes D.
+' Mann-Whitney, sign, runs and Wilcoxon forms (Statistics > Non-parametric), with hand-checked expected values.
 Public Class RankSignRunsTests
     Private Shared ReadOnly S1 As Double() = {12.1, 14.3, 11.8, 15.2, 13.0, 16.4}
     Private Shared ReadOnly S2 As Double() = {17.5, 15.9, 18.2, 16.8, 19.0, 14.9, 17.1}

@@ -1,7 +1,7 @@
 ' Statistics > Non-parametric, first half: Normal Scores, Cox-Stuart, Friedman, Kendall, KS one and
 ' two sample, Kruskal-Wallis, Spearman, Poisson; and the critical-value routines they use.
-' Expected values are the hand-checked ones of notes D or computed independently (mpmath).
-Public Class NonParametricD1Tests
+' Expected values are hand-checked or computed independently (mpmath).
+Public Class NonParametricTests
     Private Shared Sub SelectAll(lst As ListBox, btn As Button)
         Do While lst.Items.Count > 0
             lst.SelectedIndex = 0
