@@ -416,33 +416,33 @@ Public Class frmCorrelation
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         Dim i, j As Integer
         Dim MyPrint As New clsPrint
-        Dim MyWindow As String
+        Dim ReportText As String
 
         Try
-            MyWindow = "Variable: " + cmbSelect.SelectedItem.ToString + ControlChars.CrLf + ControlChars.CrLf
+            ReportText = "Variable: " + cmbSelect.SelectedItem.ToString + ControlChars.CrLf + ControlChars.CrLf
 
-            MyWindow += "Correlation Matrix: " & vbNewLine
+            ReportText += "Correlation Matrix: " & vbNewLine
             For i = 0 To NumVar - 1
-                MyWindow += String.Format("{0,15}", MyDataTableCorr.Rows(i).Item(0))
+                ReportText += String.Format("{0,15}", MyDataTableCorr.Rows(i).Item(0))
                 For j = 1 To NumVar
-                    MyWindow += MyDataTableCorr.Rows(i).Item(j).ToString
+                    ReportText += MyDataTableCorr.Rows(i).Item(j).ToString
                 Next
-                MyWindow += vbNewLine
+                ReportText += vbNewLine
             Next
-            MyWindow += vbNewLine
+            ReportText += vbNewLine
 
-            MyWindow += "Cross Products: " & vbNewLine & vbNewLine
-            MyWindow += String.Format("{0,-19} {1, 20} {2, 20} {3, 20}     {4, 11}", "Variable", "SSCP", "Adj. SSCP", "Var.Co-Var.", "Correlation") + vbNewLine
+            ReportText += "Cross Products: " & vbNewLine & vbNewLine
+            ReportText += String.Format("{0,-19} {1, 20} {2, 20} {3, 20}     {4, 11}", "Variable", "SSCP", "Adj. SSCP", "Var.Co-Var.", "Correlation") + vbNewLine
 
             ' Selecting each row changes the list box selection as a side effect. The loop expects
             ' exactly the NumVar rows written by ShowSSCP.
             For i = 0 To NumVar - 1
                 lstSSCP.SelectedIndex = i
-                MyWindow += lstSSCP.Text & vbNewLine
+                ReportText += lstSSCP.Text & vbNewLine
             Next
-            MyWindow += vbNewLine
+            ReportText += vbNewLine
 
-            MyPrint.PrintReport("Correlation, File: " + CurrentFile, PrintDialog1, MyWindow)
+            MyPrint.PrintReport("Correlation, File: " + CurrentFile, PrintDialog1, ReportText)
 
         Catch exErr As Exception
             MessageBox.Show("Printing error: " + exErr.Message, "Process Error")

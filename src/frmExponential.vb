@@ -17,16 +17,16 @@ Public Class frmExponential
                 Exit Sub
             End If
             ' CDbl throws on non-numeric text, which the Catch below reports and logs.
-            Dim pOne As Double = CDbl(txtIFE.Text)
-            Dim pTwo As Double = CDbl(txtMRO.Text)
-            Dim Y As Double = exponential(pOne, pTwo)
+            Dim interval As Double = CDbl(txtIFE.Text)
+            Dim meanRate As Double = CDbl(txtMRO.Text)
+            Dim Y As Double = exponential(interval, meanRate)
             txtProb.Text = Format(1 - Y, "0.########")
             txtOneMinusProb.Text = Format(Y, "0.########")
             ' For a rate r, the expected value and standard deviation are both 1/r and the
             ' variance is 1/r squared; r = 4 gives 0.25, 0.25 and 0.0625.
-            txtExpVal.Text = Format(1 / pTwo, "#####.0000")
-            txtSD.Text = Format(1 / pTwo, "#####.0000")
-            txtVar.Text = Format(1 / (pTwo * pTwo), "#####.0000")
+            txtExpVal.Text = Format(1 / meanRate, "#####.0000")
+            txtSD.Text = Format(1 / meanRate, "#####.0000")
+            txtVar.Text = Format(1 / (meanRate * meanRate), "#####.0000")
 
         Catch ex As Exception
             Dim objErrorLog As New clsErrorLog

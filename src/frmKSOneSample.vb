@@ -105,7 +105,7 @@ Public Class frmKSOneSample
     End Sub
 
     Private Sub btnCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalc.Click
-        Dim alpha, alphas As Double
+        Dim cumFraction, alphas As Double
         Dim v, ss As Double
         Dim i As Integer
 
@@ -157,15 +157,15 @@ Public Class frmKSOneSample
 
             'Find Max deviation.
             dMax = 0
-            alpha = 0
+            cumFraction = 0
 
             ' Each row's empirical cumulative fraction is (i+1)/n, the top of the step at x(i).
             ' With n = 4 it runs 0.25, 0.50, 0.75, 1.00, and deviation is that fraction minus the
             ' normal CDF of the Z score, or the bottom of the step, i/n, minus it when that is
             ' farther away.
             For i = 0 To n1 - 1
-                alpha += alphas
-                actualFreq(i) = alpha
+                cumFraction += alphas
+                actualFreq(i) = cumFraction
                 Zs(i) = (x(i) - mean) / sd
                 expectedCum(i) = gauss(Zs(i))
                 deviation(i) = actualFreq(i) - expectedCum(i)

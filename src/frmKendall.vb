@@ -159,7 +159,7 @@ Public Class frmKendall
         Dim v, casecount, errflag, dim1, sum As Integer
         Dim kt, Rho, nn, tm, denom, den1, tie As Double
         Dim m, n, i, j, xx As Integer
-        Dim tied() As Integer
+        Dim caseCounts() As Integer
 
         Try
 
@@ -170,44 +170,44 @@ Public Class frmKendall
                 MessageBox.Show("You must select at least three variables.", "Input Error")
                 Exit Sub
             End If
-            ReDim tied(v)
+            ReDim caseCounts(v)
 
             SetVariableIndexes(v)
 
             For i = 0 To v - 1
-                tied(i) = MyHeader.VariableInfo(SelectedVars(i)).TotalCases
+                caseCounts(i) = MyHeader.VariableInfo(SelectedVars(i)).TotalCases
                 ' Any variable under 5 cases stops the calculation before anything is read.
-                If tied(i) < 5 Then
+                If caseCounts(i) < 5 Then
                     errflag = 1
                     MessageBox.Show("Each variable must have at least 5 cases.", "Input Error")
                     Exit Sub
                 End If
-                If tied(i) <> tied(0) Then
+                If caseCounts(i) <> caseCounts(0) Then
                     errflag = 1
                     MessageBox.Show("All selected variables must have the same number of cases.", "Input Error")
                     Exit Sub
                 End If
-                sum += tied(i)
+                sum += caseCounts(i)
             Next
 
             ReDim raw(v - 1)
             ' The number of cases used throughout is the first selected variable's case count.
-            Dim xp(v - 1, tied(0) - 1) As Double
+            Dim xp(v - 1, caseCounts(0) - 1) As Double
             Dim x1(v - 1) As Double
-            ReDim combo(v - 1, tied(0) - 1)
+            ReDim combo(v - 1, caseCounts(0) - 1)
             Dim x(v - 1, 1) As Double
             Dim r(v - 1) As Double
             Dim sj, avgsj, sd, sumsq, varw, Chi As Double
 
             For i = 0 To v - 1
-                For j = 0 To tied(i) - 1
+                For j = 0 To caseCounts(i) - 1
                     combo(i, j) = MyData.ReadOneValue(SelectedVars(i), j, 1)
                 Next
             Next
 
             ' Each case is one row of ranks across the selected variables, so the variables are
             ' what is ranked and the cases act as judges.
-            For i = 0 To tied(0) - 1
+            For i = 0 To caseCounts(0) - 1
                 For j = 0 To v - 1
                     raw(j) = combo(j, i)
                 Next
@@ -230,14 +230,14 @@ Public Class frmKendall
             Next
 
             For i = 0 To v - 1
-                For j = 0 To tied(0) - 1
+                For j = 0 To caseCounts(0) - 1
                     x1(i) += xp(i, j)
                 Next
                 sj += x1(i)
             Next
 
             avgsj = sj / v
-            nn = tied(0) * v
+            nn = caseCounts(0) * v
             For i = 0 To v - 1
                 sd = x1(i) - avgsj
                 sumsq += sd * sd
@@ -246,12 +246,12 @@ Public Class frmKendall
             ' W = 12·S / (n²·v·(v²−1)), with n cases and v variables. For example, 5 cases and 3
             ' variables with rank sums 5, 10 and 15 give S = 50 and a divisor of 600, so W is
             ' about 0.083.
-            dim1 = tied(0) * tied(0)
+            dim1 = caseCounts(0) * caseCounts(0)
             varw = 12.0# * sumsq
             varw = varw / ((CDbl(dim1) * v) * (v * v - 1))
             ' Chi = n·(v−1)·W, tested with v−1 degrees of freedom. In the example that is
             ' 5·2·0.083, about 0.83.
-            Chi = tied(0) * (v - 1) * varw
+            Chi = caseCounts(0) * (v - 1) * varw
 
             kt = Functions.DoChi(Chi, v - 1)
 

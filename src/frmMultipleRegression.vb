@@ -704,7 +704,7 @@ Public Class frmMultipleRegression
             ByVal b() As Double, ByVal s() As Double, ByVal t() As Double, ByVal beta() As Double)
 
 
-        Dim item As Integer, txtline, proby As String, TestF, tclub, CalcDf, MaxDf As Double
+        Dim item As Integer, txtline, proby As String, ErrorSS, tProb, CalcDf, MaxDf As Double
         'setup dimensions 
 
         'for stepreg program 
@@ -769,11 +769,11 @@ Public Class frmMultipleRegression
             txtResult.Text &= txtline & vbCrLf
             'do the data from each variable 
             For item = 1 To nstep(4)
-                tclub = TTest(t(item), cases - nstep(4) - 1)
-                If tclub < 1.0E-07 Then
+                tProb = TTest(t(item), cases - nstep(4) - 1)
+                If tProb < 1.0E-07 Then
                     proby = "<0.000001"
                 Else
-                    proby = Format(tclub, "#.0000000")
+                    proby = Format(tProb, "#.0000000")
                 End If
                 ' VarOrder holds 1-based matrix columns, and SelectedVars is 0-based, hence the -
                 ' 1.
@@ -813,11 +813,11 @@ Public Class frmMultipleRegression
             txtResult.Text &= txtline & vbCrLf
             'do the data from each variable 
             For item = 1 To nstep(4)
-                tclub = TTest(t(item), cases - nstep(4) - 1)
-                If tclub < 1.0E-07 Then
+                tProb = TTest(t(item), cases - nstep(4) - 1)
+                If tProb < 1.0E-07 Then
                     proby = "<0.000001"
                 Else
-                    proby = Format(tclub, "#.0000000")
+                    proby = Format(tProb, "#.0000000")
                 End If
                 txtline = String.Format("{0, -20} {1, 15} {2, 15} {3, 15} {4, 15} {5,15}", _
                   MyHeader.VariableInfo(SelectedVars(VarOrder(item) - 1)).Name, _
@@ -861,17 +861,17 @@ Public Class frmMultipleRegression
         txtTotalDOF.Text = Format(cases - 1, "######")
         'treatment 
         'redo the sum of squares from the regression 
-        TestF = ans(5) - ans(3)
+        ErrorSS = ans(5) - ans(3)
         ' Residual SS is total SS minus cumulative regression SS, so the three rows always add up.
         txtTreatmentSS.Text = Format(ans(3), "########.000000")
         'error 
-        txtErrorSS.Text = Format(TestF, "########.000000")
+        txtErrorSS.Text = Format(ErrorSS, "########.000000")
         'total 
         txtTotalSS.Text = Format(ans(5), "########.000000")
         'treatment 
         txtTreatmentMS.Text = Format(CDbl(ans(3) / nstep(4)), "########.000000")
         'error 
-        txtErrorMS.Text = Format(CDbl(TestF / (cases - nstep(4) - 1)), "########.000000")
+        txtErrorMS.Text = Format(CDbl(ErrorSS / (cases - nstep(4) - 1)), "########.000000")
 
         'get the probabilities 
         CalcDist.Stat = ans(7)

@@ -131,7 +131,7 @@ Public Class frmNormalScores
         Dim i1 As Integer, i2 As Integer
         Dim Y(,) As Double
         Dim zAll() As Double, R(,) As Double, f As Double, CD As Double
-        Dim vdWChi As Double, zBar As Double, zMean As Double, NumLevels As Double
+        Dim vdWChi As Double, betweenSS As Double, zMean As Double, NumLevels As Double
         Dim Dat(,) As Double, VariArray() As Integer
         Dim Variance As Double, Prob1 As Double, tAlpha As Double, tProb As Double
 
@@ -227,16 +227,16 @@ NextTreatment:
             Next i1
             ' now compute each treatment mean away from sample mean
             vdWChi = 0.0
-            zBar = 0.0
+            betweenSS = 0.0
             For i1 = 0 To NumVar - 1
                 zMean = zSum(i1) / n
-                ' zBar accumulates n times each squared variable mean. Dividing it by Variance
+                ' betweenSS accumulates n times each squared variable mean. Dividing it by Variance
                 ' gives the chi-square, tested with NumVar - 1 degrees of freedom.
-                zBar = zBar + n * zMean * zMean
+                betweenSS = betweenSS + n * zMean * zMean
             Next i1
             ' From here on, NumLevels is the total count N, not N + 1 as in the scoring loop.
             NumLevels = NumVar * n
-            vdWChi = zBar / Variance
+            vdWChi = betweenSS / Variance
             Prob1 = DoChi(vdWChi, NumVar - 1)
 
             ' compute CD statistic.

@@ -114,9 +114,9 @@ Public Class frmPoisson
             Exit Sub
         End If
 
-        Dim ProbOfEvent As Double
-        If Not Double.TryParse(txtMRO.Text, ProbOfEvent) Then ProbOfEvent = -1
-        If ProbOfEvent < 0 Then
+        Dim MeanRate As Double
+        If Not Double.TryParse(txtMRO.Text, MeanRate) Then MeanRate = -1
+        If MeanRate < 0 Then
             MessageBox.Show("Enter a positive number")
             txtMRO.Focus()
         End If

@@ -43,7 +43,7 @@ Public Class frmSampleSizeMean
             txtSampleSize.Text = String.Format("{0,12}", txtSampleSize.Text)
 
             Dim StandardDev As Double
-            Dim Precision, Probability, Sigma As Double
+            Dim Precision, Probability, zHalfAlpha As Double
             Dim Power, Actual, Hypo, Beta, Expected As Double
             Dim Size As Integer
             Dim Test As Double
@@ -52,12 +52,12 @@ Public Class frmSampleSizeMean
             StandardDev = CDbl(txtSD.Text)
             Probability = CDbl(txtSignificance.Text)
             ' The precision path takes the two-sided z (1.96 at .05).
-            Sigma = Functions.NormalDev(Probability / 2.0#)
+            zHalfAlpha = Functions.NormalDev(Probability / 2.0#)
 
             If rbNoPower.Checked Then
-                ' With Sigma 1.96, standard deviation 10 and precision 2: 1.96 * 10 / 2 = 9.8,
+                ' With zHalfAlpha 1.96, standard deviation 10 and precision 2: 1.96 * 10 / 2 = 9.8,
                 ' squared 96.04, giving a sample size of 97.
-                Test = Sigma * StandardDev / Precision
+                Test = zHalfAlpha * StandardDev / Precision
                 Test = Test * Test
             Else
                 If txtPower.Text.Trim.Length = 0 Or txtActualMean.Text.Trim.Length = 0 Or txtHypoMean.Text.Trim.Length = 0 Then

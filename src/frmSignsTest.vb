@@ -176,7 +176,7 @@ Public Class frmSignsTest
             ' These locals hide the class-level fields of the same names.
             Dim i, index1, total, test1, test2 As Integer
             Dim maxval, minv, temp As Double
-            Dim neg1v, neg2v, pos1v, pos2v As Integer
+            Dim neg1v, upper2Tail, pos1v, lower2Tail As Integer
 
             ' With nothing highlighted (as after >) the first selected name is taken. With
             ' duplicate names the last match wins.
@@ -217,8 +217,8 @@ Public Class frmSignsTest
             For i = total To 0 Step -1
                 If ProbList(i).CumProb > 0.05 Then test1 = i
                 If ProbList(i).CumProb >= 0.95 Then test2 = i
-                If ProbList(i).CumProb > 0.025 Then pos2v = i
-                If ProbList(i).CumProb >= 0.975 Then neg2v = i
+                If ProbList(i).CumProb > 0.025 Then lower2Tail = i
+                If ProbList(i).CumProb >= 0.975 Then upper2Tail = i
             Next
 
             txtN.Text = String.Format("{0, 8}", total)
@@ -229,8 +229,8 @@ Public Class frmSignsTest
             txtProb2.Text = String.Format("{0, 10}", Format(Math.Min(1, 2 * Math.Min(1 - maxval, maxval + ProbList(neg1v).Prob)), ".0000000"))
             txt1.Text = String.Format("{0, 6}", Format(test1, "####"))
             txt2.Text = String.Format("{0, 6}", Format(test2, "####"))
-            txt3.Text = String.Format("{0, 6}", Format(pos2v, "####"))
-            txt4.Text = String.Format("{0, 6}", Format(neg2v, "####"))
+            txt3.Text = String.Format("{0, 6}", Format(lower2Tail, "####"))
+            txt4.Text = String.Format("{0, 6}", Format(upper2Tail, "####"))
         Catch ex As Exception
             Dim logfile As New clsErrorLog
             MessageBox.Show("Error: " & ex.Message, "Process Error")
