@@ -325,21 +325,18 @@ IOerror:
     End Function
 
     Public Function GetMean(ByVal index As Integer) As Double
-        Dim mean As Double
         ' TotalCases counts only the values present: Sum 30 and TotalCases 6 give 30 / 6 = 5. A zero
         ' divisor gives Infinity or NaN, not an exception.
-        mean = mVariables(index).Sum / mVariables(index).TotalCases
-        Return mean
+        Return mVariables(index).Sum / mVariables(index).TotalCases
     End Function
 
     Public Function GetSD(ByVal index As Integer) As Double
-        Dim mean, SD, temp As Double
+        Dim mean, temp As Double
         temp = mVariables(index).TotalCases
         mean = mVariables(index).Sum / temp
         ' Sample deviation from the stored deviation sum of squares: DSS 20 with a case count of 6
         ' gives Sqrt(20 / 5) = 2.
-        SD = Math.Sqrt(mVariables(index).DSS / (temp - 1))
-        Return SD
+        Return Math.Sqrt(mVariables(index).DSS / (temp - 1))
     End Function
 
     Public Function GetVariableIndex(ByVal name As String) As Integer

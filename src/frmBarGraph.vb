@@ -77,7 +77,7 @@ Public Class frmBarGraph
             n = DoGraph.Points
             ' With s fixed at 1, m equals the point count, so 30 points means 30 values are passed
             ' from each array.
-            m = CInt(s * n)
+            m = s * n
             l = False
             j = 0
             a = 0
@@ -179,8 +179,8 @@ Public Class frmBarGraph
             Pe3do1.PeData.Subsets = 1
             Pe3do1.PeData.Points = DoGraph.Points
             For i = 0 To DoGraph.Points - 1
-                Pe3do1.PeData.X(0, i) = CSng(DoGraph.pMyXData(i))
-                Pe3do1.PeData.Y(0, i) = CSng(DoGraph.pMyYData(i))
+                Pe3do1.PeData.X(0, i) = DoGraph.pMyXData(i)
+                Pe3do1.PeData.Y(0, i) = DoGraph.pMyYData(i)
                 ' Every point gets the same Z of 1.0, so the scatter lies in a single plane.
                 Pe3do1.PeData.Z(0, i) = 1.0#
             Next i

@@ -27,7 +27,7 @@ Public Class frmChiSquare
                 curProb = CDbl(txtProb.Text)
                 txtOneMinusProb.Text = CStr(1 - curProb)
             ElseIf txtOneMinusProb.Text.Length <> 0 Then
-                curProb = CDbl(1 - CDbl(txtOneMinusProb.Text))
+                curProb = 1 - CDbl(txtOneMinusProb.Text)
                 txtProb.Text = CStr(curProb)
             End If
 

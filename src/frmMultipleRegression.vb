@@ -449,7 +449,7 @@ Public Class frmMultipleRegression
         'print the result to the datagrid
         Call InitCorrMatrix()
 
-        cases_1 = CDbl(CDbl(cases) - 1)
+        cases_1 = cases - 1
     End Function
 
     ''' <summary>
@@ -718,7 +718,7 @@ Public Class frmMultipleRegression
         If CurrentChoice = 20 And CurStep < IndVarCount Then Exit Sub
 
         'adjust for degrees of freedom 
-        ans(10) = 1.0 - CDbl((1.0 - ans(4)) * (cases - 1) / (cases - nstep(4) - 1))
+        ans(10) = 1.0 - (1.0 - ans(4)) * (cases - 1) / (cases - nstep(4) - 1)
 
         'if currentchoice = stepwise regression then we add extra 
         'information into the database 
@@ -869,9 +869,9 @@ Public Class frmMultipleRegression
         'total 
         txtTotalSS.Text = Format(ans(5), "########.000000")
         'treatment 
-        txtTreatmentMS.Text = Format(CDbl(ans(3) / nstep(4)), "########.000000")
+        txtTreatmentMS.Text = Format(ans(3) / nstep(4), "########.000000")
         'error 
-        txtErrorMS.Text = Format(CDbl(ErrorSS / (cases - nstep(4) - 1)), "########.000000")
+        txtErrorMS.Text = Format(ErrorSS / (cases - nstep(4) - 1), "########.000000")
 
         'get the probabilities 
         CalcDist.Stat = ans(7)
@@ -976,7 +976,7 @@ Public Class frmMultipleRegression
                             ' d(k,m1)^2 / d(k,k) is the drop in residual SS if k entered now. For
                             ' example, a cross-product of 6 with y and a swept diagonal of 4 gives
                             ' 36 / 4 = 9.
-                            vrank = CDbl(d(s1, m1) ^ 2) / d(s1, s1)
+                            vrank = d(s1, m1) ^ 2 / d(s1, s1)
                             If den < vrank Then
                                 den = vrank
                                 s2 = s1  'integer 
@@ -992,7 +992,7 @@ Public Class frmMultipleRegression
                         If k <> m1 Then
                             If level(k) > 0 Then
                                 'match var 3 = the dep variable with k
-                                vrank = CDbl(d(k, m1) * d(k, m1) / d(k, k))
+                                vrank = d(k, m1) * d(k, m1) / d(k, k)
                                 If den < vrank Then
                                     den = vrank 'maximum sum of squares
                                     's2 is the maximum variable entered
@@ -1036,7 +1036,7 @@ Public Class frmMultipleRegression
                 den = istep
                 vsur = msq - den
                 'standard error
-                vsur = CDbl(ans(5) - ans(3)) / vsur
+                vsur = (ans(5) - ans(3)) / vsur
                 'F=treatment / error in 'Fratio' on screen
                 ans(7) = ans(3) / den / vsur
                 ans(8) = Math.Sqrt(vsur) 'standard error
@@ -1332,11 +1332,11 @@ Public Class frmMultipleRegression
             ' Durbin-Watson = sum of (e_t - e_t-1)^2 / sum of e_t^2. The loop starts at 2, so
             ' e_1^2 is added to the denominator afterwards. For residuals 1, -1, 1: 8 / 3 = 2.667.
             For item = 2 To nd
-                TempVal = CDbl(Residuals(item) - Residuals(item - 1))
+                TempVal = Residuals(item) - Residuals(item - 1)
                 DWSum1 = DWSum1 + TempVal * TempVal
-                DWSum2 = DWSum2 + CDbl(Residuals(item) * Residuals(item))
+                DWSum2 = DWSum2 + Residuals(item) * Residuals(item)
             Next
-            DWSum2 = DWSum2 + CDbl(Residuals(1) * Residuals(1))
+            DWSum2 = DWSum2 + Residuals(1) * Residuals(1)
 
             ' If every residual is zero, both sums are 0 and the Double division yields NaN rather
             ' than an exception.

@@ -62,7 +62,7 @@ Public Class frmPoisson
                 MyDataTable.Rows(Index).Item(1) = Format(ProbList(Index).Prob, ".000000000")
                 MyDataTable.Rows(Index).Item(2) = Format(ProbList(Index).CumProb, ".000000000")
                 PlotData(Index, 0) = ProbList(Index).ThisEvent
-                PlotData(Index, 1) = CDbl(ProbList(Index).Prob)
+                PlotData(Index, 1) = ProbList(Index).Prob
                 ' Once the cumulative probability reaches 1 the loop stops, so the grid can end up
                 ' with fewer rows than NumberOfEvents + 1.
                 If ProbList(Index).CumProb >= 1.0 Then Exit For
