@@ -61,7 +61,7 @@ Public Class frmBarGraph
         Try
             ' Style 4 selects the scatter plot. DoScatterPlot does its own setup and shows the
             ' form, so the bar settings below are skipped.
-            If DoGraph.Style = 4 Then  ' scatter
+            If DoGraph.Style = GRAPHSCATTER Then  ' scatter
                 DoScatterPlot()
                 Exit Sub
             End If

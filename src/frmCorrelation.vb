@@ -134,7 +134,7 @@ Public Class frmCorrelation
             'read the data
             For i = 1 To n
                 For j = 1 To m
-                    v = MyData.ReadOneValue(j - 1, i - 1, 1)
+                    v = MyData.ReadOneValue(j - 1, i - 1, EXCLUDEMISSINGDATA)
                     If NoMemory = 0 Then
                         x(i, j) = v
                     End If

@@ -211,7 +211,7 @@ Public Class frmDeleteVariable
                 If LoopCounter <> VariableToDelete Then
                     'Close input data file and read one variables data
                     MyData.CloseData()
-                    MyData.ReadOneVariable(ReadData, LoopCounter, 0)
+                    MyData.ReadOneVariable(ReadData, LoopCounter, INCLUDEMISSINGDATA)
 
                     For I = 0 To MyHeader.CaseCount(LoopCounter) - 1
                         MyData2.WriteData((ReadData(I)), StartPosition)

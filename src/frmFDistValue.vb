@@ -121,7 +121,7 @@ Public Class frmFDistValue
                 MyDataTable.Clear()
                 ReDim ThisData(Total - 1)  'set array size to number of records
                 ReDim PlotData(Total + 1, 1)
-                MyData.ReadOneVariable(ThisData, Index, 1)  'Read in the data
+                MyData.ReadOneVariable(ThisData, Index, EXCLUDEMISSINGDATA)  'Read in the data
                 ' Sorting puts equal values next to each other, so the loop below only has to
                 ' compare each value with the current group.
                 Array.Sort(ThisData)                        ' Sort from smallest to largest

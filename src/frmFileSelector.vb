@@ -121,6 +121,6 @@ Public Class frmFileSelector
         End If
 
         Me.Close()
-        frmMainMenu.Text = "Miveria 7.0  Open File: " & CurrentFile
+        frmMainMenu.Text = MAINMENUTITLEBAR & CurrentFile
     End Sub
 End Class

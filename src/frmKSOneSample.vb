@@ -148,7 +148,7 @@ Public Class frmKSOneSample
             ' down for the significance level.
             alphas = 1 / n1
             For i = 0 To n1 - 1
-                x(i) = MyData.ReadOneValue(SelectedVar, i, 1)
+                x(i) = MyData.ReadOneValue(SelectedVar, i, EXCLUDEMISSINGDATA)
             Next
 
             ' The values must be in ascending order so that the running fraction matches each

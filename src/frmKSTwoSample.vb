@@ -102,11 +102,11 @@ Public Class frmKSTwoSample
             ' 2 step sums (1, 2) and their gap (3).
             ReDim x1(n1 - 1), x2(n2 - 1), r1(n1), r2(n2), raw(n1 + n2 - 1), combo(n1 + n2 - 1, 3)
             For i = 0 To n1 - 1
-                x1(i) = MyData.ReadOneValue(index1, i, 1)
+                x1(i) = MyData.ReadOneValue(index1, i, EXCLUDEMISSINGDATA)
                 raw(i) = x1(i)
             Next i
             For i = 0 To n2 - 1
-                x2(i) = MyData.ReadOneValue(index2, i, 1)
+                x2(i) = MyData.ReadOneValue(index2, i, EXCLUDEMISSINGDATA)
                 raw(i + n1) = x2(i)
             Next i
             System.Array.Sort(x1) 'sort each array

@@ -201,7 +201,7 @@ Public Class frmKendall
 
             For i = 0 To v - 1
                 For j = 0 To caseCounts(i) - 1
-                    combo(i, j) = MyData.ReadOneValue(SelectedVars(i), j, 1)
+                    combo(i, j) = MyData.ReadOneValue(SelectedVars(i), j, EXCLUDEMISSINGDATA)
                 Next
             Next
 

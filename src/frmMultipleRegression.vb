@@ -509,7 +509,7 @@ Public Class frmMultipleRegression
                     ' rx receives a full copy of the data. Its rows 1..m are overwritten by
                     ' cross-products later, so the data that survives is only in x, and only when
                     ' NoMemory = 0.
-                    rtp = MyData.ReadOneValue(SelectedVars(o - 1), i - 1, 1)
+                    rtp = MyData.ReadOneValue(SelectedVars(o - 1), i - 1, EXCLUDEMISSINGDATA)
                     If NoMemory = 0 Then x(i, o) = rtp
                     rx(i, o) = rtp
                     sumork(o) += rtp
@@ -1277,7 +1277,7 @@ Public Class frmMultipleRegression
             ReDim Residuals(CInt(cases + 1))
             ReDim DependY(CInt(cases + 1)), Predict(CInt(cases + 1))
             For item = 0 To MaxVar
-                TsqStd(item) = 1.0E-308  'Z in DBase
+                TsqStd(item) = MISSING  'Z in DBase
             Next
 
             DepTotal = 0.0
@@ -1289,7 +1289,7 @@ Public Class frmMultipleRegression
 
             For item = 1 To RegSize
                 If NoMemory = 1 Then
-                    DependY(item) = MyData.ReadOneValue(DepVar + 1, item - 1, 0)
+                    DependY(item) = MyData.ReadOneValue(DepVar + 1, item - 1, INCLUDEMISSINGDATA)
                 Else
                     ' DepIndex is the last matrix column, where prelim0 placed the dependent
                     ' variable.
@@ -1303,14 +1303,14 @@ Public Class frmMultipleRegression
                 For i = 1 To MaxVar
                     'if variables are not missing 
                     If NoMemory = 1 Then
-                        yvar = MyData.ReadOneValue(l(i) - 1, item - 1, 0)
+                        yvar = MyData.ReadOneValue(l(i) - 1, item - 1, INCLUDEMISSINGDATA)
                     Else
                         yvar = x(item, l(i))
                     End If
                     ' A value of 1.0E-308 stops the sum, so that case's prediction falls back to
                     ' about the intercept.
-                    If yvar = 1.0E-308 Then
-                        msm = 1.0E-308
+                    If yvar = MISSING Then
+                        msm = MISSING
                         Exit For
                     Else
                         yvar = b(i) * yvar

@@ -170,7 +170,7 @@ Public Class frmNormalScores
             k = 0
             For i1 = 0 To NumVar - 1
                 For i2 = 0 To n - 1
-                    Dat(i1, i2) = MyData.ReadOneValue(VariArray(i1), i2, 1)
+                    Dat(i1, i2) = MyData.ReadOneValue(VariArray(i1), i2, EXCLUDEMISSINGDATA)
                     ' zAll is laid out variable by variable, with case i2 of variable i1 at i2 +
                     ' i1 * n. For example, with n = 5, variable 1 case 2 goes to index 7.
                     zAll(i2 + i1 * n) = Dat(i1, i2)

@@ -25,7 +25,7 @@ Public Class frmPoisson
         Dim MyRow As DataRow
         Dim NumberOfEvents As Integer
 
-        ReDim ProbList(50)
+        ReDim ProbList(MAXPROBS)
         MyDataTable.Clear()
 
         Try

@@ -192,7 +192,7 @@ Public Class frmSignsTest
             maxval = MyHeader.VariableInfo(index1).MaxValue
             minv = MyHeader.VariableInfo(index1).MinValue
             For i = 0 To total - 1
-                temp = MyData.ReadOneValue(index1, i, 1)
+                temp = MyData.ReadOneValue(index1, i, EXCLUDEMISSINGDATA)
                 ' Only a value equal to the variable's maximum counts as positive; every other
                 ' value counts as negative.
                 If temp = maxval Then
