@@ -449,7 +449,7 @@ Public Class frmMultipleRegression
         'print the result to the datagrid
         Call InitCorrMatrix()
 
-        cases_1 = CDbl(CDbl(cases) - 1)
+        cases_1 = cases - 1
     End Function
 
     ''' <summary>
@@ -509,7 +509,7 @@ Public Class frmMultipleRegression
                     ' rx receives a full copy of the data. Its rows 1..m are overwritten by
                     ' cross-products later, so the data that survives is only in x, and only when
                     ' NoMemory = 0.
-                    rtp = MyData.ReadOneValue(SelectedVars(o - 1), i - 1, 1)
+                    rtp = MyData.ReadOneValue(SelectedVars(o - 1), i - 1, EXCLUDEMISSINGDATA)
                     If NoMemory = 0 Then x(i, o) = rtp
                     rx(i, o) = rtp
                     sumork(o) += rtp
@@ -704,7 +704,7 @@ Public Class frmMultipleRegression
             ByVal b() As Double, ByVal s() As Double, ByVal t() As Double, ByVal beta() As Double)
 
 
-        Dim item As Integer, txtline, proby As String, TestF, tclub, CalcDf, MaxDf As Double
+        Dim item As Integer, txtline, proby As String, ErrorSS, tProb, CalcDf, MaxDf As Double
         'setup dimensions 
 
         'for stepreg program 
@@ -718,7 +718,7 @@ Public Class frmMultipleRegression
         If CurrentChoice = 20 And CurStep < IndVarCount Then Exit Sub
 
         'adjust for degrees of freedom 
-        ans(10) = 1.0 - CDbl((1.0 - ans(4)) * (cases - 1) / (cases - nstep(4) - 1))
+        ans(10) = 1.0 - (1.0 - ans(4)) * (cases - 1) / (cases - nstep(4) - 1)
 
         'if currentchoice = stepwise regression then we add extra 
         'information into the database 
@@ -769,11 +769,11 @@ Public Class frmMultipleRegression
             txtResult.Text &= txtline & vbCrLf
             'do the data from each variable 
             For item = 1 To nstep(4)
-                tclub = TTest(t(item), cases - nstep(4) - 1)
-                If tclub < 1.0E-07 Then
+                tProb = TTest(t(item), cases - nstep(4) - 1)
+                If tProb < 1.0E-07 Then
                     proby = "<0.000001"
                 Else
-                    proby = Format(tclub, "#.0000000")
+                    proby = Format(tProb, "#.0000000")
                 End If
                 ' VarOrder holds 1-based matrix columns, and SelectedVars is 0-based, hence the -
                 ' 1.
@@ -813,11 +813,11 @@ Public Class frmMultipleRegression
             txtResult.Text &= txtline & vbCrLf
             'do the data from each variable 
             For item = 1 To nstep(4)
-                tclub = TTest(t(item), cases - nstep(4) - 1)
-                If tclub < 1.0E-07 Then
+                tProb = TTest(t(item), cases - nstep(4) - 1)
+                If tProb < 1.0E-07 Then
                     proby = "<0.000001"
                 Else
-                    proby = Format(tclub, "#.0000000")
+                    proby = Format(tProb, "#.0000000")
                 End If
                 txtline = String.Format("{0, -20} {1, 15} {2, 15} {3, 15} {4, 15} {5,15}", _
                   MyHeader.VariableInfo(SelectedVars(VarOrder(item) - 1)).Name, _
@@ -861,17 +861,17 @@ Public Class frmMultipleRegression
         txtTotalDOF.Text = Format(cases - 1, "######")
         'treatment 
         'redo the sum of squares from the regression 
-        TestF = ans(5) - ans(3)
+        ErrorSS = ans(5) - ans(3)
         ' Residual SS is total SS minus cumulative regression SS, so the three rows always add up.
         txtTreatmentSS.Text = Format(ans(3), "########.000000")
         'error 
-        txtErrorSS.Text = Format(TestF, "########.000000")
+        txtErrorSS.Text = Format(ErrorSS, "########.000000")
         'total 
         txtTotalSS.Text = Format(ans(5), "########.000000")
         'treatment 
-        txtTreatmentMS.Text = Format(CDbl(ans(3) / nstep(4)), "########.000000")
+        txtTreatmentMS.Text = Format(ans(3) / nstep(4), "########.000000")
         'error 
-        txtErrorMS.Text = Format(CDbl(TestF / (cases - nstep(4) - 1)), "########.000000")
+        txtErrorMS.Text = Format(ErrorSS / (cases - nstep(4) - 1), "########.000000")
 
         'get the probabilities 
         CalcDist.Stat = ans(7)
@@ -976,7 +976,7 @@ Public Class frmMultipleRegression
                             ' d(k,m1)^2 / d(k,k) is the drop in residual SS if k entered now. For
                             ' example, a cross-product of 6 with y and a swept diagonal of 4 gives
                             ' 36 / 4 = 9.
-                            vrank = CDbl(d(s1, m1) ^ 2) / d(s1, s1)
+                            vrank = d(s1, m1) ^ 2 / d(s1, s1)
                             If den < vrank Then
                                 den = vrank
                                 s2 = s1  'integer 
@@ -992,7 +992,7 @@ Public Class frmMultipleRegression
                         If k <> m1 Then
                             If level(k) > 0 Then
                                 'match var 3 = the dep variable with k
-                                vrank = CDbl(d(k, m1) * d(k, m1) / d(k, k))
+                                vrank = d(k, m1) * d(k, m1) / d(k, k)
                                 If den < vrank Then
                                     den = vrank 'maximum sum of squares
                                     's2 is the maximum variable entered
@@ -1036,7 +1036,7 @@ Public Class frmMultipleRegression
                 den = istep
                 vsur = msq - den
                 'standard error
-                vsur = CDbl(ans(5) - ans(3)) / vsur
+                vsur = (ans(5) - ans(3)) / vsur
                 'F=treatment / error in 'Fratio' on screen
                 ans(7) = ans(3) / den / vsur
                 ans(8) = Math.Sqrt(vsur) 'standard error
@@ -1277,7 +1277,7 @@ Public Class frmMultipleRegression
             ReDim Residuals(CInt(cases + 1))
             ReDim DependY(CInt(cases + 1)), Predict(CInt(cases + 1))
             For item = 0 To MaxVar
-                TsqStd(item) = 1.0E-308  'Z in DBase
+                TsqStd(item) = MISSING  'Z in DBase
             Next
 
             DepTotal = 0.0
@@ -1289,7 +1289,7 @@ Public Class frmMultipleRegression
 
             For item = 1 To RegSize
                 If NoMemory = 1 Then
-                    DependY(item) = MyData.ReadOneValue(DepVar + 1, item - 1, 0)
+                    DependY(item) = MyData.ReadOneValue(DepVar + 1, item - 1, INCLUDEMISSINGDATA)
                 Else
                     ' DepIndex is the last matrix column, where prelim0 placed the dependent
                     ' variable.
@@ -1303,14 +1303,14 @@ Public Class frmMultipleRegression
                 For i = 1 To MaxVar
                     'if variables are not missing 
                     If NoMemory = 1 Then
-                        yvar = MyData.ReadOneValue(l(i) - 1, item - 1, 0)
+                        yvar = MyData.ReadOneValue(l(i) - 1, item - 1, INCLUDEMISSINGDATA)
                     Else
                         yvar = x(item, l(i))
                     End If
                     ' A value of 1.0E-308 stops the sum, so that case's prediction falls back to
                     ' about the intercept.
-                    If yvar = 1.0E-308 Then
-                        msm = 1.0E-308
+                    If yvar = MISSING Then
+                        msm = MISSING
                         Exit For
                     Else
                         yvar = b(i) * yvar
@@ -1332,11 +1332,11 @@ Public Class frmMultipleRegression
             ' Durbin-Watson = sum of (e_t - e_t-1)^2 / sum of e_t^2. The loop starts at 2, so
             ' e_1^2 is added to the denominator afterwards. For residuals 1, -1, 1: 8 / 3 = 2.667.
             For item = 2 To nd
-                TempVal = CDbl(Residuals(item) - Residuals(item - 1))
+                TempVal = Residuals(item) - Residuals(item - 1)
                 DWSum1 = DWSum1 + TempVal * TempVal
-                DWSum2 = DWSum2 + CDbl(Residuals(item) * Residuals(item))
+                DWSum2 = DWSum2 + Residuals(item) * Residuals(item)
             Next
-            DWSum2 = DWSum2 + CDbl(Residuals(1) * Residuals(1))
+            DWSum2 = DWSum2 + Residuals(1) * Residuals(1)
 
             ' If every residual is zero, both sums are 0 and the Double division yields NaN rather
             ' than an exception.

@@ -25,7 +25,7 @@ Public Class frmPoisson
         Dim MyRow As DataRow
         Dim NumberOfEvents As Integer
 
-        ReDim ProbList(50)
+        ReDim ProbList(MAXPROBS)
         MyDataTable.Clear()
 
         Try
@@ -62,7 +62,7 @@ Public Class frmPoisson
                 MyDataTable.Rows(Index).Item(1) = Format(ProbList(Index).Prob, ".000000000")
                 MyDataTable.Rows(Index).Item(2) = Format(ProbList(Index).CumProb, ".000000000")
                 PlotData(Index, 0) = ProbList(Index).ThisEvent
-                PlotData(Index, 1) = CDbl(ProbList(Index).Prob)
+                PlotData(Index, 1) = ProbList(Index).Prob
                 ' Once the cumulative probability reaches 1 the loop stops, so the grid can end up
                 ' with fewer rows than NumberOfEvents + 1.
                 If ProbList(Index).CumProb >= 1.0 Then Exit For
@@ -114,9 +114,9 @@ Public Class frmPoisson
             Exit Sub
         End If
 
-        Dim ProbOfEvent As Double
-        If Not Double.TryParse(txtMRO.Text, ProbOfEvent) Then ProbOfEvent = -1
-        If ProbOfEvent < 0 Then
+        Dim MeanRate As Double
+        If Not Double.TryParse(txtMRO.Text, MeanRate) Then MeanRate = -1
+        If MeanRate < 0 Then
             MessageBox.Show("Enter a positive number")
             txtMRO.Focus()
         End If
