@@ -23,9 +23,9 @@ Public Class frmHypergeometric
 
 	Private Sub btnCalc_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCalc.Click
 		Try
-			Dim x1, rtimesP As Double
+			Dim x1, SuccessProp As Double
 			Dim N, MaxColumn, MaxSubscript As Integer
-			Dim StandardDev, DiffOfProb, MaxProb As Double
+			Dim StandardDev, FinitePopCorr, MaxProb As Double
 			Dim CumProb, EventProb As Double
 			Dim I, CntY As Integer
 			Dim N1 As Double
@@ -52,7 +52,7 @@ Public Class frmHypergeometric
 			End If
 
 			N = R1
-			rtimesP = x1 / N1
+			SuccessProp = x1 / N1
 			CumProb = 0
 			MaxProb = 0 'Subscript of max probability
 			MaxColumn = 1
@@ -100,13 +100,13 @@ Public Class frmHypergeometric
 				PlotData(I, 1) = ProbList(I).Prob
 			Next
 
-			txtExpected.Text = Format(R1 * rtimesP, "####.00000000")
+			txtExpected.Text = Format(R1 * SuccessProp, "####.00000000")
 			' Finite population correction. Example: population 50, successes 10, sample 5 gives p
 			' = 0.2, expected 1, variance 5 * 0.2 * 0.8 * 45/49 = 0.7347 and standard deviation
 			' 0.8571.
-			DiffOfProb = (N1 - R1) / (N1 - 1)
-			DiffOfProb = Sqrt(DiffOfProb)
-			StandardDev = Sqrt(R1 * rtimesP * (1 - rtimesP)) * DiffOfProb
+			FinitePopCorr = (N1 - R1) / (N1 - 1)
+			FinitePopCorr = Sqrt(FinitePopCorr)
+			StandardDev = Sqrt(R1 * SuccessProp * (1 - SuccessProp)) * FinitePopCorr
 			txtStdDev.Text = Format(StandardDev, "####.00000000")
 			txtVariance.Text = Format(StandardDev * StandardDev, "####.00000000")
 			MaxProb = MaxSubscript

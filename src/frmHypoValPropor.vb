@@ -43,7 +43,7 @@ Public Class frmHypoValPropor
         Dim sampleproportion As Double
         Dim count, samplesize As Integer
         Dim upper, lower As Double
-        Dim lowerint As Integer
+        Dim VariableIndex As Integer
         Dim sum, sumsquare As Double
         Dim ztest, probability As Double
         Dim propor As Double 'hypothesized proportion
@@ -79,11 +79,11 @@ Public Class frmHypoValPropor
                     MessageBox.Show("Lower bound greater than upper bound.")
                     Exit Sub
                 End If
-                lowerint = cmbVariable1.SelectedIndex
+                VariableIndex = cmbVariable1.SelectedIndex
                 ' Sample size is all cases of the variable, not just those inside the limits.
-                samplesize = MyHeader.VariableInfo(lowerint).TotalCases
+                samplesize = MyHeader.VariableInfo(VariableIndex).TotalCases
 
-                count = MyData1.ReadRange(count, lowerint, _
+                count = MyData1.ReadRange(count, VariableIndex, _
                            lower, upper)
 
             Else

@@ -75,8 +75,8 @@ Public Class frmPowerMean
         Dim Amean, mean As Double
         Dim stddev, sigLevel As Double
         Dim n As Integer
-        Dim power As Double
-        Dim Avar, z, mean2, bottom As Double
+        Dim beta As Double
+        Dim StdError, z, mean2, bottom As Double
         Dim WhichTail As Integer
         Dim shift As Double
         Dim i As Integer
@@ -114,7 +114,7 @@ Public Class frmPowerMean
 
             ' Standard error of the mean, e.g. stddev 10 and n 25 give 2. An n of zero yields
             ' infinity and a negative n yields NaN rather than an exception.
-            Avar = stddev / Math.Sqrt(n)
+            StdError = stddev / Math.Sqrt(n)
 
             ' With one tail, the sign of shift picks the side. With two tails, sigLevel is split
             ' in half.
@@ -128,9 +128,9 @@ Public Class frmPowerMean
                 zz = NormalDev(sigLevel / 2)
             End If
 
-            ' Cut-off mean, zz standard errors from the hypothesized mean: mean 100, Avar 2 and zz
-            ' 1.645 give 103.29.
-            mean2 = mean + zz * Avar
+            ' Cut-off mean, zz standard errors from the hypothesized mean: mean 100, StdError 2 and
+            ' zz 1.645 give 103.29.
+            mean2 = mean + zz * StdError
 
             Select Case WhichTail
 
@@ -139,27 +139,27 @@ Public Class frmPowerMean
                         ' A shift of 1 on mean 100 gives 100 through 105 for five iterations.
                         mean_star = shift * i + mean
 
-                        z = (mean2 - mean_star) / Avar
+                        z = (mean2 - mean_star) / StdError
                         ' Beta is the area on the accepting side of the cut-off: below an upper
                         ' cut-off, above a lower one. ShowPower reports it under Beta and 1
                         ' minus it under Power.
-                        power = gauss(z)
-                        If shift < 0 Then power = 1.0 - power
+                        beta = gauss(z)
+                        If shift < 0 Then beta = 1.0 - beta
 
                         results(i, 0) = mean_star
-                        results(i, 1) = power
+                        results(i, 1) = beta
 
                         ' Stops once the value is within 1e-8 of 0 or 1. ShowPower repeats the
                         ' same test so it stops on the same row; the two thresholds must stay
                         ' equal or rows of zeros would be shown.
-                        If power > 0.99999999 Or (1.0 - power) > 0.99999999 Then
+                        If beta > 0.99999999 Or (1.0 - beta) > 0.99999999 Then
                             Exit For
                         End If
                     Next i
 
                 Case 2
 
-                    bottom = (Amean - zz * Avar)
+                    bottom = (Amean - zz * StdError)
 
                     For i = 0 To iterations
 
@@ -167,13 +167,13 @@ Public Class frmPowerMean
 
                         ' Beta is the area between the lower cut-off mean2 and the upper one,
                         ' bottom.
-                        z = (mean2 - mean_star) / Avar
-                        power = gauss((bottom - mean_star) / Avar) - gauss(z)
+                        z = (mean2 - mean_star) / StdError
+                        beta = gauss((bottom - mean_star) / StdError) - gauss(z)
 
                         results(i, 0) = mean_star
-                        results(i, 1) = power
+                        results(i, 1) = beta
 
-                        If power > 0.99999999 Or (1.0 - power) > 0.99999999 Then
+                        If beta > 0.99999999 Or (1.0 - beta) > 0.99999999 Then
                             Exit For
                         End If
 

@@ -18,7 +18,7 @@ Public Class frmPowerPropor
     Dim MyDataset As DataSet
     Dim results(,) As Double
     Dim iterations As Integer
-    Private Sub frmPowerMean_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPowerPropor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         txtWhichTail.Text = "1"
         txtSignificance.Text = ".05"
         txtIterations.Text = "5"
