@@ -164,7 +164,7 @@ Public Class frmKruskalWallis
         Dim sumcol() As Double
         Dim value As Double
         Dim sum As Double
-        Dim temp1, H, chi As Double
+        Dim temp1, H, correction As Double
         Try
             NumVar = lstSelected.Items.Count
 
@@ -243,9 +243,9 @@ Public Class frmKruskalWallis
             Next
 
             ' With N = 15 this is 48.
-            chi = 3 * (Total + 1)
+            correction = 3 * (Total + 1)
 
-            H = temp1 * sum - chi
+            H = temp1 * sum - correction
 
             txtN.Text = String.Format("{0,12}", Total)
             txtDOF.Text = String.Format("{0,12}", (NumVar - 1))

@@ -41,8 +41,8 @@ Public Class frmOneWayAnova
         Dim kk As Integer, count As Integer, mdef As Integer
         Dim ssd As Double, ss As Double, avg As Double, vartest As Double
         Dim varssd As Double, varss As Double = 0
-        Dim varavg As Double
-        Dim varsize As Double, varmse As Double
+        Dim grandTotal As Double
+        Dim groupVariance As Double, varmse As Double
         Dim varn As Double
         ' This local Boolean hides the form-level Integer ADFlag for the whole handler.
         Dim ADFlag As Boolean
@@ -77,7 +77,7 @@ Public Class frmOneWayAnova
                 'loop for mean and stddev
                 count = MyHeader.VariableInfo(k).TotalCases
                 avg = MyHeader.VariableInfo(k).Sum
-                varavg = varavg + avg
+                grandTotal = grandTotal + avg
                 vartest = MyHeader.VariableInfo(k).SS
                 varss = varss + vartest
                 ' avg holds the variable's raw sum here, not a mean, so this adds sum squared over
@@ -89,11 +89,11 @@ Public Class frmOneWayAnova
                 means(kk + 1) = avg / count
                 means(kk + 2) = count
                 mdef = ComputeStdDev(vartest, avg, count, ssd, ss)
-                ' varsize is assigned only when ComputeStdDev returns 1.
-                If (mdef = 1) Then varsize = ssd * ssd
+                ' groupVariance is assigned only when ComputeStdDev returns 1.
+                If (mdef = 1) Then groupVariance = ssd * ssd
                 means(kk + 3) = ssd
-                varmse = varmse + varsize * (count - 1)
-                varssd = varssd + (count - 1) * Math.Log10(varsize)
+                varmse = varmse + groupVariance * (count - 1)
+                varssd = varssd + (count - 1) * Math.Log10(groupVariance)
                 pterm = pterm + 1 / (count - 1)
             Next i
             dof = CaseCount - NumberSelected
@@ -117,11 +117,11 @@ Public Class frmOneWayAnova
             avg = avg / NumberSelected
 
             'compute statistics
-            Answers(1) = ssm2 - (varavg * varavg / CaseCount)
+            Answers(1) = ssm2 - (grandTotal * grandTotal / CaseCount)
             ' Total SS is the summed SS values less the grand total squared over the case count.
             ' In the example, raw sums of squares 14 and 77 give 91 - 73.5 = 17.5. That makes the
             ' error SS 4, the error DOF 4, and F = 13.5 / 1 = 13.5.
-            Answers(0) = varss - ((varavg * varavg) / CaseCount)
+            Answers(0) = varss - ((grandTotal * grandTotal) / CaseCount)
             Answers(2) = Answers(0) - Answers(1)
             Answers(3) = NumberSelected - 1
             Answers(4) = dof

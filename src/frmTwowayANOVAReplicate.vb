@@ -33,8 +33,8 @@ Public Class frmTwowayANOVAReplicate
 
         Try
 
-            Dim ThisVar, VarNum, VarIx, LastRep, Cases, i, j, k As Integer
-            Dim TreatAdjust, total, rowtotal, SST, SSE, pct, coltotal, grandtotal, grandmean, x As Double
+            Dim CasesPerVariable, VarNum, VarIx, LastRep, Cases, i, j, k As Integer
+            Dim RowBlocks, total, rowtotal, ColumnTerm, RawSumSq, CellTerm, RowTerm, grandtotal, grandmean, x As Double
 
             Dim MaxFreqs As Integer = 21
 
@@ -51,10 +51,10 @@ Public Class frmTwowayANOVAReplicate
             ReDim VariableIndexes(NumberSelected)
 
             'SETUP VARIABLE INDEXES
-            SetupVariableIndexes(ThisVar, means, NumberSelected, VariableIndexes)
+            SetupVariableIndexes(CasesPerVariable, means, NumberSelected, VariableIndexes)
 
             'ERROR IF NOT AT LEAST 2 VARIABLES SELECTED
-            If NumberSelected < 2 Or (ThisVar Mod LastRep <> 0) Then
+            If NumberSelected < 2 Or (CasesPerVariable Mod LastRep <> 0) Then
                 MessageBox.Show("Error: 1) You must select more than one variable and 2) cases must be evenly divided by replicates", "Input Error")
                 Exit Sub
             End If
@@ -63,18 +63,18 @@ Public Class frmTwowayANOVAReplicate
             ReDim ColAdjust((NumberSelected + 1 + (NumberSelected + 1)) * 2)
             ' Holds one cell's per-column totals, indexed from 1, and is cleared after each row
             ' block.
-            ReDim RepAdjust(NumberSelected * ThisVar)
+            ReDim RepAdjust(NumberSelected * CasesPerVariable)
 
             VarIx = 0
             Cases = 0
             rowtotal = 0
             grandmean = 0
-            coltotal = 0
+            RowTerm = 0
             ' Number of row blocks r. For example, 12 cases with 3 per replicate gives 4 rows.
-            TreatAdjust = ThisVar / LastRep 'replicates
+            RowBlocks = CasesPerVariable / LastRep 'replicates
 
             'FOR EACH ROW with REPLICATES
-            For i = 0 To TreatAdjust - 1
+            For i = 0 To RowBlocks - 1
 
                 'FOR EACH REPLICATE IN BLOCK
                 total = 0
@@ -94,7 +94,7 @@ Public Class frmTwowayANOVAReplicate
                         RepAdjust(k) += x
                         ' Raw sum of squares of every value, which becomes the total SS once the
                         ' correction is taken off.
-                        SSE += x * x
+                        RawSumSq += x * x
                         ColAdjust(k) += x
                     Next
                     ' Cases moves once per file row, so every variable in a row is read at the
@@ -106,47 +106,46 @@ Public Class frmTwowayANOVAReplicate
                 For j = 1 To NumberSelected
                     ' Cell term: the sum of cell total squared over n. Clearing each cell here
                     ' lets the next block start from zero.
-                    pct += RepAdjust(j) * RepAdjust(j) / (LastRep)
+                    CellTerm += RepAdjust(j) * RepAdjust(j) / (LastRep)
                     RepAdjust(j) = 0
                 Next
 
-                ' Row-block term: the block total squared over its n*c values, despite the
-                ' variable name.
-                coltotal += total * total / (LastRep * NumberSelected)
+                ' Row-block term: the block total squared over its n*c values.
+                RowTerm += total * total / (LastRep * NumberSelected)
             Next
 
             For i = 1 To NumberSelected
-                ' Column term: each column holds ThisVar values.
-                SST += ColAdjust(i) * ColAdjust(i) / ThisVar
+                ' Column term: each column holds CasesPerVariable values.
+                ColumnTerm += ColAdjust(i) * ColAdjust(i) / CasesPerVariable
             Next
 
             ReDim Answers(20)
 
             Dim SS As Double
 
-            'TOTAL DF
-            Dim df As Integer
+            'TOTAL VALUES
+            Dim TotalValues As Integer
 
-            ' df here is the total count of values N, not a degrees-of-freedom figure. SS/df is
-            ' the correction term; a grand total of 60 over 12 values gives 300.
-            df = ThisVar * NumberSelected
+            ' TotalValues is the total count of values N. SS/TotalValues is the correction term;
+            ' a grand total of 60 over 12 values gives 300.
+            TotalValues = CasesPerVariable * NumberSelected
             SS = grandtotal * grandtotal
 
-            Answers(0) = SSE - SS / df
-            Answers(10) = coltotal - SS / df
-            Answers(1) = SST - SS / df
+            Answers(0) = RawSumSq - SS / TotalValues
+            Answers(10) = RowTerm - SS / TotalValues
+            Answers(1) = ColumnTerm - SS / TotalValues
             ' Interaction = cells - columns - rows + correction.
-            Answers(15) = pct - SST - coltotal + SS / df
+            Answers(15) = CellTerm - ColumnTerm - RowTerm + SS / TotalValues
             ' Error SS is what remains of the total.
             Answers(2) = Answers(0) - Answers(10) - Answers(1) - Answers(15)
 
-            Answers(11) = TreatAdjust - 1
+            Answers(11) = RowBlocks - 1
             Answers(3) = NumberSelected - 1
-            Answers(16) = (TreatAdjust - 1) * (NumberSelected - 1)
+            Answers(16) = (RowBlocks - 1) * (NumberSelected - 1)
             ' c*(rn - r) = c*r*(n-1). With 3 columns, 12 cases and n=3 this is 3*(12-4)=24, and
             ' 2+3+6+24 equals the total DOF of 35.
-            Answers(4) = NumberSelected * (ThisVar - TreatAdjust)
-            Answers(5) = NumberSelected * ThisVar - 1
+            Answers(4) = NumberSelected * (CasesPerVariable - RowBlocks)
+            Answers(5) = NumberSelected * CasesPerVariable - 1
 
             Answers(12) = Answers(10) / Answers(11)
             Answers(6) = Answers(1) / Answers(3)
@@ -309,7 +308,7 @@ Public Class frmTwowayANOVAReplicate
         End If
     End Sub
 
-    Private Sub frmOneWayAnova_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmTwowayANOVAReplicate_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The caption carries the open file name, and that name is also used in the print title
         ' and the error log.

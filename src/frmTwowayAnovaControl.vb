@@ -46,17 +46,17 @@ Public Class frmTwowayAnovaControl
         'or find missing values and adjust afterward
         Dim Cases As Integer
         Dim j, k, ch As Integer
-        Dim Total As Double, correction As Double, overall As Double
+        Dim Total As Double, ColumnTerm As Double, overall As Double
         Dim n As Integer
         Dim Temp1 As Double
-        Dim TSS As Double
-        Dim c_adj As Double, r_ssq As Double, sw As Double, var As Double
+        Dim CellTerm As Double
+        Dim colSD As Double, r_ssq As Double, sw As Double, var As Double
         Dim result As Boolean
         Dim temp_num As Double
         Dim locate As Integer
         Dim t As Globals.Summary
         Dim val_col As Integer
-        Dim Berr As Double
+        Dim RawSumSq As Double
         Dim idx, ithis, r_index As Integer
         Dim r_adjust As Double
         Dim rowsUsed, answerElements As Integer
@@ -144,7 +144,7 @@ Public Class frmTwowayAnovaControl
                     ' RowSums holds one cell total per group and variable. Variable positions
                     ' start at 1.
                     RowSums(idx, ithis) += r_adjust
-                    Berr += r_adjust * r_adjust
+                    RawSumSq += r_adjust * r_adjust
                     ColAdjust(ithis) += r_adjust
                     ' Column sums sit at positions 1 to NumberSelected and column sums of squares
                     ' at ithis * NumberSelected + 1, which is always above NumberSelected, so the
@@ -172,23 +172,23 @@ Public Class frmTwowayAnovaControl
             For b As Integer = 0 To k - 1
                 overall += RepAdjust(b).sum
                 For ithis = 1 To NumberSelected
-                    ' TSS is the sum of squared cell totals over each group's row count, not the
-                    ' total sum of squares; it is used only in the interaction term.
-                    TSS += (RowSums(b, ithis) * RowSums(b, ithis)) / RepAdjust(b).count
+                    ' CellTerm is the sum of squared cell totals over each group's row count; it is
+                    ' used only in the interaction term.
+                    CellTerm += (RowSums(b, ithis) * RowSums(b, ithis)) / RepAdjust(b).count
                 Next
                 ' sw adds, for each group, the squared group total over that group's number of
                 ' values (rows times variables).
                 sw += (RepAdjust(b).sum * RepAdjust(b).sum) / (RepAdjust(b).count * NumberSelected)
             Next
             For ithis = 1 To NumberSelected
-                correction += (ColAdjust(ithis) * ColAdjust(ithis)) / Cases
-                ch = ComputeStdDev(ColAdjust(ithis * NumberSelected + 1), ColAdjust(ithis), Cases, c_adj, var)
+                ColumnTerm += (ColAdjust(ithis) * ColAdjust(ithis)) / Cases
+                ch = ComputeStdDev(ColAdjust(ithis * NumberSelected + 1), ColAdjust(ithis), Cases, colSD, var)
                 ' From here on this slot holds the column's standard deviation, not its sum of
                 ' squares; hold reads it back as SD below.
-                ColAdjust(ithis * NumberSelected + 1) = c_adj
+                ColAdjust(ithis * NumberSelected + 1) = colSD
                 ' pooled variance and summed log variances for Bartlett's test of the columns
-                PooledVar += c_adj * c_adj / NumberSelected
-                SumLogVar += Log(c_adj * c_adj)
+                PooledVar += colSD * colSD / NumberSelected
+                SumLogVar += Log(colSD * colSD)
             Next
 
             temp_num = k
@@ -245,11 +245,11 @@ Public Class frmTwowayAnovaControl
             'row significance tests are all tested against same error
             'col significance tests are all tested against same error
 
-            Answers(0) = Berr - (overall * overall) / n      'SSQT
-            Answers(1) = correction - (overall * overall) / n 'SSQ treat
+            Answers(0) = RawSumSq - (overall * overall) / n      'SSQT
+            Answers(1) = ColumnTerm - (overall * overall) / n 'SSQ treat
             Answers(10) = sw - (overall * overall) / n        'SSQ row
             'compute interaction SSQs
-            Answers(15) = TSS - correction - sw + (overall * overall) / n
+            Answers(15) = CellTerm - ColumnTerm - sw + (overall * overall) / n
             Answers(2) = Answers(0) - Answers(10) - Answers(1) - Answers(15)   'Serr
             Answers(11) = temp_num - 1
             Answers(3) = NumberSelected - 1
@@ -501,7 +501,7 @@ Public Class frmTwowayAnovaControl
         End If
     End Sub
 
-    Private Sub frmOneWayAnova_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmTwowayAnovaControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = Me.Text & ":   " & CurrentFile
         If CurrentFile = "" Then
             MessageBox.Show("No file is currently open." & vbCrLf & _
