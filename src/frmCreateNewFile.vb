@@ -36,8 +36,8 @@ Public Class frmCreateNewFile
             End If
             MessageBox.Show("Data file created successfully")
 
-        Catch errPrint As Exception
-            MessageBox.Show("File creation error: " & errPrint.Message, "Process Error")
+        Catch ex As Exception
+            MessageBox.Show("File creation error: " & ex.Message, "Process Error")
         End Try
 
     End Sub
@@ -63,10 +63,10 @@ Public Class frmCreateNewFile
             strEntered = strEntered & ".hdr"
         Else
             ' some user-defined extension has been entered, force to HDR
-            Dim leftStr As String = strEntered.Substring(periodPos)
+            Dim extensionPart As String = strEntered.Substring(periodPos)
             ' The substring runs from the first period to the end, so this drops everything after
             ' the first period, e.g. "survey.v2.txt" becomes "survey.hdr".
-            strEntered = strEntered.Replace(leftStr, ".hdr")
+            strEntered = strEntered.Replace(extensionPart, ".hdr")
         End If
 
         ' The create handler writes to DataPath & CurrentFile, which is updated only when this

@@ -32,7 +32,7 @@ Public Class frmImportTabSeparatedVariables
     ''' </summary>
     Private Sub btnFileOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFileOpen.Click
 
-        Dim b, FileLen As Integer
+        Dim b, LastSlash As Integer
 
         ImportPath = DataPath
         With OpenFileDialog1
@@ -46,9 +46,9 @@ Public Class frmImportTabSeparatedVariables
             ImportFileName = OpenFileDialog1.FileName
             ' The path is split at the last backslash, so "C:\data\x.txt" gives ImportPath
             ' "C:\data\" and ImportFileName "x.txt".
-            FileLen = ImportFileName.LastIndexOf("\")
-            ImportPath = ImportFileName.Substring(0, FileLen + 1)
-            ImportFileName = ImportFileName.Substring(FileLen + 1)
+            LastSlash = ImportFileName.LastIndexOf("\")
+            ImportPath = ImportFileName.Substring(0, LastSlash + 1)
+            ImportFileName = ImportFileName.Substring(LastSlash + 1)
             VarCount = ExtractVariableNames()
             lblVarCount.Text = "Variables Found in File: " & "(" & VarCount & ")"
             ' The upper bound is VarCount, which leaves one slot more than the names copied below.

@@ -146,7 +146,7 @@ Public Class frmMovingAverage
             ' The list and chart are refreshed only when DoMovingAverage returns 1.
             returnFlag = DoMovingAverage(x, MovingAverage, cases, term)
             If returnFlag = 1 Then
-                FillComboBox(cases)
+                FillResultList(cases)
                 DoGraphMovingAverage(cases)
                 Me.Refresh()
             Else
@@ -160,9 +160,9 @@ Public Class frmMovingAverage
     End Sub
 
     ''' <summary>
-    ''' Writes one row per case into lstMovingAve, not the combo box.
+    ''' Writes one row per case into lstMovingAve.
     ''' </summary>
-    Private Sub FillComboBox(ByVal n As Integer)
+    Private Sub FillResultList(ByVal n As Integer)
         Dim tempstring As String, i As Integer
         lstMovingAve.Items.Clear()
         For i = 0 To n - 1

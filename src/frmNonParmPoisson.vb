@@ -15,7 +15,7 @@ Public Class frmNonParmPoisson
     Dim index1, index2 As Integer
     Dim n1, n2 As Integer
     Dim deviation() As Double
-    Dim x(), actualFreq() As Double
+    Dim x(), observedCum() As Double
     Dim mean, sd As Double
     Dim expectedCum() As Double
     Dim Zs() As Double
@@ -107,7 +107,7 @@ Public Class frmNonParmPoisson
             txtSD.Text = (Format(sd, "#.000000"))
 
             ReDim deviation(n1 - 1)
-            ReDim x(n1 - 1), actualFreq(n1 - 1), expectedCum(n1 - 1), Zs(n1 - 1)
+            ReDim x(n1 - 1), observedCum(n1 - 1), expectedCum(n1 - 1), Zs(n1 - 1)
             Dim obsp As Double = 1 / n1
             For i = 0 To n1 - 1
                 x(i) = MyData.ReadOneValue(SelectedVar, i, 1)
@@ -129,10 +129,10 @@ Public Class frmNonParmPoisson
                 ' their total. For example, frequencies 2, 3 and 5 (total 10) give 0.2, 0.5 and
                 ' 1.0.
                 cum = cum + obsp * x(i)
-                actualFreq(i) = cum
+                observedCum(i) = cum
                 ' Row i stands for the event count X = i, so it is compared with the Poisson
                 ' cumulative probability for the same count.
-                deviation(i) = actualFreq(i) - ProbList(i).CumProb
+                deviation(i) = observedCum(i) - ProbList(i).CumProb
                 ' With >=, a tie moves index2 to the later row. ShowResults marks every row equal
                 ' to dMax.
                 If Math.Abs(deviation(i)) >= dMax Then
@@ -165,7 +165,7 @@ Public Class frmNonParmPoisson
 
         For i = 0 To n1 - 1
             info = String.Format("{0, 5} {1, 12} {2, 12} {3, 12} {4, 12} {5, 12}", _
-                Format(i, "#####0"), Format(x(i), "#.0000000"), Format(actualFreq(i), "#.0000000"), _
+                Format(i, "#####0"), Format(x(i), "#.0000000"), Format(observedCum(i), "#.0000000"), _
                 Format(ProbList(i).Prob, "#.0000000"), _
                 Format(ProbList(i).CumProb, "#.0000000"), _
                 Format(Math.Abs(deviation(i)), "#.0000000"))

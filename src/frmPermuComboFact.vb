@@ -77,10 +77,10 @@ Public Class frmPermuComboFact
                 End If
 
             End If
-        Catch SystemException As System.Exception
+        Catch ex As System.Exception
             Dim LogError As New clsErrorLog
-            System.Windows.Forms.MessageBox.Show("Error: " & SystemException.Message, "Process Error")
-            LogError.WriteLogFile(SystemException.Message & " PFC format error, file = " & Globals.CurrentFile)
+            System.Windows.Forms.MessageBox.Show("Error: " & ex.Message, "Process Error")
+            LogError.WriteLogFile(ex.Message & " PFC format error, file = " & Globals.CurrentFile)
         End Try
 
         ' If formatting failed, the box still holds the previous result, so that text is returned.
