@@ -208,7 +208,7 @@ Public Class clsGraph
             j = n * nPoints
             fast = False
             Dim NumSub As Integer
-            NumSub = 0 'ProTeanDefault
+            NumSub = 0 'ProEssentials default
 
             Dim idx As Integer = 0
 

@@ -413,7 +413,7 @@ Public Class frmOneWayAnova
         MyColumn.Unique = False
         MyDataTable.Columns.Add(MyColumn)
 
-        'bind to datarid
+        'bind to DataGrid
         MyDataset = New DataSet
         MyDataset.Tables.Add(MyDataTable)
         ' "FileData" must match the name given to MyDataTable at its declaration, or the binding

@@ -659,7 +659,7 @@ Public Class frmTwowayAnovaControl
         TextCol3.Width = 90
 
         tablestyle.GridColumnStyles.Add(TextCol3)
-        'Need to set PreferrdColumnsWidth to control width, not tablestyle
+        'Need to set PreferredColumnWidth to control width, not tablestyle
         'The table style is just added to the tablestyles collection
         DataGrid1.TableStyles.Add(tablestyle)
     End Sub
