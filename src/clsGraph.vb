@@ -282,8 +282,8 @@ Public Class clsGraph
             pe3d01.PeData.Points = DoGraph.Points
             ' Put all the data into the graph
             For i = 0 To DoGraph.Points - 1
-                pe3d01.PeData.X(0, i) = CSng(DoGraph.pMyXData(i))
-                pe3d01.PeData.Y(0, i) = CSng(DoGraph.pMyYData(i))
+                pe3d01.PeData.X(0, i) = DoGraph.pMyXData(i)
+                pe3d01.PeData.Y(0, i) = DoGraph.pMyYData(i)
                 ' Z is fixed at 1, so all points lie in one plane and only X and Y vary.
                 pe3d01.PeData.Z(0, i) = 1
             Next i

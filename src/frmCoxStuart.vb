@@ -46,7 +46,6 @@ Public Class frmCoxStuart
     ''' </summary>
     Private Sub btnCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalc.Click
         Dim Prob As Double
-        Dim tempstring As String            'temporary string
         Dim x As Integer
         Dim Nd As Integer
         Dim Nu As Integer
@@ -109,9 +108,7 @@ Public Class frmCoxStuart
                 n = Nz
             End If
             Prob = ProbList(Math.Abs(n)).CumProb
-            tempstring = "P(K <= " & n.ToString & " | " & Nu.ToString & ", 0.50):"
-
-            lblProb.Text = tempstring
+            lblProb.Text = "P(K <= " & n.ToString & " | " & Nu.ToString & ", 0.50):"
             txtZ.Text = String.Format("{0,12}", Format(z, "###.00000000"))
             txtZProb.Text = String.Format("{0,12}", Format(1 - gauss(z), "###.00000000"))
             txtProb.Text = String.Format("{0,12}", Format(Prob, "#.00000000"))

@@ -74,7 +74,6 @@ Public Class frmExportCSV
     End Function
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
-        Dim Status As Integer
         With SaveFileDialog1
             .CheckFileExists = False
             .Filter = "Comma Separated files|*.csv|All Files|*.*"
@@ -82,9 +81,8 @@ Public Class frmExportCSV
             .FileName = txtOutputFileName.Text
             If .ShowDialog = System.Windows.Forms.DialogResult.OK Then
                 OutputFileName = .FileName
-                Status = SaveCSV()
                 ' SaveCSV returns 0 on success and -1 after it has already shown the error.
-                If Status = 0 Then
+                If SaveCSV() = 0 Then
                     MessageBox.Show("CSV file written successfully")
                 Else
                     MessageBox.Show("Error Writing file")

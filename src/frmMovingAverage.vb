@@ -115,7 +115,7 @@ Public Class frmMovingAverage
     End Sub
 
     Private Sub btnCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalc.Click
-        Dim i As Integer, tee As Double, returnFlag As Integer, j As Integer
+        Dim i As Integer, tee As Double, j As Integer
         Try
             j = cmbVariables.SelectedIndex
             lblVariable.Text = cmbVariables.Text
@@ -144,8 +144,7 @@ Public Class frmMovingAverage
             Next
 
             ' The list and chart are refreshed only when DoMovingAverage returns 1.
-            returnFlag = DoMovingAverage(x, MovingAverage, cases, term)
-            If returnFlag = 1 Then
+            If DoMovingAverage(x, MovingAverage, cases, term) = 1 Then
                 FillResultList(cases)
                 DoGraphMovingAverage(cases)
                 Me.Refresh()
