@@ -77,11 +77,11 @@ Public Class frmCoxStuart
             Nz = 0
             Nd = 0
             For i As Integer = 0 To x - 1
-                Group1(i) = MyData.ReadOneValue(VariableColumn, i, 1)
-                Group2(i) = MyData.ReadOneValue(VariableColumn, i + n, 1)
+                Group1(i) = MyData.ReadOneValue(VariableColumn, i, EXCLUDEMISSINGDATA)
+                Group2(i) = MyData.ReadOneValue(VariableColumn, i + n, EXCLUDEMISSINGDATA)
                 ' A pair where either value equals 1.0E-308, or a tied pair, is skipped and is not
                 ' counted in Nu, Nz or Nd.
-                If Group1(i) = 1.0E-308 Or Group2(i) = 1.0E-308 Or Group2(i) = Group1(i) Then Continue For
+                If Group1(i) = MISSING Or Group2(i) = MISSING Or Group2(i) = Group1(i) Then Continue For
                 Nu = Nu + 1
                 If Group2(i) > Group1(i) Then
                     Nz = Nz + 1

@@ -49,7 +49,7 @@ Public Class frmExportCSV
                 For i = 0 To rows - 1
                     Dim j As Integer
                     For j = 0 To CurrentFileHeader.VariableCount - 1
-                        Value = If(i < CurrentFileHeader.CaseCount(j), Convert.ToString(CurrentFileData.ReadOneValue(j, i, 0)), "")
+                        Value = If(i < CurrentFileHeader.CaseCount(j), Convert.ToString(CurrentFileData.ReadOneValue(j, i, INCLUDEMISSINGDATA)), "")
 
                         If CurrentExportType = ExportType.TAB Then
                             Print(FileID, Value + vbTab)

@@ -194,7 +194,7 @@ Public Class frmKruskalWallis
 
             For i = 0 To NumVar - 1
                 For j = 0 To casecount(i) - 1
-                    number(i, j) = MyData.ReadOneValue(SelectedVars(i), j, 1)
+                    number(i, j) = MyData.ReadOneValue(SelectedVars(i), j, EXCLUDEMISSINGDATA)
                     ' k runs on across groups, so raw ends up holding all N values.
                     raw(k) = number(i, j)
                     k = k + 1

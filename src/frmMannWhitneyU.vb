@@ -179,12 +179,12 @@ Public Class frmMannWhitneyU
             ReDim combo(n1 + n2 - 1, 1)
 
             For i = 0 To n1 - 1
-                x1(i) = MyData.ReadOneValue(index1, i, 1)
+                x1(i) = MyData.ReadOneValue(index1, i, EXCLUDEMISSINGDATA)
                 raw(i) = x1(i)
             Next i
 
             For i = 0 To n2 - 1
-                x2(i) = MyData.ReadOneValue(index2, i, 1)
+                x2(i) = MyData.ReadOneValue(index2, i, EXCLUDEMISSINGDATA)
                 raw(i + n1) = x2(i)
             Next i
 

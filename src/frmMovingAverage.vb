@@ -140,7 +140,7 @@ Public Class frmMovingAverage
             End If
             tee = CDbl(term)
             For i = 0 To cases - 1
-                MyData.ReadOneVariable(x, j, 1)
+                MyData.ReadOneVariable(x, j, EXCLUDEMISSINGDATA)
             Next
 
             ' The list and chart are refreshed only when DoMovingAverage returns 1.

@@ -110,7 +110,7 @@ Public Class frmNonParmPoisson
             ReDim x(n1 - 1), observedCum(n1 - 1), expectedCum(n1 - 1), Zs(n1 - 1)
             Dim obsp As Double = 1 / n1
             For i = 0 To n1 - 1
-                x(i) = MyData.ReadOneValue(SelectedVar, i, 1)
+                x(i) = MyData.ReadOneValue(SelectedVar, i, EXCLUDEMISSINGDATA)
             Next
 
             dMax = 0

@@ -86,7 +86,7 @@ Public Class frmTwowayANOVAReplicate
                         VarNum = VariableIndexes(k - 1)
 
                         'READ A DATA VALUE
-                        x = MyData.ReadOneValue(VarNum, Cases, 1)
+                        x = MyData.ReadOneValue(VarNum, Cases, EXCLUDEMISSINGDATA)
 
                         total += x
 

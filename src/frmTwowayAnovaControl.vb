@@ -113,11 +113,11 @@ Public Class frmTwowayAnovaControl
                 r_ssq = 0.0#
                 ' A missing control value or measurement skips the whole row before it is counted
                 ' in Cases or joins any group.
-                r_adjust = MyData.ReadOneValue(val_col, b, 1)
+                r_adjust = MyData.ReadOneValue(val_col, b, EXCLUDEMISSINGDATA)
                 For ithis = 1 To NumberSelected
-                    If MyData.ReadOneValue(VariableIndexes(ithis - 1), b, 1) = 1.0E-308 Then r_adjust = 1.0E-308
+                    If MyData.ReadOneValue(VariableIndexes(ithis - 1), b, EXCLUDEMISSINGDATA) = MISSING Then r_adjust = MISSING
                 Next
-                If r_adjust = 1.0E-308 Then
+                If r_adjust = MISSING Then
                     Continue For
                 End If
                 Cases = Cases + 1
@@ -139,7 +139,7 @@ Public Class frmTwowayAnovaControl
                 End If
                 For ithis = 1 To NumberSelected
                     r_index = VariableIndexes(ithis - 1)
-                    r_adjust = MyData.ReadOneValue(r_index, b, 1)
+                    r_adjust = MyData.ReadOneValue(r_index, b, EXCLUDEMISSINGDATA)
                     RepAdjust(idx).sum += r_adjust
                     ' RowSums holds one cell total per group and variable. Variable positions
                     ' start at 1.
