@@ -146,13 +146,13 @@ Public Class clsGraph
         ' A new graph replaces the window opened for the previous one.
         CloseMe()
         Select Case mGraphStyle
-            Case 1:
+            Case GRAPH2D:
                 MyStackedGraph = New frmStackedBar
                 MyStackedGraph.Show()
-            Case 3
+            Case GRAPHLINE
                 MyStackedGraph = New frmStackedBar
                 MyStackedGraph.Show()
-            Case 4
+            Case GRAPHSCATTER
                 MyBarGraph = New frmBarGraph
                 MyBarGraph.Show()
         End Select
@@ -180,7 +180,7 @@ Public Class clsGraph
         Try
 
             ' Only Style 4 takes this branch; every other value draws the surface below.
-            If DoGraph.Style = 4 Then 'scatterplot
+            If DoGraph.Style = GRAPHSCATTER Then 'scatterplot
                 DoScatterPlot(pe3d01)
                 Exit Sub
             End If
