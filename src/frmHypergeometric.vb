@@ -70,8 +70,8 @@ Public Class frmHypergeometric
 				' skipped. After that, rows stop at the first outcome whose probability is at
 				' most 1E-8 or whose running total reaches 0.99999999. That last row is still
 				' kept, with its cumulative value forced to 1.
-				If EventProb <= 0.00000001 And CntY = 0 Then Continue For
-				If EventProb > 0.00000001 And CumProb < 0.99999999 Then
+				If EventProb <= PROBMIN And CntY = 0 Then Continue For
+				If EventProb > PROBMIN And CumProb < PROBMAX Then
 					MaxColumn += 1
 					ProbList(CntY).ThisEvent = I
 					ProbList(CntY).Prob = EventProb

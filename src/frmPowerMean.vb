@@ -152,7 +152,7 @@ Public Class frmPowerMean
                         ' Stops once the value is within 1e-8 of 0 or 1. ShowPower repeats the
                         ' same test so it stops on the same row; the two thresholds must stay
                         ' equal or rows of zeros would be shown.
-                        If beta > 0.99999999 Or (1.0 - beta) > 0.99999999 Then
+                        If beta > PROBMAX Or (1.0 - beta) > PROBMAX Then
                             Exit For
                         End If
                     Next i
@@ -173,7 +173,7 @@ Public Class frmPowerMean
                         results(i, 0) = mean_star
                         results(i, 1) = beta
 
-                        If beta > 0.99999999 Or (1.0 - beta) > 0.99999999 Then
+                        If beta > PROBMAX Or (1.0 - beta) > PROBMAX Then
                             Exit For
                         End If
 
@@ -211,7 +211,7 @@ Public Class frmPowerMean
             MyDataTable.Rows(j).Item(2) = String.Format("{0,20}", Format(1.0 - results(j, 1), "0.0000000"))
             MyDataTable.Rows(j).Item(3) = String.Format("{0,20}", Format(results(j, 1), "0.0000000"))
 
-            If results(j, 1) > 0.99999999 Or (1.0 - results(j, 1)) > 0.99999999 Then
+            If results(j, 1) > PROBMAX Or (1.0 - results(j, 1)) > PROBMAX Then
                 Exit For
             End If
 

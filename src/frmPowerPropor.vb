@@ -138,7 +138,7 @@ Public Class frmPowerPropor
                         results(i, 1) = beta
                         ' Stop once beta is within 1e-8 of 0 or 1. Rows past this point keep their
                         ' zero values, and ShowPower stops at the same test.
-                        If beta > 0.99999999 Or 1 - beta > 0.99999999 Then Exit For
+                        If beta > PROBMAX Or 1 - beta > PROBMAX Then Exit For
                     Next
                 Case 2
                     ' temp is negative here, so highcut is the lower cut-off and lowcut the upper.
@@ -150,7 +150,7 @@ Public Class frmPowerPropor
                         beta = gauss((lowcut - NewProp) / stderror) - gauss((highcut - NewProp) / stderror)
                         results(i, 0) = NewProp
                         results(i, 1) = beta
-                        If beta > 0.99999999 Or 1 - beta > 0.99999999 Then Exit For
+                        If beta > PROBMAX Or 1 - beta > PROBMAX Then Exit For
                     Next
 
 
@@ -180,7 +180,7 @@ Public Class frmPowerPropor
             MyDataTable.Rows(i)(3) = Ralvovan.Functions.FormatANumber(6, results(i, 1))
             ' This uses the same cutoff as the calculation loop, so the grid ends on the last
             ' computed row.
-            If results(i, 1) > 0.99999999 Or 1 - results(i, 1) > 0.99999999 Then Exit For
+            If results(i, 1) > PROBMAX Or 1 - results(i, 1) > PROBMAX Then Exit For
         Next
 
     End Sub
