@@ -258,7 +258,7 @@ Module Globals
     ''' <summary>
     ''' These values equal DOF_COL_MEAN, DOF_ROW_MEAN and DOF_INTER_MEAN.
     ''' </summary>
-    Public indices() As Integer = New Integer() {3, 11, 16}
+    Public indices() As Integer = New Integer() {DOF_COL_MEAN, DOF_ROW_MEAN, DOF_INTER_MEAN}
     ''' <summary>
     ''' Shared and changeable at run time, while ALPHA_05 and ALPHA_025 are fixed and do not follow
     ''' a change here.

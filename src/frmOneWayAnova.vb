@@ -64,7 +64,7 @@ Public Class frmOneWayAnova
             ReDim VariableIndexes(NumberSelected)
             Call SetupVariableIndexes(n, means, NumberSelected, VariableIndexes)
             ReDim ThisData(n + 1)
-            ReDim Answers(11 + NumberSelected * 4)
+            ReDim Answers(LAST_ONE + NumberSelected * 4)
 
             'now loop thru each variable and do calculations
             CaseCount = 0
@@ -111,45 +111,45 @@ Public Class frmOneWayAnova
             'computer grandmean
             avg = 0
             For k = 0 To NumberSelected - 1
-                Answers(11 + k) = means((k * 4) + 1)
+                Answers(LAST_ONE + k) = means((k * 4) + 1)
                 avg = avg + means((k * 4) + 1)
             Next k
             avg = avg / NumberSelected
 
             'compute statistics
-            Answers(1) = ssm2 - (grandTotal * grandTotal / CaseCount)
+            Answers(SUM_SQUARE_COLUMN) = ssm2 - (grandTotal * grandTotal / CaseCount)
             ' Total SS is the summed SS values less the grand total squared over the case count.
             ' In the example, raw sums of squares 14 and 77 give 91 - 73.5 = 17.5. That makes the
             ' error SS 4, the error DOF 4, and F = 13.5 / 1 = 13.5.
-            Answers(0) = varss - ((grandTotal * grandTotal) / CaseCount)
-            Answers(2) = Answers(0) - Answers(1)
-            Answers(3) = NumberSelected - 1
-            Answers(4) = dof
-            Answers(5) = CaseCount - 1
-            Answers(6) = Answers(1) / Answers(3)
-            Answers(7) = Answers(2) / Answers(4)
-            Answers(8) = Answers(6) / Answers(7)
-            CalcDist.DF1 = CType(Answers(3), Long)
-            CalcDist.DF2 = CType(Answers(4), Long)
-            CalcDist.Stat = Answers(8)
+            Answers(SUM_SQUARE_TOTAL) = varss - ((grandTotal * grandTotal) / CaseCount)
+            Answers(SUM_SQUARE_ERROR) = Answers(SUM_SQUARE_TOTAL) - Answers(SUM_SQUARE_COLUMN)
+            Answers(DOF_COL_MEAN) = NumberSelected - 1
+            Answers(DOF_ERROR) = dof
+            Answers(DOF_TOTAL) = CaseCount - 1
+            Answers(MEAN_SQ_COL) = Answers(SUM_SQUARE_COLUMN) / Answers(DOF_COL_MEAN)
+            Answers(MEAN_SQ_ERROR) = Answers(SUM_SQUARE_ERROR) / Answers(DOF_ERROR)
+            Answers(F_STAT) = Answers(MEAN_SQ_COL) / Answers(MEAN_SQ_ERROR)
+            CalcDist.DF1 = CType(Answers(DOF_COL_MEAN), Long)
+            CalcDist.DF2 = CType(Answers(DOF_ERROR), Long)
+            CalcDist.Stat = Answers(F_STAT)
             ADFlag = F_Distribution(CalcDist)
-            Answers(9) = CalcDist.Prob1
+            Answers(PROB) = CalcDist.Prob1
             ' 2.3026 is about ln 10, turning the base-10 logs above into natural logs.
-            Answers(10) = 2.3026 * (varn / pterm)
+            Answers(BARTLETT) = 2.3026 * (varn / pterm)
 
             'now put results in textboxes
             If (ADFlag) Then
-                txtTreatmentSS.Text = FormatANumber(4, Answers(1))
-                txtErrorSS.Text = FormatANumber(4, Answers(2))
-                txtTotalSS.Text = FormatANumber(4, Answers(0))
-                txtTreatmentDOF.Text = FormatANumber(0, Answers(3))
-                txtErrorDOF.Text = FormatANumber(0, Answers(4))
-                txtTotalDOF.Text = FormatANumber(0, Answers(5))
-                txtTreatmentMS.Text = FormatANumber(4, Answers(6))
-                txtErrorMS.Text = FormatANumber(4, Answers(7))
-                txtF.Text = FormatANumber(6, Answers(8))
-                txtProb.Text = FormatANumber(8, Answers(9))
-                txtBartlett.Text = FormatANumber(8, Answers(10))
+                txtTreatmentSS.Text = FormatANumber(4, Answers(SUM_SQUARE_COLUMN))
+                txtErrorSS.Text = FormatANumber(4, Answers(SUM_SQUARE_ERROR))
+                txtTotalSS.Text = FormatANumber(4, Answers(SUM_SQUARE_TOTAL))
+                txtTreatmentDOF.Text = FormatANumber(0, Answers(DOF_COL_MEAN))
+                txtErrorDOF.Text = FormatANumber(0, Answers(DOF_ERROR))
+                txtTotalDOF.Text = FormatANumber(0, Answers(DOF_TOTAL))
+                txtTreatmentMS.Text = FormatANumber(4, Answers(MEAN_SQ_COL))
+                txtErrorMS.Text = FormatANumber(4, Answers(MEAN_SQ_ERROR))
+                txtF.Text = FormatANumber(6, Answers(F_STAT))
+                txtProb.Text = FormatANumber(8, Answers(PROB))
+                txtBartlett.Text = FormatANumber(8, Answers(BARTLETT))
             End If
 
             'now need to compute post hoc tables: duncans, NKeuls, LSD and TUKEy

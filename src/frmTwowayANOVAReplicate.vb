@@ -131,85 +131,85 @@ Public Class frmTwowayANOVAReplicate
             TotalValues = CasesPerVariable * NumberSelected
             SS = grandtotal * grandtotal
 
-            Answers(0) = RawSumSq - SS / TotalValues
-            Answers(10) = RowTerm - SS / TotalValues
-            Answers(1) = ColumnTerm - SS / TotalValues
+            Answers(SUM_SQUARE_TOTAL) = RawSumSq - SS / TotalValues
+            Answers(SUM_SQUARE_ROW) = RowTerm - SS / TotalValues
+            Answers(SUM_SQUARE_COLUMN) = ColumnTerm - SS / TotalValues
             ' Interaction = cells - columns - rows + correction.
-            Answers(15) = CellTerm - ColumnTerm - RowTerm + SS / TotalValues
+            Answers(SUM_SQUARE_INTER) = CellTerm - ColumnTerm - RowTerm + SS / TotalValues
             ' Error SS is what remains of the total.
-            Answers(2) = Answers(0) - Answers(10) - Answers(1) - Answers(15)
+            Answers(SUM_SQUARE_ERROR) = Answers(SUM_SQUARE_TOTAL) - Answers(SUM_SQUARE_ROW) - Answers(SUM_SQUARE_COLUMN) - Answers(SUM_SQUARE_INTER)
 
-            Answers(11) = RowBlocks - 1
-            Answers(3) = NumberSelected - 1
-            Answers(16) = (RowBlocks - 1) * (NumberSelected - 1)
+            Answers(DOF_ROW_MEAN) = RowBlocks - 1
+            Answers(DOF_COL_MEAN) = NumberSelected - 1
+            Answers(DOF_INTER_MEAN) = (RowBlocks - 1) * (NumberSelected - 1)
             ' c*(rn - r) = c*r*(n-1). With 3 columns, 12 cases and n=3 this is 3*(12-4)=24, and
             ' 2+3+6+24 equals the total DOF of 35.
-            Answers(4) = NumberSelected * (CasesPerVariable - RowBlocks)
-            Answers(5) = NumberSelected * CasesPerVariable - 1
+            Answers(DOF_ERROR) = NumberSelected * (CasesPerVariable - RowBlocks)
+            Answers(DOF_TOTAL) = NumberSelected * CasesPerVariable - 1
 
-            Answers(12) = Answers(10) / Answers(11)
-            Answers(6) = Answers(1) / Answers(3)
-            Answers(17) = Answers(15) / Answers(16)
+            Answers(MEAN_SQ_ROW) = Answers(SUM_SQUARE_ROW) / Answers(DOF_ROW_MEAN)
+            Answers(MEAN_SQ_COL) = Answers(SUM_SQUARE_COLUMN) / Answers(DOF_COL_MEAN)
+            Answers(MEAN_SQ_INTER) = Answers(SUM_SQUARE_INTER) / Answers(DOF_INTER_MEAN)
             ' With one case per replicate the error DOF is 0, and these Double divisions give
             ' Infinity or NaN rather than throwing.
-            Answers(7) = Answers(2) / Answers(4)
+            Answers(MEAN_SQ_ERROR) = Answers(SUM_SQUARE_ERROR) / Answers(DOF_ERROR)
 
-            Answers(8) = Answers(6) / Answers(7)
+            Answers(F_STAT) = Answers(MEAN_SQ_COL) / Answers(MEAN_SQ_ERROR)
 
             ' CalcDist is reused for all three tests, so each F needs its DF1, DF2 and Stat set
             ' before its call.
-            CalcDist.DF1 = Answers(3)
-            CalcDist.DF2 = Answers(4)
-            CalcDist.Stat = Answers(8)
+            CalcDist.DF1 = Answers(DOF_COL_MEAN)
+            CalcDist.DF2 = Answers(DOF_ERROR)
+            CalcDist.Stat = Answers(F_STAT)
 
             Dim success As Boolean
 
             success = F_Distribution(CalcDist)
 
-            Answers(9) = CalcDist.Prob1
+            Answers(PROB) = CalcDist.Prob1
 
-            Answers(13) = Answers(12) / Answers(7)
+            Answers(F_STAT_ROW) = Answers(MEAN_SQ_ROW) / Answers(MEAN_SQ_ERROR)
 
-            CalcDist.DF1 = Answers(11)
-            CalcDist.DF2 = Answers(4)
-            CalcDist.Stat = Answers(13)
+            CalcDist.DF1 = Answers(DOF_ROW_MEAN)
+            CalcDist.DF2 = Answers(DOF_ERROR)
+            CalcDist.Stat = Answers(F_STAT_ROW)
 
             success = F_Distribution(CalcDist)
 
-            Answers(14) = CalcDist.Prob1
+            Answers(ROW_PROB) = CalcDist.Prob1
 
-            Answers(18) = Answers(17) / Answers(7)
+            Answers(F_STAT_INTER) = Answers(MEAN_SQ_INTER) / Answers(MEAN_SQ_ERROR)
 
-            CalcDist.DF1 = Answers(16)
-            CalcDist.DF2 = Answers(4)
-            CalcDist.Stat = Answers(18)
+            CalcDist.DF1 = Answers(DOF_INTER_MEAN)
+            CalcDist.DF2 = Answers(DOF_ERROR)
+            CalcDist.Stat = Answers(F_STAT_INTER)
 
             ' Only the result of this last call decides whether the table is filled in.
             success = F_Distribution(CalcDist)
 
-            Answers(19) = CalcDist.Prob1
+            Answers(INTER_PROB) = CalcDist.Prob1
 
             If success Then
-                txtTreatmentSS.Text = FormatANumber(4, Answers(1))
-                txtBlockSS.Text = FormatANumber(4, Answers(10))
-                txtInteractionSS.Text = FormatANumber(4, Answers(15))
-                txtErrorSS.Text = FormatANumber(4, Answers(2))
-                txtTotalSS.Text = FormatANumber(4, Answers(0))
-                txtTreatmentDOF.Text = FormatANumber(0, Answers(3))
-                txtBlockDOF.Text = FormatANumber(0, Answers(11))
-                txtInteractionDOF.Text = FormatANumber(0, Answers(16))
-                txtErrorDOF.Text = FormatANumber(0, Answers(4))
-                txtTotalDOF.Text = FormatANumber(0, Answers(5))
-                txtTreatmentMS.Text = FormatANumber(4, Answers(6))
-                txtBlockMS.Text = FormatANumber(4, Answers(12))
-                txtInteractionMS.Text = FormatANumber(4, Answers(17))
-                txtErrorMS.Text = FormatANumber(4, Answers(7))
-                txtF.Text = FormatANumber(6, Answers(8))
-                txtInteractionF.Text = FormatANumber(4, Answers(18))
-                txtBlockF.Text = FormatANumber(4, Answers(13))
-                txtProb.Text = FormatANumber(8, Answers(9))
-                txtBlockProb.Text = FormatANumber(8, Answers(14))
-                txtInteractionProb.Text = FormatANumber(4, Answers(19))
+                txtTreatmentSS.Text = FormatANumber(4, Answers(SUM_SQUARE_COLUMN))
+                txtBlockSS.Text = FormatANumber(4, Answers(SUM_SQUARE_ROW))
+                txtInteractionSS.Text = FormatANumber(4, Answers(SUM_SQUARE_INTER))
+                txtErrorSS.Text = FormatANumber(4, Answers(SUM_SQUARE_ERROR))
+                txtTotalSS.Text = FormatANumber(4, Answers(SUM_SQUARE_TOTAL))
+                txtTreatmentDOF.Text = FormatANumber(0, Answers(DOF_COL_MEAN))
+                txtBlockDOF.Text = FormatANumber(0, Answers(DOF_ROW_MEAN))
+                txtInteractionDOF.Text = FormatANumber(0, Answers(DOF_INTER_MEAN))
+                txtErrorDOF.Text = FormatANumber(0, Answers(DOF_ERROR))
+                txtTotalDOF.Text = FormatANumber(0, Answers(DOF_TOTAL))
+                txtTreatmentMS.Text = FormatANumber(4, Answers(MEAN_SQ_COL))
+                txtBlockMS.Text = FormatANumber(4, Answers(MEAN_SQ_ROW))
+                txtInteractionMS.Text = FormatANumber(4, Answers(MEAN_SQ_INTER))
+                txtErrorMS.Text = FormatANumber(4, Answers(MEAN_SQ_ERROR))
+                txtF.Text = FormatANumber(6, Answers(F_STAT))
+                txtInteractionF.Text = FormatANumber(4, Answers(F_STAT_INTER))
+                txtBlockF.Text = FormatANumber(4, Answers(F_STAT_ROW))
+                txtProb.Text = FormatANumber(8, Answers(PROB))
+                txtBlockProb.Text = FormatANumber(8, Answers(ROW_PROB))
+                txtInteractionProb.Text = FormatANumber(4, Answers(INTER_PROB))
             End If
 
         Catch ex As Exception

@@ -192,15 +192,15 @@ Public Class frmTwowayAnovaControl
             Next
 
             temp_num = k
-            answerElements = 20 + k
+            answerElements = LAST_ONE_COMPLEX + k
             ' Answers layout: 0 total SS, 5 total df; 1, 3, 6, 8 and 9 hold the column SS, df, MS,
             ' F and probability; 10-14 hold the same for rows and 15-19 for interaction; 2, 4 and
             ' 7 hold the error SS, df and MS. From position 20, three values per variable follow
             ' (header index, mean, SD).
-            ReDim Answers(20 + (k * (answerElements + 1) * 4))
+            ReDim Answers(LAST_ONE_COMPLEX + (k * (answerElements + 1) * 4))
             ReDim means(k * 4)
             ReDim hold(NumberSelected - 1)
-            idx = 20
+            idx = LAST_ONE_COMPLEX
 
             For ithis = 0 To NumberSelected - 1
                 hold(ithis).Who = VariableIndexes(ithis)
@@ -222,7 +222,7 @@ Public Class frmTwowayAnovaControl
             Next
             idx = 0
             ch = 20
-            idx = 20
+            idx = LAST_ONE_COMPLEX
             For ithis = 0 To NumberSelected - 1
                 Answers(idx + ithis * 3) = hold(ithis).Who
                 Answers(idx + (ithis * 3) + 1) = hold(ithis).Mean
@@ -245,72 +245,72 @@ Public Class frmTwowayAnovaControl
             'row significance tests are all tested against same error
             'col significance tests are all tested against same error
 
-            Answers(0) = RawSumSq - (overall * overall) / n      'SSQT
-            Answers(1) = ColumnTerm - (overall * overall) / n 'SSQ treat
-            Answers(10) = sw - (overall * overall) / n        'SSQ row
+            Answers(SUM_SQUARE_TOTAL) = RawSumSq - (overall * overall) / n      'SSQT
+            Answers(SUM_SQUARE_COLUMN) = ColumnTerm - (overall * overall) / n 'SSQ treat
+            Answers(SUM_SQUARE_ROW) = sw - (overall * overall) / n        'SSQ row
             'compute interaction SSQs
-            Answers(15) = CellTerm - ColumnTerm - sw + (overall * overall) / n
-            Answers(2) = Answers(0) - Answers(10) - Answers(1) - Answers(15)   'Serr
-            Answers(11) = temp_num - 1
-            Answers(3) = NumberSelected - 1
-            Answers(16) = (temp_num - 1) * (NumberSelected - 1)
+            Answers(SUM_SQUARE_INTER) = CellTerm - ColumnTerm - sw + (overall * overall) / n
+            Answers(SUM_SQUARE_ERROR) = Answers(SUM_SQUARE_TOTAL) - Answers(SUM_SQUARE_ROW) - Answers(SUM_SQUARE_COLUMN) - Answers(SUM_SQUARE_INTER)   'Serr
+            Answers(DOF_ROW_MEAN) = temp_num - 1
+            Answers(DOF_COL_MEAN) = NumberSelected - 1
+            Answers(DOF_INTER_MEAN) = (temp_num - 1) * (NumberSelected - 1)
             ' Error df is NumberSelected * (Cases - groups). With 3 variables, 12 rows and 4
             ' groups the df are columns 2, rows 3, interaction 6 and error 3 * 8 = 24, which sum
             ' to the total of 35.
-            Answers(4) = (NumberSelected * (Cases - temp_num))            'dof error
-            Answers(5) = (NumberSelected * Cases) - 1   'SD total = n-1
-            Answers(12) = Answers(10) / Answers(11)
-            Answers(6) = Answers(1) / Answers(3)              'MSQ treatments
+            Answers(DOF_ERROR) = (NumberSelected * (Cases - temp_num))            'dof error
+            Answers(DOF_TOTAL) = (NumberSelected * Cases) - 1   'SD total = n-1
+            Answers(MEAN_SQ_ROW) = Answers(SUM_SQUARE_ROW) / Answers(DOF_ROW_MEAN)
+            Answers(MEAN_SQ_COL) = Answers(SUM_SQUARE_COLUMN) / Answers(DOF_COL_MEAN)              'MSQ treatments
             'compute interaction MSQ
-            Answers(17) = Answers(15) / Answers(16)
-            Answers(7) = Answers(2) / Answers(4)              'MSQ error
-            Answers(8) = Answers(6) / Answers(7)              'F value
-            CalcDist.DF1 = CLng(Answers(3))               'dof treatments
-            CalcDist.DF2 = CLng(Answers(4))
-            CalcDist.Stat = Answers(8)
+            Answers(MEAN_SQ_INTER) = Answers(SUM_SQUARE_INTER) / Answers(DOF_INTER_MEAN)
+            Answers(MEAN_SQ_ERROR) = Answers(SUM_SQUARE_ERROR) / Answers(DOF_ERROR)              'MSQ error
+            Answers(F_STAT) = Answers(MEAN_SQ_COL) / Answers(MEAN_SQ_ERROR)              'F value
+            CalcDist.DF1 = CLng(Answers(DOF_COL_MEAN))               'dof treatments
+            CalcDist.DF2 = CLng(Answers(DOF_ERROR))
+            CalcDist.Stat = Answers(F_STAT)
             ' CalcDist is reused for all three tests, so DF1, DF2 and Stat must each be set before
             ' every call.
             result = F_Distribution(CalcDist)
-            Answers(9) = CalcDist.Prob1
+            Answers(PROB) = CalcDist.Prob1
 
             'compute block f
-            Answers(13) = Answers(12) / Answers(7)
-            CalcDist.DF1 = CLng(Answers(11))              'dof rows
-            CalcDist.DF2 = CLng(Answers(4))
-            CalcDist.Stat = Answers(13)
+            Answers(F_STAT_ROW) = Answers(MEAN_SQ_ROW) / Answers(MEAN_SQ_ERROR)
+            CalcDist.DF1 = CLng(Answers(DOF_ROW_MEAN))              'dof rows
+            CalcDist.DF2 = CLng(Answers(DOF_ERROR))
+            CalcDist.Stat = Answers(F_STAT_ROW)
             result = F_Distribution(CalcDist)
-            Answers(14) = CalcDist.Prob1
+            Answers(ROW_PROB) = CalcDist.Prob1
 
             'compute interaction f
-            Answers(18) = Answers(17) / Answers(7)
-            CalcDist.DF1 = CLng(Answers(16))       'dof treatments X rows
-            CalcDist.DF2 = CLng(Answers(4))
-            CalcDist.Stat = Answers(18)
+            Answers(F_STAT_INTER) = Answers(MEAN_SQ_INTER) / Answers(MEAN_SQ_ERROR)
+            CalcDist.DF1 = CLng(Answers(DOF_INTER_MEAN))       'dof treatments X rows
+            CalcDist.DF2 = CLng(Answers(DOF_ERROR))
+            CalcDist.Stat = Answers(F_STAT_INTER)
             result = F_Distribution(CalcDist)
-            Answers(19) = CalcDist.Prob1
+            Answers(INTER_PROB) = CalcDist.Prob1
 
             ' result comes only from the last, the interaction, F test.
             If result = True Then
-                txtTreatmentSS.Text = FormatANumber(4, Answers(1))
-                txtBlockSS.Text = FormatANumber(4, Answers(10))
-                txtInteractionSS.Text = FormatANumber(4, Answers(15))
-                txtErrorSS.Text = FormatANumber(4, Answers(2))
-                txtTotalSS.Text = FormatANumber(4, Answers(0))
-                txtTreatmentDOF.Text = FormatANumber(0, Answers(3))
-                txtBlockDOF.Text = FormatANumber(0, Answers(11))
-                txtInteractionDOF.Text = FormatANumber(0, Answers(16))
-                txtErrorDOF.Text = FormatANumber(0, Answers(4))
-                txtTotalDOF.Text = FormatANumber(0, Answers(5))
-                txtTreatmentMS.Text = FormatANumber(4, Answers(6))
-                txtBlockMS.Text = FormatANumber(4, Answers(12))
-                txtInteractionMS.Text = FormatANumber(4, Answers(17))
-                txtErrorMS.Text = FormatANumber(4, Answers(7))
-                txtF.Text = FormatANumber(6, Answers(8))
-                txtInteractionF.Text = FormatANumber(4, Answers(18))
-                txtBlockF.Text = FormatANumber(4, Answers(13))
-                txtProb.Text = FormatANumber(8, Answers(9))
-                txtBlockProb.Text = FormatANumber(8, Answers(14))
-                txtInteractionProb.Text = FormatANumber(4, Answers(19))
+                txtTreatmentSS.Text = FormatANumber(4, Answers(SUM_SQUARE_COLUMN))
+                txtBlockSS.Text = FormatANumber(4, Answers(SUM_SQUARE_ROW))
+                txtInteractionSS.Text = FormatANumber(4, Answers(SUM_SQUARE_INTER))
+                txtErrorSS.Text = FormatANumber(4, Answers(SUM_SQUARE_ERROR))
+                txtTotalSS.Text = FormatANumber(4, Answers(SUM_SQUARE_TOTAL))
+                txtTreatmentDOF.Text = FormatANumber(0, Answers(DOF_COL_MEAN))
+                txtBlockDOF.Text = FormatANumber(0, Answers(DOF_ROW_MEAN))
+                txtInteractionDOF.Text = FormatANumber(0, Answers(DOF_INTER_MEAN))
+                txtErrorDOF.Text = FormatANumber(0, Answers(DOF_ERROR))
+                txtTotalDOF.Text = FormatANumber(0, Answers(DOF_TOTAL))
+                txtTreatmentMS.Text = FormatANumber(4, Answers(MEAN_SQ_COL))
+                txtBlockMS.Text = FormatANumber(4, Answers(MEAN_SQ_ROW))
+                txtInteractionMS.Text = FormatANumber(4, Answers(MEAN_SQ_INTER))
+                txtErrorMS.Text = FormatANumber(4, Answers(MEAN_SQ_ERROR))
+                txtF.Text = FormatANumber(6, Answers(F_STAT))
+                txtInteractionF.Text = FormatANumber(4, Answers(F_STAT_INTER))
+                txtBlockF.Text = FormatANumber(4, Answers(F_STAT_ROW))
+                txtProb.Text = FormatANumber(8, Answers(PROB))
+                txtBlockProb.Text = FormatANumber(8, Answers(ROW_PROB))
+                txtInteractionProb.Text = FormatANumber(4, Answers(INTER_PROB))
                 txtBartlett.Text = FormatANumber(8, (Cases - 1) * (NumberSelected * Log(PooledVar) - SumLogVar) _
                     / (1 + (NumberSelected + 1) / (3.0 * NumberSelected * (Cases - 1))))
             End If
