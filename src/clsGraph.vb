@@ -146,13 +146,13 @@ Public Class clsGraph
         ' A new graph replaces the window opened for the previous one.
         CloseMe()
         Select Case mGraphStyle
-            Case 1:
+            Case GRAPH2D:
                 MyStackedGraph = New frmStackedBar
                 MyStackedGraph.Show()
-            Case 3
+            Case GRAPHLINE
                 MyStackedGraph = New frmStackedBar
                 MyStackedGraph.Show()
-            Case 4
+            Case GRAPHSCATTER
                 MyBarGraph = New frmBarGraph
                 MyBarGraph.Show()
         End Select
@@ -180,7 +180,7 @@ Public Class clsGraph
         Try
 
             ' Only Style 4 takes this branch; every other value draws the surface below.
-            If DoGraph.Style = 4 Then 'scatterplot
+            If DoGraph.Style = GRAPHSCATTER Then 'scatterplot
                 DoScatterPlot(pe3d01)
                 Exit Sub
             End If
@@ -208,7 +208,7 @@ Public Class clsGraph
             j = n * nPoints
             fast = False
             Dim NumSub As Integer
-            NumSub = 0 'ProTeanDefault
+            NumSub = 0 'ProEssentials default
 
             Dim idx As Integer = 0
 
@@ -282,8 +282,8 @@ Public Class clsGraph
             pe3d01.PeData.Points = DoGraph.Points
             ' Put all the data into the graph
             For i = 0 To DoGraph.Points - 1
-                pe3d01.PeData.X(0, i) = CSng(DoGraph.pMyXData(i))
-                pe3d01.PeData.Y(0, i) = CSng(DoGraph.pMyYData(i))
+                pe3d01.PeData.X(0, i) = DoGraph.pMyXData(i)
+                pe3d01.PeData.Y(0, i) = DoGraph.pMyYData(i)
                 ' Z is fixed at 1, so all points lie in one plane and only X and Y vary.
                 pe3d01.PeData.Z(0, i) = 1
             Next i

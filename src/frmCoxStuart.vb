@@ -46,7 +46,6 @@ Public Class frmCoxStuart
     ''' </summary>
     Private Sub btnCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalc.Click
         Dim Prob As Double
-        Dim tempstring As String            'temporary string
         Dim x As Integer
         Dim Nd As Integer
         Dim Nu As Integer
@@ -78,11 +77,11 @@ Public Class frmCoxStuart
             Nz = 0
             Nd = 0
             For i As Integer = 0 To x - 1
-                Group1(i) = MyData.ReadOneValue(VariableColumn, i, 1)
-                Group2(i) = MyData.ReadOneValue(VariableColumn, i + n, 1)
+                Group1(i) = MyData.ReadOneValue(VariableColumn, i, EXCLUDEMISSINGDATA)
+                Group2(i) = MyData.ReadOneValue(VariableColumn, i + n, EXCLUDEMISSINGDATA)
                 ' A pair where either value equals 1.0E-308, or a tied pair, is skipped and is not
                 ' counted in Nu, Nz or Nd.
-                If Group1(i) = 1.0E-308 Or Group2(i) = 1.0E-308 Or Group2(i) = Group1(i) Then Continue For
+                If Group1(i) = MISSING Or Group2(i) = MISSING Or Group2(i) = Group1(i) Then Continue For
                 Nu = Nu + 1
                 If Group2(i) > Group1(i) Then
                     Nz = Nz + 1
@@ -109,9 +108,7 @@ Public Class frmCoxStuart
                 n = Nz
             End If
             Prob = ProbList(Math.Abs(n)).CumProb
-            tempstring = "P(K <= " & n.ToString & " | " & Nu.ToString & ", 0.50):"
-
-            lblProb.Text = tempstring
+            lblProb.Text = "P(K <= " & n.ToString & " | " & Nu.ToString & ", 0.50):"
             txtZ.Text = String.Format("{0,12}", Format(z, "###.00000000"))
             txtZProb.Text = String.Format("{0,12}", Format(1 - gauss(z), "###.00000000"))
             txtProb.Text = String.Format("{0,12}", Format(Prob, "#.00000000"))

@@ -115,7 +115,7 @@ Public Class frmMovingAverage
     End Sub
 
     Private Sub btnCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalc.Click
-        Dim i As Integer, tee As Double, returnFlag As Integer, j As Integer
+        Dim i As Integer, tee As Double, j As Integer
         Try
             j = cmbVariables.SelectedIndex
             lblVariable.Text = cmbVariables.Text
@@ -140,13 +140,12 @@ Public Class frmMovingAverage
             End If
             tee = CDbl(term)
             For i = 0 To cases - 1
-                MyData.ReadOneVariable(x, j, 1)
+                MyData.ReadOneVariable(x, j, EXCLUDEMISSINGDATA)
             Next
 
             ' The list and chart are refreshed only when DoMovingAverage returns 1.
-            returnFlag = DoMovingAverage(x, MovingAverage, cases, term)
-            If returnFlag = 1 Then
-                FillComboBox(cases)
+            If DoMovingAverage(x, MovingAverage, cases, term) = 1 Then
+                FillResultList(cases)
                 DoGraphMovingAverage(cases)
                 Me.Refresh()
             Else
@@ -160,9 +159,9 @@ Public Class frmMovingAverage
     End Sub
 
     ''' <summary>
-    ''' Writes one row per case into lstMovingAve, not the combo box.
+    ''' Writes one row per case into lstMovingAve.
     ''' </summary>
-    Private Sub FillComboBox(ByVal n As Integer)
+    Private Sub FillResultList(ByVal n As Integer)
         Dim tempstring As String, i As Integer
         lstMovingAve.Items.Clear()
         For i = 0 To n - 1

@@ -33,8 +33,8 @@ Public Class frmTwowayANOVAReplicate
 
         Try
 
-            Dim ThisVar, VarNum, VarIx, LastRep, Cases, i, j, k As Integer
-            Dim TreatAdjust, total, rowtotal, SST, SSE, pct, coltotal, grandtotal, grandmean, x As Double
+            Dim CasesPerVariable, VarNum, VarIx, LastRep, Cases, i, j, k As Integer
+            Dim RowBlocks, total, rowtotal, ColumnTerm, RawSumSq, CellTerm, RowTerm, grandtotal, grandmean, x As Double
 
             Dim MaxFreqs As Integer = 21
 
@@ -51,10 +51,10 @@ Public Class frmTwowayANOVAReplicate
             ReDim VariableIndexes(NumberSelected)
 
             'SETUP VARIABLE INDEXES
-            SetupVariableIndexes(ThisVar, means, NumberSelected, VariableIndexes)
+            SetupVariableIndexes(CasesPerVariable, means, NumberSelected, VariableIndexes)
 
             'ERROR IF NOT AT LEAST 2 VARIABLES SELECTED
-            If NumberSelected < 2 Or (ThisVar Mod LastRep <> 0) Then
+            If NumberSelected < 2 Or (CasesPerVariable Mod LastRep <> 0) Then
                 MessageBox.Show("Error: 1) You must select more than one variable and 2) cases must be evenly divided by replicates", "Input Error")
                 Exit Sub
             End If
@@ -63,18 +63,18 @@ Public Class frmTwowayANOVAReplicate
             ReDim ColAdjust((NumberSelected + 1 + (NumberSelected + 1)) * 2)
             ' Holds one cell's per-column totals, indexed from 1, and is cleared after each row
             ' block.
-            ReDim RepAdjust(NumberSelected * ThisVar)
+            ReDim RepAdjust(NumberSelected * CasesPerVariable)
 
             VarIx = 0
             Cases = 0
             rowtotal = 0
             grandmean = 0
-            coltotal = 0
+            RowTerm = 0
             ' Number of row blocks r. For example, 12 cases with 3 per replicate gives 4 rows.
-            TreatAdjust = ThisVar / LastRep 'replicates
+            RowBlocks = CasesPerVariable / LastRep 'replicates
 
             'FOR EACH ROW with REPLICATES
-            For i = 0 To TreatAdjust - 1
+            For i = 0 To RowBlocks - 1
 
                 'FOR EACH REPLICATE IN BLOCK
                 total = 0
@@ -86,7 +86,7 @@ Public Class frmTwowayANOVAReplicate
                         VarNum = VariableIndexes(k - 1)
 
                         'READ A DATA VALUE
-                        x = MyData.ReadOneValue(VarNum, Cases, 1)
+                        x = MyData.ReadOneValue(VarNum, Cases, EXCLUDEMISSINGDATA)
 
                         total += x
 
@@ -94,7 +94,7 @@ Public Class frmTwowayANOVAReplicate
                         RepAdjust(k) += x
                         ' Raw sum of squares of every value, which becomes the total SS once the
                         ' correction is taken off.
-                        SSE += x * x
+                        RawSumSq += x * x
                         ColAdjust(k) += x
                     Next
                     ' Cases moves once per file row, so every variable in a row is read at the
@@ -106,111 +106,110 @@ Public Class frmTwowayANOVAReplicate
                 For j = 1 To NumberSelected
                     ' Cell term: the sum of cell total squared over n. Clearing each cell here
                     ' lets the next block start from zero.
-                    pct += RepAdjust(j) * RepAdjust(j) / (LastRep)
+                    CellTerm += RepAdjust(j) * RepAdjust(j) / (LastRep)
                     RepAdjust(j) = 0
                 Next
 
-                ' Row-block term: the block total squared over its n*c values, despite the
-                ' variable name.
-                coltotal += total * total / (LastRep * NumberSelected)
+                ' Row-block term: the block total squared over its n*c values.
+                RowTerm += total * total / (LastRep * NumberSelected)
             Next
 
             For i = 1 To NumberSelected
-                ' Column term: each column holds ThisVar values.
-                SST += ColAdjust(i) * ColAdjust(i) / ThisVar
+                ' Column term: each column holds CasesPerVariable values.
+                ColumnTerm += ColAdjust(i) * ColAdjust(i) / CasesPerVariable
             Next
 
             ReDim Answers(20)
 
             Dim SS As Double
 
-            'TOTAL DF
-            Dim df As Integer
+            'TOTAL VALUES
+            Dim TotalValues As Integer
 
-            ' df here is the total count of values N, not a degrees-of-freedom figure. SS/df is
-            ' the correction term; a grand total of 60 over 12 values gives 300.
-            df = ThisVar * NumberSelected
+            ' TotalValues is the total count of values N. SS/TotalValues is the correction term;
+            ' a grand total of 60 over 12 values gives 300.
+            TotalValues = CasesPerVariable * NumberSelected
             SS = grandtotal * grandtotal
 
-            Answers(0) = SSE - SS / df
-            Answers(10) = coltotal - SS / df
-            Answers(1) = SST - SS / df
+            Answers(SUM_SQUARE_TOTAL) = RawSumSq - SS / TotalValues
+            Answers(SUM_SQUARE_ROW) = RowTerm - SS / TotalValues
+            Answers(SUM_SQUARE_COLUMN) = ColumnTerm - SS / TotalValues
             ' Interaction = cells - columns - rows + correction.
-            Answers(15) = pct - SST - coltotal + SS / df
+            Answers(SUM_SQUARE_INTER) = CellTerm - ColumnTerm - RowTerm + SS / TotalValues
             ' Error SS is what remains of the total.
-            Answers(2) = Answers(0) - Answers(10) - Answers(1) - Answers(15)
+            Answers(SUM_SQUARE_ERROR) = Answers(SUM_SQUARE_TOTAL) - Answers(SUM_SQUARE_ROW) - Answers(SUM_SQUARE_COLUMN) - Answers(SUM_SQUARE_INTER)
 
-            Answers(11) = TreatAdjust - 1
-            Answers(3) = NumberSelected - 1
-            Answers(16) = (TreatAdjust - 1) * (NumberSelected - 1)
+            Answers(DOF_ROW_MEAN) = RowBlocks - 1
+            Answers(DOF_COL_MEAN) = NumberSelected - 1
+            Answers(DOF_INTER_MEAN) = (RowBlocks - 1) * (NumberSelected - 1)
             ' c*(rn - r) = c*r*(n-1). With 3 columns, 12 cases and n=3 this is 3*(12-4)=24, and
             ' 2+3+6+24 equals the total DOF of 35.
-            Answers(4) = NumberSelected * (ThisVar - TreatAdjust)
-            Answers(5) = NumberSelected * ThisVar - 1
+            Answers(DOF_ERROR) = NumberSelected * (CasesPerVariable - RowBlocks)
+            Answers(DOF_TOTAL) = NumberSelected * CasesPerVariable - 1
 
-            Answers(12) = Answers(10) / Answers(11)
-            Answers(6) = Answers(1) / Answers(3)
-            Answers(17) = Answers(15) / Answers(16)
+            Answers(MEAN_SQ_ROW) = Answers(SUM_SQUARE_ROW) / Answers(DOF_ROW_MEAN)
+            Answers(MEAN_SQ_COL) = Answers(SUM_SQUARE_COLUMN) / Answers(DOF_COL_MEAN)
+            Answers(MEAN_SQ_INTER) = Answers(SUM_SQUARE_INTER) / Answers(DOF_INTER_MEAN)
             ' With one case per replicate the error DOF is 0, and these Double divisions give
             ' Infinity or NaN rather than throwing.
-            Answers(7) = Answers(2) / Answers(4)
+            Answers(MEAN_SQ_ERROR) = Answers(SUM_SQUARE_ERROR) / Answers(DOF_ERROR)
 
-            Answers(8) = Answers(6) / Answers(7)
+            Answers(F_STAT) = Answers(MEAN_SQ_COL) / Answers(MEAN_SQ_ERROR)
 
             ' CalcDist is reused for all three tests, so each F needs its DF1, DF2 and Stat set
             ' before its call.
-            CalcDist.DF1 = Answers(3)
-            CalcDist.DF2 = Answers(4)
-            CalcDist.Stat = Answers(8)
+            CalcDist.DF1 = Answers(DOF_COL_MEAN)
+            CalcDist.DF2 = Answers(DOF_ERROR)
+            CalcDist.Stat = Answers(F_STAT)
 
             Dim success As Boolean
 
             success = F_Distribution(CalcDist)
 
-            Answers(9) = CalcDist.Prob1
+            Answers(PROB) = CalcDist.Prob1
 
-            Answers(13) = Answers(12) / Answers(7)
+            Answers(F_STAT_ROW) = Answers(MEAN_SQ_ROW) / Answers(MEAN_SQ_ERROR)
 
-            CalcDist.DF1 = Answers(11)
-            CalcDist.DF2 = Answers(4)
-            CalcDist.Stat = Answers(13)
+            CalcDist.DF1 = Answers(DOF_ROW_MEAN)
+            CalcDist.DF2 = Answers(DOF_ERROR)
+            CalcDist.Stat = Answers(F_STAT_ROW)
 
             success = F_Distribution(CalcDist)
 
-            Answers(14) = CalcDist.Prob1
+            Answers(ROW_PROB) = CalcDist.Prob1
 
-            Answers(18) = Answers(17) / Answers(7)
+            Answers(F_STAT_INTER) = Answers(MEAN_SQ_INTER) / Answers(MEAN_SQ_ERROR)
 
-            CalcDist.DF1 = Answers(16)
-            CalcDist.DF2 = Answers(4)
-            CalcDist.Stat = Answers(18)
+            CalcDist.DF1 = Answers(DOF_INTER_MEAN)
+            CalcDist.DF2 = Answers(DOF_ERROR)
+            CalcDist.Stat = Answers(F_STAT_INTER)
 
             ' Only the result of this last call decides whether the table is filled in.
             success = F_Distribution(CalcDist)
 
-            Answers(19) = CalcDist.Prob1
+            Answers(INTER_PROB) = CalcDist.Prob1
 
             If success Then
-                txtTreatmentSS.Text = FormatANumber(4, Answers(1))
-                txtBlockSS.Text = FormatANumber(4, Answers(10))
-                txtInteractionSS.Text = FormatANumber(4, Answers(15))
-                txtErrorSS.Text = FormatANumber(4, Answers(2))
-                txtTotalSS.Text = FormatANumber(4, Answers(0))
-                txtTreatmentDOF.Text = FormatANumber(0, Answers(3))
-                txtBlockDOF.Text = FormatANumber(0, Answers(11))
-                txtInteractionDOF.Text = FormatANumber(0, Answers(16))
-                txtErrorDOF.Text = FormatANumber(0, Answers(4))
-                txtTotalDOF.Text = FormatANumber(0, Answers(5))
-                txtTreatmentMS.Text = FormatANumber(4, Answers(6))
-                txtBlockMS.Text = FormatANumber(4, Answers(12))
-                txtInteractionMS.Text = FormatANumber(4, Answers(17))
-                txtErrorMS.Text = FormatANumber(4, Answers(7))
-                txtF.Text = FormatANumber(6, Answers(8))
-                txtInteractionF.Text = FormatANumber(4, Answers(18))
-                txtBlockF.Text = FormatANumber(4, Answers(13))
-                txtProb.Text = FormatANumber(8, Answers(9))
-                txtBlockProb.Text = FormatANumber(8, Answers(14))
-                txtInteractionProb.Text = FormatANumber(4, Answers(19))
+                txtTreatmentSS.Text = FormatANumber(4, Answers(SUM_SQUARE_COLUMN))
+                txtBlockSS.Text = FormatANumber(4, Answers(SUM_SQUARE_ROW))
+                txtInteractionSS.Text = FormatANumber(4, Answers(SUM_SQUARE_INTER))
+                txtErrorSS.Text = FormatANumber(4, Answers(SUM_SQUARE_ERROR))
+                txtTotalSS.Text = FormatANumber(4, Answers(SUM_SQUARE_TOTAL))
+                txtTreatmentDOF.Text = FormatANumber(0, Answers(DOF_COL_MEAN))
+                txtBlockDOF.Text = FormatANumber(0, Answers(DOF_ROW_MEAN))
+                txtInteractionDOF.Text = FormatANumber(0, Answers(DOF_INTER_MEAN))
+                txtErrorDOF.Text = FormatANumber(0, Answers(DOF_ERROR))
+                txtTotalDOF.Text = FormatANumber(0, Answers(DOF_TOTAL))
+                txtTreatmentMS.Text = FormatANumber(4, Answers(MEAN_SQ_COL))
+                txtBlockMS.Text = FormatANumber(4, Answers(MEAN_SQ_ROW))
+                txtInteractionMS.Text = FormatANumber(4, Answers(MEAN_SQ_INTER))
+                txtErrorMS.Text = FormatANumber(4, Answers(MEAN_SQ_ERROR))
+                txtF.Text = FormatANumber(6, Answers(F_STAT))
+                txtInteractionF.Text = FormatANumber(4, Answers(F_STAT_INTER))
+                txtBlockF.Text = FormatANumber(4, Answers(F_STAT_ROW))
+                txtProb.Text = FormatANumber(8, Answers(PROB))
+                txtBlockProb.Text = FormatANumber(8, Answers(ROW_PROB))
+                txtInteractionProb.Text = FormatANumber(4, Answers(INTER_PROB))
             End If
 
         Catch ex As Exception
@@ -309,7 +308,7 @@ Public Class frmTwowayANOVAReplicate
         End If
     End Sub
 
-    Private Sub frmOneWayAnova_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmTwowayANOVAReplicate_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The caption carries the open file name, and that name is also used in the print title
         ' and the error log.

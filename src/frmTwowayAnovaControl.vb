@@ -46,17 +46,17 @@ Public Class frmTwowayAnovaControl
         'or find missing values and adjust afterward
         Dim Cases As Integer
         Dim j, k, ch As Integer
-        Dim Total As Double, correction As Double, overall As Double
+        Dim Total As Double, ColumnTerm As Double, overall As Double
         Dim n As Integer
         Dim Temp1 As Double
-        Dim TSS As Double
-        Dim c_adj As Double, r_ssq As Double, sw As Double, var As Double
+        Dim CellTerm As Double
+        Dim colSD As Double, r_ssq As Double, sw As Double, var As Double
         Dim result As Boolean
         Dim temp_num As Double
         Dim locate As Integer
         Dim t As Globals.Summary
         Dim val_col As Integer
-        Dim Berr As Double
+        Dim RawSumSq As Double
         Dim idx, ithis, r_index As Integer
         Dim r_adjust As Double
         Dim rowsUsed, answerElements As Integer
@@ -113,11 +113,11 @@ Public Class frmTwowayAnovaControl
                 r_ssq = 0.0#
                 ' A missing control value or measurement skips the whole row before it is counted
                 ' in Cases or joins any group.
-                r_adjust = MyData.ReadOneValue(val_col, b, 1)
+                r_adjust = MyData.ReadOneValue(val_col, b, EXCLUDEMISSINGDATA)
                 For ithis = 1 To NumberSelected
-                    If MyData.ReadOneValue(VariableIndexes(ithis - 1), b, 1) = 1.0E-308 Then r_adjust = 1.0E-308
+                    If MyData.ReadOneValue(VariableIndexes(ithis - 1), b, EXCLUDEMISSINGDATA) = MISSING Then r_adjust = MISSING
                 Next
-                If r_adjust = 1.0E-308 Then
+                If r_adjust = MISSING Then
                     Continue For
                 End If
                 Cases = Cases + 1
@@ -139,12 +139,12 @@ Public Class frmTwowayAnovaControl
                 End If
                 For ithis = 1 To NumberSelected
                     r_index = VariableIndexes(ithis - 1)
-                    r_adjust = MyData.ReadOneValue(r_index, b, 1)
+                    r_adjust = MyData.ReadOneValue(r_index, b, EXCLUDEMISSINGDATA)
                     RepAdjust(idx).sum += r_adjust
                     ' RowSums holds one cell total per group and variable. Variable positions
                     ' start at 1.
                     RowSums(idx, ithis) += r_adjust
-                    Berr += r_adjust * r_adjust
+                    RawSumSq += r_adjust * r_adjust
                     ColAdjust(ithis) += r_adjust
                     ' Column sums sit at positions 1 to NumberSelected and column sums of squares
                     ' at ithis * NumberSelected + 1, which is always above NumberSelected, so the
@@ -172,35 +172,35 @@ Public Class frmTwowayAnovaControl
             For b As Integer = 0 To k - 1
                 overall += RepAdjust(b).sum
                 For ithis = 1 To NumberSelected
-                    ' TSS is the sum of squared cell totals over each group's row count, not the
-                    ' total sum of squares; it is used only in the interaction term.
-                    TSS += (RowSums(b, ithis) * RowSums(b, ithis)) / RepAdjust(b).count
+                    ' CellTerm is the sum of squared cell totals over each group's row count; it is
+                    ' used only in the interaction term.
+                    CellTerm += (RowSums(b, ithis) * RowSums(b, ithis)) / RepAdjust(b).count
                 Next
                 ' sw adds, for each group, the squared group total over that group's number of
                 ' values (rows times variables).
                 sw += (RepAdjust(b).sum * RepAdjust(b).sum) / (RepAdjust(b).count * NumberSelected)
             Next
             For ithis = 1 To NumberSelected
-                correction += (ColAdjust(ithis) * ColAdjust(ithis)) / Cases
-                ch = ComputeStdDev(ColAdjust(ithis * NumberSelected + 1), ColAdjust(ithis), Cases, c_adj, var)
+                ColumnTerm += (ColAdjust(ithis) * ColAdjust(ithis)) / Cases
+                ch = ComputeStdDev(ColAdjust(ithis * NumberSelected + 1), ColAdjust(ithis), Cases, colSD, var)
                 ' From here on this slot holds the column's standard deviation, not its sum of
                 ' squares; hold reads it back as SD below.
-                ColAdjust(ithis * NumberSelected + 1) = c_adj
+                ColAdjust(ithis * NumberSelected + 1) = colSD
                 ' pooled variance and summed log variances for Bartlett's test of the columns
-                PooledVar += c_adj * c_adj / NumberSelected
-                SumLogVar += Log(c_adj * c_adj)
+                PooledVar += colSD * colSD / NumberSelected
+                SumLogVar += Log(colSD * colSD)
             Next
 
             temp_num = k
-            answerElements = 20 + k
+            answerElements = LAST_ONE_COMPLEX + k
             ' Answers layout: 0 total SS, 5 total df; 1, 3, 6, 8 and 9 hold the column SS, df, MS,
             ' F and probability; 10-14 hold the same for rows and 15-19 for interaction; 2, 4 and
             ' 7 hold the error SS, df and MS. From position 20, three values per variable follow
             ' (header index, mean, SD).
-            ReDim Answers(20 + (k * (answerElements + 1) * 4))
+            ReDim Answers(LAST_ONE_COMPLEX + (k * (answerElements + 1) * 4))
             ReDim means(k * 4)
             ReDim hold(NumberSelected - 1)
-            idx = 20
+            idx = LAST_ONE_COMPLEX
 
             For ithis = 0 To NumberSelected - 1
                 hold(ithis).Who = VariableIndexes(ithis)
@@ -222,7 +222,7 @@ Public Class frmTwowayAnovaControl
             Next
             idx = 0
             ch = 20
-            idx = 20
+            idx = LAST_ONE_COMPLEX
             For ithis = 0 To NumberSelected - 1
                 Answers(idx + ithis * 3) = hold(ithis).Who
                 Answers(idx + (ithis * 3) + 1) = hold(ithis).Mean
@@ -245,72 +245,72 @@ Public Class frmTwowayAnovaControl
             'row significance tests are all tested against same error
             'col significance tests are all tested against same error
 
-            Answers(0) = Berr - (overall * overall) / n      'SSQT
-            Answers(1) = correction - (overall * overall) / n 'SSQ treat
-            Answers(10) = sw - (overall * overall) / n        'SSQ row
+            Answers(SUM_SQUARE_TOTAL) = RawSumSq - (overall * overall) / n      'SSQT
+            Answers(SUM_SQUARE_COLUMN) = ColumnTerm - (overall * overall) / n 'SSQ treat
+            Answers(SUM_SQUARE_ROW) = sw - (overall * overall) / n        'SSQ row
             'compute interaction SSQs
-            Answers(15) = TSS - correction - sw + (overall * overall) / n
-            Answers(2) = Answers(0) - Answers(10) - Answers(1) - Answers(15)   'Serr
-            Answers(11) = temp_num - 1
-            Answers(3) = NumberSelected - 1
-            Answers(16) = (temp_num - 1) * (NumberSelected - 1)
+            Answers(SUM_SQUARE_INTER) = CellTerm - ColumnTerm - sw + (overall * overall) / n
+            Answers(SUM_SQUARE_ERROR) = Answers(SUM_SQUARE_TOTAL) - Answers(SUM_SQUARE_ROW) - Answers(SUM_SQUARE_COLUMN) - Answers(SUM_SQUARE_INTER)   'Serr
+            Answers(DOF_ROW_MEAN) = temp_num - 1
+            Answers(DOF_COL_MEAN) = NumberSelected - 1
+            Answers(DOF_INTER_MEAN) = (temp_num - 1) * (NumberSelected - 1)
             ' Error df is NumberSelected * (Cases - groups). With 3 variables, 12 rows and 4
             ' groups the df are columns 2, rows 3, interaction 6 and error 3 * 8 = 24, which sum
             ' to the total of 35.
-            Answers(4) = (NumberSelected * (Cases - temp_num))            'dof error
-            Answers(5) = (NumberSelected * Cases) - 1   'SD total = n-1
-            Answers(12) = Answers(10) / Answers(11)
-            Answers(6) = Answers(1) / Answers(3)              'MSQ treatments
+            Answers(DOF_ERROR) = (NumberSelected * (Cases - temp_num))            'dof error
+            Answers(DOF_TOTAL) = (NumberSelected * Cases) - 1   'SD total = n-1
+            Answers(MEAN_SQ_ROW) = Answers(SUM_SQUARE_ROW) / Answers(DOF_ROW_MEAN)
+            Answers(MEAN_SQ_COL) = Answers(SUM_SQUARE_COLUMN) / Answers(DOF_COL_MEAN)              'MSQ treatments
             'compute interaction MSQ
-            Answers(17) = Answers(15) / Answers(16)
-            Answers(7) = Answers(2) / Answers(4)              'MSQ error
-            Answers(8) = Answers(6) / Answers(7)              'F value
-            CalcDist.DF1 = CLng(Answers(3))               'dof treatments
-            CalcDist.DF2 = CLng(Answers(4))
-            CalcDist.Stat = Answers(8)
+            Answers(MEAN_SQ_INTER) = Answers(SUM_SQUARE_INTER) / Answers(DOF_INTER_MEAN)
+            Answers(MEAN_SQ_ERROR) = Answers(SUM_SQUARE_ERROR) / Answers(DOF_ERROR)              'MSQ error
+            Answers(F_STAT) = Answers(MEAN_SQ_COL) / Answers(MEAN_SQ_ERROR)              'F value
+            CalcDist.DF1 = CLng(Answers(DOF_COL_MEAN))               'dof treatments
+            CalcDist.DF2 = CLng(Answers(DOF_ERROR))
+            CalcDist.Stat = Answers(F_STAT)
             ' CalcDist is reused for all three tests, so DF1, DF2 and Stat must each be set before
             ' every call.
             result = F_Distribution(CalcDist)
-            Answers(9) = CalcDist.Prob1
+            Answers(PROB) = CalcDist.Prob1
 
             'compute block f
-            Answers(13) = Answers(12) / Answers(7)
-            CalcDist.DF1 = CLng(Answers(11))              'dof rows
-            CalcDist.DF2 = CLng(Answers(4))
-            CalcDist.Stat = Answers(13)
+            Answers(F_STAT_ROW) = Answers(MEAN_SQ_ROW) / Answers(MEAN_SQ_ERROR)
+            CalcDist.DF1 = CLng(Answers(DOF_ROW_MEAN))              'dof rows
+            CalcDist.DF2 = CLng(Answers(DOF_ERROR))
+            CalcDist.Stat = Answers(F_STAT_ROW)
             result = F_Distribution(CalcDist)
-            Answers(14) = CalcDist.Prob1
+            Answers(ROW_PROB) = CalcDist.Prob1
 
             'compute interaction f
-            Answers(18) = Answers(17) / Answers(7)
-            CalcDist.DF1 = CLng(Answers(16))       'dof treatments X rows
-            CalcDist.DF2 = CLng(Answers(4))
-            CalcDist.Stat = Answers(18)
+            Answers(F_STAT_INTER) = Answers(MEAN_SQ_INTER) / Answers(MEAN_SQ_ERROR)
+            CalcDist.DF1 = CLng(Answers(DOF_INTER_MEAN))       'dof treatments X rows
+            CalcDist.DF2 = CLng(Answers(DOF_ERROR))
+            CalcDist.Stat = Answers(F_STAT_INTER)
             result = F_Distribution(CalcDist)
-            Answers(19) = CalcDist.Prob1
+            Answers(INTER_PROB) = CalcDist.Prob1
 
             ' result comes only from the last, the interaction, F test.
             If result = True Then
-                txtTreatmentSS.Text = FormatANumber(4, Answers(1))
-                txtBlockSS.Text = FormatANumber(4, Answers(10))
-                txtInteractionSS.Text = FormatANumber(4, Answers(15))
-                txtErrorSS.Text = FormatANumber(4, Answers(2))
-                txtTotalSS.Text = FormatANumber(4, Answers(0))
-                txtTreatmentDOF.Text = FormatANumber(0, Answers(3))
-                txtBlockDOF.Text = FormatANumber(0, Answers(11))
-                txtInteractionDOF.Text = FormatANumber(0, Answers(16))
-                txtErrorDOF.Text = FormatANumber(0, Answers(4))
-                txtTotalDOF.Text = FormatANumber(0, Answers(5))
-                txtTreatmentMS.Text = FormatANumber(4, Answers(6))
-                txtBlockMS.Text = FormatANumber(4, Answers(12))
-                txtInteractionMS.Text = FormatANumber(4, Answers(17))
-                txtErrorMS.Text = FormatANumber(4, Answers(7))
-                txtF.Text = FormatANumber(6, Answers(8))
-                txtInteractionF.Text = FormatANumber(4, Answers(18))
-                txtBlockF.Text = FormatANumber(4, Answers(13))
-                txtProb.Text = FormatANumber(8, Answers(9))
-                txtBlockProb.Text = FormatANumber(8, Answers(14))
-                txtInteractionProb.Text = FormatANumber(4, Answers(19))
+                txtTreatmentSS.Text = FormatANumber(4, Answers(SUM_SQUARE_COLUMN))
+                txtBlockSS.Text = FormatANumber(4, Answers(SUM_SQUARE_ROW))
+                txtInteractionSS.Text = FormatANumber(4, Answers(SUM_SQUARE_INTER))
+                txtErrorSS.Text = FormatANumber(4, Answers(SUM_SQUARE_ERROR))
+                txtTotalSS.Text = FormatANumber(4, Answers(SUM_SQUARE_TOTAL))
+                txtTreatmentDOF.Text = FormatANumber(0, Answers(DOF_COL_MEAN))
+                txtBlockDOF.Text = FormatANumber(0, Answers(DOF_ROW_MEAN))
+                txtInteractionDOF.Text = FormatANumber(0, Answers(DOF_INTER_MEAN))
+                txtErrorDOF.Text = FormatANumber(0, Answers(DOF_ERROR))
+                txtTotalDOF.Text = FormatANumber(0, Answers(DOF_TOTAL))
+                txtTreatmentMS.Text = FormatANumber(4, Answers(MEAN_SQ_COL))
+                txtBlockMS.Text = FormatANumber(4, Answers(MEAN_SQ_ROW))
+                txtInteractionMS.Text = FormatANumber(4, Answers(MEAN_SQ_INTER))
+                txtErrorMS.Text = FormatANumber(4, Answers(MEAN_SQ_ERROR))
+                txtF.Text = FormatANumber(6, Answers(F_STAT))
+                txtInteractionF.Text = FormatANumber(4, Answers(F_STAT_INTER))
+                txtBlockF.Text = FormatANumber(4, Answers(F_STAT_ROW))
+                txtProb.Text = FormatANumber(8, Answers(PROB))
+                txtBlockProb.Text = FormatANumber(8, Answers(ROW_PROB))
+                txtInteractionProb.Text = FormatANumber(4, Answers(INTER_PROB))
                 txtBartlett.Text = FormatANumber(8, (Cases - 1) * (NumberSelected * Log(PooledVar) - SumLogVar) _
                     / (1 + (NumberSelected + 1) / (3.0 * NumberSelected * (Cases - 1))))
             End If
@@ -501,7 +501,7 @@ Public Class frmTwowayAnovaControl
         End If
     End Sub
 
-    Private Sub frmOneWayAnova_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmTwowayAnovaControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = Me.Text & ":   " & CurrentFile
         If CurrentFile = "" Then
             MessageBox.Show("No file is currently open." & vbCrLf & _
@@ -659,7 +659,7 @@ Public Class frmTwowayAnovaControl
         TextCol3.Width = 90
 
         tablestyle.GridColumnStyles.Add(TextCol3)
-        'Need to set PreferrdColumnsWidth to control width, not tablestyle
+        'Need to set PreferredColumnWidth to control width, not tablestyle
         'The table style is just added to the tablestyles collection
         DataGrid1.TableStyles.Add(tablestyle)
     End Sub
