@@ -66,7 +66,7 @@ Public Class clsFileData
         Return mDataFileName
     End Function
 
-    Public Sub OpenBinaryReader()
+    Public Sub OpenBinaryWriter()
         mBinaryOut = New BinaryWriter(mFileOutput)
     End Sub
 
@@ -299,16 +299,16 @@ Public Class clsFileData
     ' just reads the data values that correspond to a particular control value
     Public Function ReadOneControlVariable(ByVal vals() As Double, ByVal data As Integer, ByVal n As Integer, ByVal Exclude As Integer, ByVal Target As Double, ByRef sum As Double, ByRef ss As Double) As Integer
         Dim k, total As Integer
-        Dim position, datapos As Long
+        Dim position, controlPos As Long
         Dim control As Double
-        Dim Trialdata As Double
+        Dim dataValue As Double
 
         mFileNumber = FreeFile()
         FileOpen(mFileNumber, DataPath & mDataFileName, OpenMode.Random, , , 8)
         ' Data values come from variable data and control values from variable n. Both are read
         ' over CaseCount(n) cases.
         position = mHeaderCopy(data) - 1 ' -1 to get rid of zero
-        datapos = mHeaderCopy(n) - 1
+        controlPos = mHeaderCopy(n) - 1
         total = 0
         sum = 0
         ss = 0
@@ -319,14 +319,14 @@ Public Class clsFileData
         End If
 
         For k = 1 To mHeaderCopy.CaseCount(n)
-            FileGet(mFileNumber, Trialdata, k + position)
-            FileGet(mFileNumber, control, k + datapos)
+            FileGet(mFileNumber, dataValue, k + position)
+            FileGet(mFileNumber, control, k + controlPos)
 
             ' Only cases whose control value equals Target and whose data value is present add to
             ' the count, the sum and the sum of squares.
-            If control = Target And Trialdata <> 1.0E-308 Then
-                sum = Trialdata + sum
-                ss = Trialdata * Trialdata + ss
+            If control = Target And dataValue <> 1.0E-308 Then
+                sum = dataValue + sum
+                ss = dataValue * dataValue + ss
                 total = total + 1
             End If
 
