@@ -70,7 +70,7 @@ Public Class frmHypoVarDiff
         Dim error_val, cases1, cases2, index1, index2 As Integer
         Dim mean1, mean2, std_dev1, std_dev2, standard_error1, standard_error2 As Double
         Dim sum1, sum2, SS1, SS2 As Double
-        Dim sq1, sq2, diff As Double
+        Dim sq1, sq2, fRatio As Double
         Dim calc_mean1, calc_mean2 As Double
 
         Try
@@ -157,14 +157,14 @@ Public Class frmHypoVarDiff
             ' Variance 1 is always the numerator, not the larger of the two. Variances 12 and 4
             ' with 11 and 9 cases give F = 3.0 with DOF 10 , 8. A zero second variance gives
             ' infinity or NaN rather than an exception.
-            diff = sq1 / sq2
-            CalcDist.Stat = diff
+            fRatio = sq1 / sq2
+            CalcDist.Stat = fRatio
             ' Degrees of freedom are cases minus one for each sample.
             CalcDist.DF1 = cases1 - 1
             CalcDist.DF2 = cases2 - 1
             F_Distribution(CalcDist)
 
-            txtF.Text = String.Format("{0,15}", Format(diff, "####.00000000"))
+            txtF.Text = String.Format("{0,15}", Format(fRatio, "####.00000000"))
             txtProb.Text = String.Format("{0,15}", Format(CalcDist.Prob1, "#.00000000"))
             txtDOF.Text = CalcDist.DF1.ToString & " , " & CalcDist.DF2.ToString
             ' Padded to width 15 so it lines up with the other results and the printed report.

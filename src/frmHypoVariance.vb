@@ -9,10 +9,10 @@ Public Class frmHypoVariance
     Dim ThisData() As Double
 
     Private Sub btnCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalc.Click
-        Dim PV, mean, SS, SD, SE As Double
+        Dim PV, mean, sum, SD, sampleVar As Double
         Dim N As Integer
         Dim vard As Double
-        Dim PV2, chi, C1, C2, tmean, tsd, tss As Double
+        Dim PV2, chi, C1, C2, stdErr, tsd, tss As Double
         ' Non-numeric text makes CDbl or CInt throw; the message is shown and logged.
         Try
             If (txtHypotValue.Text.Length = 0) Or (txtConfidence.Text.Length = 0) Then
@@ -34,28 +34,26 @@ Public Class frmHypoVariance
 
                 MyData.ReadOneVariable(ThisData, varnum, 1)
                 N = MyHeader.VariableInfo(varnum).TotalCases
-                SS = MyHeader.VariableInfo(varnum).Sum
-                mean = SS / N
+                sum = MyHeader.VariableInfo(varnum).Sum
+                mean = sum / N
                 tss = MyHeader.VariableInfo(varnum).SS
                 ' Sample SD from the stored sum and sum of squares: for 2, 4, 6, N = 3 and mean =
                 ' 4, so sqrt((56 - 48) / 2) = 2. With N = 1 this is 0/0 and gives NaN rather than
                 ' an exception.
                 SD = Math.Sqrt((tss - N * mean * mean) / (N - 1))
-                ' SE holds the sample variance from here on, not the standard error; tmean is the
-                ' standard error.
-                SE = SD * SD
+                sampleVar = SD * SD
             Else
                 N = CInt(txtDOF.Text) + 1
-                SE = CDbl(txtSampleVar.Text)
-                SD = Math.Sqrt(SE)
+                sampleVar = CDbl(txtSampleVar.Text)
+                SD = Math.Sqrt(sampleVar)
             End If
-            tmean = SD / Math.Sqrt(N)
+            stdErr = SD / Math.Sqrt(N)
             vard = N - 1
             ' Chi-square = (N - 1) * s² / σ0². With N = 11, s² = 8 and a hypothesized 4, it is 20
             ' on 10 DOF.
-            chi = vard * SE / PV
+            chi = vard * sampleVar / PV
             PV2 = DoChi(chi, vard)
-            tsd = vard * SE
+            tsd = vard * sampleVar
             ' C1 is each tail's share: a confidence of .95 gives .025.
             C1 = (1 - alo) * 0.5
             C2 = DoInverseChi((1 - C1), vard)
@@ -70,8 +68,8 @@ Public Class frmHypoVariance
             ' In the typed-input branch the local mean is never set, so it shows as zero.
             txtSampleMean.Text = String.Format("{0,12}", Format(mean, "###.00000000"))
             txtSampleSD.Text = String.Format("{0,12}", Format(SD, "###.00000000"))
-            txtSampleSE.Text = String.Format("{0,12}", Format(tmean, "###.00000000"))
-            txtSampleVar.Text = String.Format("{0,12}", Format(SE, "###.00000000"))
+            txtSampleSE.Text = String.Format("{0,12}", Format(stdErr, "###.00000000"))
+            txtSampleVar.Text = String.Format("{0,12}", Format(sampleVar, "###.00000000"))
         Catch ex As Exception
             Dim MyEventLog As New clsErrorLog
             MessageBox.Show("Error: " & ex.Message, "Process Error")

@@ -11,7 +11,7 @@ Public Class frmPooledVariance
     Private Sub CalcPooled()
         Dim StdDev1 As Double, StdDev2 As Double, PooledVariance As Double
         Dim xbar1 As Double, xbar2 As Double, P As Double, _
-            Diff As Double, Tvalue As Double
+            halfWidth As Double, Tvalue As Double
         Dim ErrorCode As Integer, SE As Double
         Dim DOF As Integer, SumX1 As Double, SumX2 As Double, SSX1 As Double, SSX2 As Double, _
             ClassVar As Integer
@@ -79,9 +79,9 @@ Public Class frmPooledVariance
             ' before this line. The 0.025 is half of the 5% that falls outside the 95%
             ' interval.
             Tvalue = InverseTTest(0.025, DOF)
-            Diff = Tvalue * Math.Sqrt((PooledVariance / ncases1) + (PooledVariance / ncases2))
-            txtLower.Text = String.Format("{0, 15}", Format(xbar1 - xbar2 - Diff, "##.00000000"))
-            txtUpper.Text = String.Format("{0, 15}", Format(xbar1 - xbar2 + Diff, "##.00000000"))
+            halfWidth = Tvalue * Math.Sqrt((PooledVariance / ncases1) + (PooledVariance / ncases2))
+            txtLower.Text = String.Format("{0, 15}", Format(xbar1 - xbar2 - halfWidth, "##.00000000"))
+            txtUpper.Text = String.Format("{0, 15}", Format(xbar1 - xbar2 + halfWidth, "##.00000000"))
             txtPooledVar.Text = String.Format("{0, 15}", FormatANumber(5, PooledVariance))
         Catch Err As Exception
             Dim ErrMsg As New clsErrorLog
