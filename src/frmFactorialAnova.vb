@@ -24,7 +24,7 @@ Public Class frmFactorialAnova
     Dim ThisData() As Double
     Dim CalcDist As Distribution
     Dim Fmt(255) As String
-    Dim ss(), cellmeans(), fprob(), fstat() As Double
+    Dim ss(), meanSquares(), fprob(), fstat() As Double
     Dim finish As Integer
     Dim df() As Integer
 
@@ -242,7 +242,7 @@ Public Class frmFactorialAnova
     ''' </summary>
     Private Sub btnCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalc.Click
         Dim jjj, totaldof As Integer
-        Dim cellmean, totalss As Double
+        Dim errorMeanSquare, totalss As Double
         Dim nfactors As Integer
         Dim flevel(8) As Integer
         Dim n, nn, denom, sumdata, grandmean As Double
@@ -267,7 +267,7 @@ Public Class frmFactorialAnova
             varindex = FindVariableIndex()
 
             totalss = 0.0
-            cellmean = 0.0
+            errorMeanSquare = 0.0
             totaldof = 0
             ' This is the number of non-empty factor combinations. With 3 factors (A, B, R) it is
             ' 7, and the masks run from 1 to 7.
@@ -291,7 +291,7 @@ Public Class frmFactorialAnova
             ReDim indexjj(nsize + 1)
             ReDim indexj(nfactors + 1)
             ReDim ss(nsize + 2)
-            ReDim cellmeans(nsize + 2)
+            ReDim meanSquares(nsize + 2)
             ReDim df(nsize + 2)
             ReDim fprob(nsize + 2)
             ReDim fstat(nsize + 2)
@@ -463,7 +463,7 @@ newcell:    'accumulate cell means for all factor combinations
             icell = icell + 1 'set current factor combination pointer in ss array
 
             ss(icell) = ss(icell) / nn
-            cellmeans(icell) = ss(icell) / denom
+            meanSquares(icell) = ss(icell) / denom
             df(icell) = ndof
             ' jjj still holds its final value from the factor-total sweep and bounds this loop.
             If icell < jjj Then
@@ -489,13 +489,13 @@ newcell:    'accumulate cell means for all factor combinations
                 totalss += ss(i)
                 totaldof = totaldof + df(i)
             Next
-            cellmean = totalss / totaldof
-            cellmeans(nsize + 1) = cellmean
+            errorMeanSquare = totalss / totaldof
+            meanSquares(nsize + 1) = errorMeanSquare
             ss(nsize + 1) = totalss
             df(nsize + 1) = totaldof
 
             'F-table calcs
-            'F-ratio=cellmeans/error mean square
+            'F-ratio=meanSquares/error mean square
             'find any probability values
             sumdata = 0.0
             yy = 0
@@ -504,7 +504,7 @@ newcell:    'accumulate cell means for all factor combinations
                 ' and totaldof as degrees of freedom.
                 CalcDist.DF1 = df(i)
                 CalcDist.DF2 = totaldof
-                CalcDist.Stat = (cellmeans(i) / cellmean)
+                CalcDist.Stat = (meanSquares(i) / errorMeanSquare)
                 fstat(i) = CalcDist.Stat
                 anydata = F_Distribution(CalcDist)
                 fprob(i) = CalcDist.Prob1
@@ -514,7 +514,7 @@ newcell:    'accumulate cell means for all factor combinations
             ' The extra row at nsize+1 holds the pooled error itself.
             CalcDist.DF1 = totaldof
             CalcDist.DF2 = yy
-            CalcDist.Stat = (cellmeans(nsize + 1) / cellmean)
+            CalcDist.Stat = (meanSquares(nsize + 1) / errorMeanSquare)
             fstat(nsize + 1) = CalcDist.Stat
             anydata = F_Distribution(CalcDist)
             fprob(nsize + 1) = CalcDist.Prob1
@@ -522,7 +522,7 @@ newcell:    'accumulate cell means for all factor combinations
                 ' Shifting down by one puts term mask m at index m−1, matching the 0-based grid
                 ' rows and the shifted labels.
                 ss(i - 1) = ss(i)
-                cellmeans(i - 1) = cellmeans(i)
+                meanSquares(i - 1) = meanSquares(i)
                 df(i - 1) = df(i)
                 fprob(i - 1) = fprob(i)
                 fstat(i - 1) = fstat(i)
@@ -554,7 +554,7 @@ newcell:    'accumulate cell means for all factor combinations
                 ' longer hold that term until Calculate runs again.
                 finish = incre - 1
                 ss(incre - 1) = ss(nsize + 1)
-                cellmeans(incre - 1) = cellmeans(nsize + 1)
+                meanSquares(incre - 1) = meanSquares(nsize + 1)
                 fstat(incre - 1) = fstat(nsize + 1)
                 fprob(incre - 1) = fprob(nsize + 1)
                 df(incre - 1) = df(nsize + 1)
@@ -576,7 +576,7 @@ newcell:    'accumulate cell means for all factor combinations
                 MyDataTable.Rows(count).Item(0) = Fmt(index)
                 MyDataTable.Rows(count).Item(1) = Format(ss(index), "###.00000")
                 MyDataTable.Rows(count).Item(2) = Format(df(index), "####")
-                MyDataTable.Rows(count).Item(3) = Format(cellmeans(index), "###.00000")
+                MyDataTable.Rows(count).Item(3) = Format(meanSquares(index), "###.00000")
                 MyDataTable.Rows(count).Item(4) = Format(fstat(index), "###.0000000")
                 MyDataTable.Rows(count).Item(5) = Format(fprob(index), "###.00000000")
                 count += 1

@@ -57,14 +57,14 @@ Public Class frmOneWayAnovaControl
         Dim N As Double
         Dim Denominator As Double
         Dim p As Double
-        Dim SumLogStd As Double
+        Dim SumLogVar As Double
         Dim CompA As Double
         Dim Bartlett As Double
         Dim OK As Boolean
         Dim StdDevResult As Integer
         Dim Mean1 As Double
         Dim StDev1 As Double
-        Dim StDevPooled As Double
+        Dim PooledVariance As Double
         Dim StdError As Double
         Dim index As Integer
         Dim Var As Double
@@ -118,16 +118,16 @@ Public Class frmOneWayAnovaControl
                 End If
                 means(index + 3) = StDev1
                 ' This accumulates (n-1)·s²; dividing by N below gives the pooled variance.
-                StDevPooled = StDevPooled + Var * (ValuesUsed - 1)
-                SumLogStd = SumLogStd + (ValuesUsed - 1) * Math.Log10(Var)
+                PooledVariance = PooledVariance + Var * (ValuesUsed - 1)
+                SumLogVar = SumLogVar + (ValuesUsed - 1) * Math.Log10(Var)
                 ' A level with one value makes this term infinite, and one with no values makes
                 ' its mean NaN.
                 Denominator = Denominator + 1 / (ValuesUsed - 1)
             Next i
             ' N is the error degrees of freedom: 15 values in 3 levels gives 12.
             N = NTotal - NumberSelected
-            StDevPooled = StDevPooled / N
-            Bartlett = N * Math.Log10(StDevPooled) - SumLogStd
+            PooledVariance = PooledVariance / N
+            Bartlett = N * Math.Log10(PooledVariance) - SumLogVar
             Denominator = Denominator - 1 / N
             ' Bartlett's correction C = 1 + (Σ1/(nᵢ-1) - 1/N) / (3(k-1)). Three levels of 5 give 1
             ' + (0.75 - 0.0833)/6 = 1.1111. A single level makes k-1 zero.
