@@ -74,7 +74,7 @@ Public Class frmDeseason
         rbQuarter.Checked = True
         lblIndexFileName.Visible = False
         txtIndexesFile.Visible = False
-        Call HideQuarters()
+        Call HideMonthBoxes()
         lblVariable.Text = cmbVariables.Text
 
         'Initialize graphic
@@ -85,7 +85,7 @@ Public Class frmDeseason
     End Sub
 
 
-    Private Sub HideQuarters()
+    Private Sub HideMonthBoxes()
         lbl5.Visible = False
         lbl6.Visible = False
         lbl7.Visible = False
@@ -105,7 +105,7 @@ Public Class frmDeseason
 
     End Sub
 
-    Private Sub ShowQuarters()
+    Private Sub ShowMonthBoxes()
         lbl5.Visible = True
         lbl6.Visible = True
         lbl7.Visible = True
@@ -128,10 +128,10 @@ Public Class frmDeseason
         ' The same handler shows the monthly boxes when Annual is checked and hides them
         ' otherwise.
         If rbAnnual.Checked Then
-            Call ShowQuarters()
+            Call ShowMonthBoxes()
             lblPeriod.Text = "Start with month: "
         Else
-            Call HideQuarters()
+            Call HideMonthBoxes()
             lblPeriod.Text = "Start with quarter: "
         End If
     End Sub
@@ -139,7 +139,7 @@ Public Class frmDeseason
 
     Private Sub rbQuarter_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbQuarter.Click
         If rbQuarter.Checked Then
-            Call HideQuarters()
+            Call HideMonthBoxes()
             lblPeriod.Text = "Start with quarter: "
         End If
     End Sub
@@ -147,10 +147,10 @@ Public Class frmDeseason
 
     Private Sub rbFile_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbFile.CheckedChanged
         Dim Index As Integer
-        Dim TITLE, DataFileName As String
+        Dim savedDataFile, DataFileName As String
 
         Try
-            TITLE = CurrentFile 'Save data file name for later
+            savedDataFile = CurrentFile 'Save data file name for later
             If rbFile.Checked Then
                 Index = OpenFile(OpenFileDialog1)
                 If Index <> 1 Then Exit Sub
@@ -176,9 +176,9 @@ Public Class frmDeseason
                     If ErrorFlag <> 0 Then DataFileName = txtIndexesFile.Text
                 End If
 
-                CurrentFile = TITLE 'Set CurrentFile to original data file name
-                MyHeader.FileName = TITLE 'Set object MyHeader to data file
-                MyData.FileName = TITLE 'Set object MyData to data file
+                CurrentFile = savedDataFile 'Set CurrentFile to original data file name
+                MyHeader.FileName = savedDataFile 'Set object MyHeader to data file
+                MyData.FileName = savedDataFile 'Set object MyData to data file
 
                 'Reads data header file
                 ErrorFlag = MyHeader.ReadHeaderFile(CurrentFile)

@@ -110,11 +110,11 @@ Public Class frmFDistInterval
     End Sub
 
     Private Sub btnCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalc.Click
-        Dim j, k, nCount As Integer
+        Dim j, k, varIndex As Integer
         Dim startI, endI, intervalI As Double
         Dim inti As Integer
-        Dim MovingPercent As Double
-        Dim PointStart As Integer
+        Dim intervalStart As Double
+        Dim intervalCount As Integer
 
         Dim RowFreq As System.Data.DataRow
         Dim thisCase As Double
@@ -135,28 +135,28 @@ Public Class frmFDistInterval
             startI = CDbl(txtStart.Text)
             endI = CDbl(txtEnd.Text)
             intervalI = CDbl(txtInterval.Text)
-            nCount = cmbVariables.SelectedIndex
+            varIndex = cmbVariables.SelectedIndex
 
-            k = MyHeader.VariableInfo(nCount).TotalMissing
+            k = MyHeader.VariableInfo(varIndex).TotalMissing
             ' CaseCount includes the missing cases, so the total is the values present; ThisData
             ' holds them and percents divide by this count.
-            j = MyHeader.CaseCount(nCount) - k
+            j = MyHeader.CaseCount(varIndex) - k
 
-            If (MyHeader.VariableInfo(nCount).MaxValue > endI) Then
+            If (MyHeader.VariableInfo(varIndex).MaxValue > endI) Then
                 ' The interval count reaches the larger of the ending value and the variable's
                 ' maximum. With start 0, end 10, interval 2 and maximum 7 this is 5, and PlotData
                 ' gets rows 0 to 6.
-                PointStart = CInt((MyHeader.VariableInfo(nCount).MaxValue - startI) / intervalI)
+                intervalCount = CInt((MyHeader.VariableInfo(varIndex).MaxValue - startI) / intervalI)
             Else
-                PointStart = CInt((endI - startI) / intervalI)
+                intervalCount = CInt((endI - startI) / intervalI)
             End If
 
             PlotPoints = j
             ' Only the rows are cleared, so the columns built by InitGrid stay bound to the grid.
             MyDataTable.Clear()
-            ReDim PlotData(PointStart + 1, 1)
+            ReDim PlotData(intervalCount + 1, 1)
             ReDim ThisData(j - 1)
-            MyData.ReadOneVariable(ThisData, nCount, 1)
+            MyData.ReadOneVariable(ThisData, varIndex, 1)
             ' Ascending order lets each interval be counted as one run of adjacent values,
             ' resuming where the previous interval stopped.
             Array.Sort(ThisData)
@@ -174,24 +174,24 @@ Public Class frmFDistInterval
             End While
             GridRow = 0
             DestRow = inti
-            MovingPercent = startI
+            intervalStart = startI
             ' The loop ends only when every sorted case has been placed, so rows keep coming past
             ' the ending value while data remains.
             While DestRow < j
                 RowFreq = MyDataTable.NewRow()
                 MyDataTable.Rows.Add(RowFreq) 'get a new empty row
-                MyDataTable.Rows(GridRow).Item(0) = Format(MovingPercent, ".00") & "  <  " & Format(MovingPercent + intervalI, ".00")
+                MyDataTable.Rows(GridRow).Item(0) = Format(intervalStart, ".00") & "  <  " & Format(intervalStart + intervalI, ".00")
                 ' X is the 1-based interval number and Y is the count for that interval.
                 PlotData(GridRow, 0) = CSng(GridRow + 1)
                 ' A value equal to the upper bound passes this test, but the inner loop counts
                 ' only values strictly below it. Ln stays 0 here and the value is counted in the
                 ' next interval.
-                If ThisData(DestRow) <= MovingPercent + intervalI Then
+                If ThisData(DestRow) <= intervalStart + intervalI Then
                     CellVal = 0
                     thisCase = 0
                     Ln = 0
                     n = DestRow
-                    While ThisData(n) < MovingPercent + intervalI
+                    While ThisData(n) < intervalStart + intervalI
                         thisCase += Percent
                         Ln += 1
                         n += 1
@@ -217,7 +217,7 @@ Public Class frmFDistInterval
                     MyDataTable.Rows(GridRow).Item(4) = Format(CumPercent * 100, "###.0000")
                 End If
                 GridRow += 1
-                MovingPercent += intervalI
+                intervalStart += intervalI
             End While
             ' The chart is given only the rows actually filled, not the size reserved for
             ' PlotData.
@@ -233,7 +233,7 @@ Public Class frmFDistInterval
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         Dim MyPrinter As New clsPrint
         Dim PrintBuf As String
-        Dim angle As Integer
+        Dim row As Integer
 
         ' Column widths here (20, 10, 15, 15, 15) keep the report headings aligned with the data
         ' lines.
@@ -244,13 +244,13 @@ Public Class frmFDistInterval
         PrintBuf = PrintBuf & String.Format("{0,15}", "Cum. Freq.")
         PrintBuf = PrintBuf & String.Format("{0,15}", "Cum. Percent") & ControlChars.CrLf
 
-        For angle = 0 To GridRow - 1
-            If MyDataTable.Rows(angle).Item(0).ToString = "" Then Exit For
-            PrintBuf = PrintBuf & String.Format("{0,20}   ", MyDataTable.Rows(angle).Item(0).ToString)
-            PrintBuf = PrintBuf & String.Format("{0,10}", MyDataTable.Rows(angle).Item(1).ToString)
-            PrintBuf = PrintBuf & String.Format("{0,15}", MyDataTable.Rows(angle).Item(2).ToString)
-            PrintBuf = PrintBuf & String.Format("{0,15}", MyDataTable.Rows(angle).Item(3).ToString)
-            PrintBuf = PrintBuf & String.Format("{0,15}", MyDataTable.Rows(angle).Item(4).ToString) & ControlChars.CrLf
+        For row = 0 To GridRow - 1
+            If MyDataTable.Rows(row).Item(0).ToString = "" Then Exit For
+            PrintBuf = PrintBuf & String.Format("{0,20}   ", MyDataTable.Rows(row).Item(0).ToString)
+            PrintBuf = PrintBuf & String.Format("{0,10}", MyDataTable.Rows(row).Item(1).ToString)
+            PrintBuf = PrintBuf & String.Format("{0,15}", MyDataTable.Rows(row).Item(2).ToString)
+            PrintBuf = PrintBuf & String.Format("{0,15}", MyDataTable.Rows(row).Item(3).ToString)
+            PrintBuf = PrintBuf & String.Format("{0,15}", MyDataTable.Rows(row).Item(4).ToString) & ControlChars.CrLf
         Next
         MyPrinter.PrintReport("Frequency Distribution by Interval, File: " & CurrentFile, PrintDialog1, PrintBuf)
     End Sub

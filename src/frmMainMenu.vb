@@ -564,8 +564,8 @@ Public Class frmMainMenu
     End Sub
 
     Private Sub MenuItem18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem18.Click
-        Dim frmDeleteVar As New frmDeleteFile()
-        frmDeleteVar.ShowDialog()
+        Dim deleteFile As New frmDeleteFile()
+        deleteFile.ShowDialog()
     End Sub
 
     Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem6.Click

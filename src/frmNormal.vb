@@ -216,7 +216,7 @@ Public Class frmNormal
 #Region "Graph"
     Private Sub GraphIt()
         Dim Xstart As Double
-        Dim Step_Renamed As Double
+        Dim StepSize As Double
         Dim XVal As Double
         Dim P1 As Double
         Dim TotSteps As Integer, Count As Integer
@@ -232,13 +232,13 @@ Public Class frmNormal
             'Setup variables and arrays
             Count = 1
             Dim V2 As Integer = 0
-            Step_Renamed = CDbl(txtStep.Text)
+            StepSize = CDbl(txtStep.Text)
             ' The floor keeps PlotData to at most 8002 rows.
-            If Step_Renamed < 0.001 Then Step_Renamed = 0.001
+            If StepSize < 0.001 Then StepSize = 0.001
             XVal = -4.0
             ' With step .01 this gives 100 steps per unit. The -4 to 4 range spans 8 units, so
             ' PlotData gets 802 rows for about 800 points.
-            TotSteps = CInt(1 / Step_Renamed)
+            TotSteps = CInt(1 / StepSize)
 
             ReDim PlotData(TotSteps * 8 + 1, 1)
             ReDim ProbList(50)
@@ -248,10 +248,10 @@ Public Class frmNormal
             PlotData(0, 1) = gauss(XVal)
 
             Do
-                XVal = XVal + Step_Renamed
+                XVal = XVal + StepSize
                 If XVal > 4.0 Then Exit Do
 
-                PlotData(Count, 0) = CDbl(Format(XVal + Step_Renamed, "##.00"))
+                PlotData(Count, 0) = CDbl(Format(XVal + StepSize, "##.00"))
 
                 ' Points at or above zero reuse left-half values in reverse. Count rises by one
                 ' and V2 by two each step, so Count - V2 moves back one slot per step. If that
@@ -265,7 +265,7 @@ Public Class frmNormal
                 Else
                     'XVal < 0
                     P1 = gauss(XVal)
-                    ptc = P1 - gauss(XVal - Step_Renamed)
+                    ptc = P1 - gauss(XVal - StepSize)
                 End If
 
                 PlotData(Count, 1) = CDbl(Format(ptc, "#.00000000"))

@@ -200,21 +200,21 @@ Public Class frmSpearmanRank
 
     Private Sub btnPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         Dim oPrint As New clsPrint
-        Dim title As String
+        Dim report As String
 
-        title = "Variables: "
+        report = "Variables: "
         ' After the loop, i equals Count - 1, so the last name is added without a trailing comma.
         For i = 0 To lstSelected.Items.Count - 2
-            title = title & lstSelected.Items(i).ToString & ", "
+            report = report & lstSelected.Items(i).ToString & ", "
         Next
-        title = title & lstSelected.Items(i).ToString & vbNewLine & vbNewLine
+        report = report & lstSelected.Items(i).ToString & vbNewLine & vbNewLine
 
-        title = title & String.Format("{0,35}{1,9}", "Sum of Ranked Differences", txtRankSum.Text) & vbNewLine
-        title = title & String.Format("{0,35}{1,9}", "Sum of Squared Ranked Differences:", txtSquaredRanks.Text) & vbNewLine
-        title = title & String.Format("{0,35}{1,12}", "Spearman statistic:", txtSpearman.Text) & vbNewLine
-        title = title & String.Format("{0,35}{1,12}", "t statistic:", txtZ.Text) & vbNewLine
-        title = title & String.Format("{0,35}{1,12}", "Probability (1-tail):", txtProb.Text) & vbNewLine
+        report = report & String.Format("{0,35}{1,9}", "Sum of Ranked Differences", txtRankSum.Text) & vbNewLine
+        report = report & String.Format("{0,35}{1,9}", "Sum of Squared Ranked Differences:", txtSquaredRanks.Text) & vbNewLine
+        report = report & String.Format("{0,35}{1,12}", "Spearman statistic:", txtSpearman.Text) & vbNewLine
+        report = report & String.Format("{0,35}{1,12}", "t statistic:", txtZ.Text) & vbNewLine
+        report = report & String.Format("{0,35}{1,12}", "Probability (1-tail):", txtProb.Text) & vbNewLine
 
-        oPrint.PrintReport("Spearman Rank Correlation, File: " & CurrentFile, PrintDialog1, title)
+        oPrint.PrintReport("Spearman Rank Correlation, File: " & CurrentFile, PrintDialog1, report)
     End Sub
 End Class

@@ -23,7 +23,7 @@ Public Class frmWWRunsTestLargeSample
     Private mean As Double
     Private x() As Double
 
-    Private Sub frmWWRunsTest_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmWWRunsTestLargeSample_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text &= CurrentFile
 
         If CurrentFile = "" Then
@@ -45,7 +45,7 @@ Public Class frmWWRunsTestLargeSample
     End Sub
 
     Private Sub btnCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalc.Click
-        Dim Z, DoubleN1N2, Sd, mu, MinVal, b4, prob As Double        'Statitiscs computed
+        Dim Z, DoubleN1N2, Sd, mu, MinVal, maxValue, center As Double        'Statitiscs computed
         Dim r, n1, n2, n As Integer          'Counts: total, 1st, ans 2nd sample
         Dim pval As Double
         Dim flag As Integer
@@ -62,18 +62,18 @@ Public Class frmWWRunsTestLargeSample
 
             n = MyHeader.VariableInfo(cmbVariables.SelectedIndex).TotalCases
             MinVal = MyHeader.VariableInfo(cmbVariables.SelectedIndex).MinValue
-            b4 = MyHeader.VariableInfo(cmbVariables.SelectedIndex).MaxValue
+            maxValue = MyHeader.VariableInfo(cmbVariables.SelectedIndex).MaxValue
             'Compute the mean, depending on the radio buttin selection.
             '  you can select to use the sample mean, or to put in you own
             If rbMean.Checked Then
-                prob = MyHeader.VariableInfo(cmbVariables.SelectedIndex).Sum / MyHeader.VariableInfo(cmbVariables.SelectedIndex).TotalCases
+                center = MyHeader.VariableInfo(cmbVariables.SelectedIndex).Sum / MyHeader.VariableInfo(cmbVariables.SelectedIndex).TotalCases
             Else
                 ' The text is converted implicitly, so a non-numeric entry throws. The counts then
                 ' stay at zero.
-                prob = txtManual.Text        'User input selection
+                center = txtManual.Text        'User input selection
             End If
             'display in the text box. 
-            txtMean.Text = String.Format("{0, 12}", Format(prob, "######.00000"))
+            txtMean.Text = String.Format("{0, 12}", Format(center, "######.00000"))
 
             'Start the test, with ranks....
             'First, set up some starting condetoins. 
@@ -82,8 +82,8 @@ Public Class frmWWRunsTestLargeSample
             ' n1 is the number of cases in sample (variable) 1, n2 in sample 2
 
             Dim runs1 As Double
-            ' The marker starts at a tiny value that should match neither MinVal nor b4, so the
-            ' first value read opens a run. After that it holds MinVal or b4 only as a label for
+            ' The marker starts at a tiny value that should match neither MinVal nor maxValue, so the
+            ' first value read opens a run. After that it holds MinVal or maxValue only as a label for
             ' which side of the centre the last run was on, so the two must differ for runs to be
             ' told apart.
             runs1 = 1.0E-308        'very small #
@@ -92,20 +92,20 @@ Public Class frmWWRunsTestLargeSample
             For I = 0 To n - 1
                 x = MyData.ReadOneValue(cmbVariables.SelectedIndex, I, 1)
                 'Test to see if a new run....
-                If ((x < prob) And (runs1 <> MinVal)) Then        'If value is less than prob (the center point, say the mean)
+                If ((x < center) And (runs1 <> MinVal)) Then        'If value is less than the center (say the mean)
                     ' and if the new val is <> the last val, increment the # of runs
                     r += 1
                     runs1 = MinVal
-                End If        'if run is   > b4 and if this location <> prevoius run point, increment runs by 1
+                End If        'if run is   > maxValue and if this location <> prevoius run point, increment runs by 1
                 ' A value equal to the centre counts as above, as it does in n2 below.
-                If ((x >= prob) And (runs1 <> b4)) Then
+                If ((x >= center) And (runs1 <> maxValue)) Then
                     r += 1
-                    runs1 = b4
+                    runs1 = maxValue
                 End If
 
                 'Increment the total count of values less than the mean, 
                 '  and the total count (so far) of vals > the mean. 
-                If x < prob Then
+                If x < center Then
                     n1 += 1        'count vals less than the mean
                 Else
                     ' n1 counts values strictly below the centre and n2 counts the rest, so n1 +
@@ -144,7 +144,7 @@ Public Class frmWWRunsTestLargeSample
 
             pval = gauss(Z)
             ' flag is set only after the statistics succeed. If anything before it throws, the
-            ' display falls back to the raw MinVal and b4 values instead of the alias names.
+            ' display falls back to the raw MinVal and maxValue values instead of the alias names.
             flag = 1
             ' Val1 is always the alias of the smaller value, which lines up with n1 counting the
             ' values below the centre. The two aliases are read by position; without both the
@@ -178,10 +178,10 @@ Public Class frmWWRunsTestLargeSample
             Else
                 txtVal1.Text = String.Format("{0,10}", Format(MinVal, "######"))
             End If
-            If b4 = 0 Then
+            If maxValue = 0 Then
                 txtVal2.Text = String.Format("{0,10}", "0")
             Else
-                txtVal2.Text = String.Format("{0,10}", Format(b4, "######"))
+                txtVal2.Text = String.Format("{0,10}", Format(maxValue, "######"))
             End If
         End If
         txtRuns.Text = String.Format("{0, 20}", r)
