@@ -10,15 +10,13 @@ Public Class clsErrorLog
 
     Public Function WriteLogFile(ByVal str As String) As Integer
         Dim result As Integer = 0
-        Dim temp As String
 
         Try
             mFileNumber = FreeFile()
             FileOpen(mFileNumber, System.IO.Path.Combine(DataPath, mErrorLogFileName), OpenMode.Append)
             ' Each entry is the time, the current file name and the message, ended by CR LF; Write
             ' puts the string in quotes.
-            temp = Now.ToString & ": " & CurrentFile & ": " & str & ChrW(&HD) & ChrW(&HA)
-            Write(mFileNumber, temp)
+            Write(mFileNumber, Now.ToString & ": " & CurrentFile & ": " & str & ChrW(&HD) & ChrW(&HA))
         Catch ex As Exception
             MessageBox.Show("Error Writing file")
             result = 1

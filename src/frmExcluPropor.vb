@@ -122,7 +122,6 @@ Public Class frmExcluPropor
             denom = Math.Sqrt(t1 + t2)
             zk = qk / denom
 
-            zk = CDbl(zk)
             'Py take the probability based on sign of z
             If zk < 0 Then
                 pk = gauss(zk)

@@ -20,7 +20,6 @@ Public Class frmFDistribution
     Private Sub btnCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalc.Click
         '***************************************************************************************
         '** Declaration of Local Variables ****************************************************
-        Dim booRetVal As Boolean
         '***************************************************************************************
         '** Process Data **********************************************************************
         Try
@@ -51,9 +50,8 @@ Public Class frmFDistribution
                 Exit Sub
             End If
             '** Call the Function to calculate the probabilities
-            booRetVal = Functions.F_Distribution(CalcDist)
             '** Return the Values to the screen
-            If booRetVal Then
+            If Functions.F_Distribution(CalcDist) Then
                 ' Results change only when the calculation returns True; otherwise the previous
                 ' figures stay on screen. The format shows up to eight decimals, e.g. 0.123456789
                 ' becomes 0.12345679 and 0.5 stays 0.5.

@@ -256,7 +256,6 @@ Public Class frmFactorialAnova
         Dim icell, nsize, freplicate As Integer
         Dim anydata As Boolean
         Dim varindex, itotal As Integer
-        Dim datavalue As Double
         Dim tempss() As Double
         Try
             freplicate = CInt(txtReplicate.Text)
@@ -302,8 +301,7 @@ Public Class frmFactorialAnova
             tempss(0) = 0.0
             ' The data is stored from index 1, and slot 0 is left at zero.
             For i = 0 To ncases - 1
-                datavalue = MyData.ReadOneValue(varindex, i, 1)
-                tempss(i + 1) = datavalue
+                tempss(i + 1) = MyData.ReadOneValue(varindex, i, 1)
             Next
 
             ' Calculate pointers for multi-dimensional matrix

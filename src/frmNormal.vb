@@ -162,7 +162,7 @@ Public Class frmNormal
                         For x = 1 To 5
                             ' z counts cells across all rows, so each cell's deviate is z * step.
                             ' With step .01, row 1 holds z = 5 to 9, deviates .05 to .09.
-                            Prob = gauss(CDbl(z * test))
+                            Prob = gauss(z * test)
 
                             MyDataTable.Rows(y).Item(x) = Format(Prob, "#.000000000")
 
