@@ -109,7 +109,7 @@ Public Class clsFileData
             FileGet(mFileNumber, data)
             ' 1.0E-308 marks a missing value throughout the data file. A missing value skips the
             ' alias lookup.
-            If data = 1.0E-308 Then
+            If data = MISSING Then
                 formath = "MISSING"
             Else
                 '---------Check Alias--------
@@ -169,7 +169,7 @@ Public Class clsFileData
                 ' the number of values stored, so vals must hold CaseCount(n) entries.
                 FileGet(mFileNumber, temp, j + position)
 
-                If temp = 1.0E-308 And Exclude = 1 Then
+                If temp = MISSING And Exclude = EXCLUDEMISSINGDATA Then
                     'continue
                 Else ' Load the value
                     vals(k) = temp
@@ -274,7 +274,7 @@ Public Class clsFileData
 
         For k = 1 To cc
             FileGet(mFileNumber, temp, k + position)
-            If temp = 1.0E-308 And Exclude = 1 Then Continue For
+            If temp = MISSING And Exclude = EXCLUDEMISSINGDATA Then Continue For
 
             ' Collects distinct values. Unused slots of vals must hold 1.0E-308, and vals needs at
             ' least cc + 1 slots. A missing value kept because Exclude is not 1 matches an empty
@@ -283,7 +283,7 @@ Public Class clsFileData
                 If temp = vals(j) Then
                     Exit For
                 Else 'can't assume that they are the last class
-                    If temp <> vals(j) And vals(j) = 1.0E-308 Then
+                    If temp <> vals(j) And vals(j) = MISSING Then
                         vals(j) = temp
                         total = total + 1
                         Exit For
@@ -324,7 +324,7 @@ Public Class clsFileData
 
             ' Only cases whose control value equals Target and whose data value is present add to
             ' the count, the sum and the sum of squares.
-            If control = Target And dataValue <> 1.0E-308 Then
+            If control = Target And dataValue <> MISSING Then
                 sum = dataValue + sum
                 ss = dataValue * dataValue + ss
                 total = total + 1
@@ -342,7 +342,7 @@ Public Class clsFileData
         ' read uses whatever file number is open at the time.
         pos = mHeaderCopy(Var) + WhichCase
         FileGet(mFileNumber, temp, pos)
-        If temp = 1.0E-308 And Exclude = 1 Then Return 1.0E-308
+        If temp = MISSING And Exclude = EXCLUDEMISSINGDATA Then Return MISSING
         Return temp
     End Function
     Public Function WriteData(ByVal val As Double, ByVal Position As Long) As Integer

@@ -217,7 +217,7 @@ Public Class frmDeseason
         ' file's first variable is used.
         VarData = MyHeader.VariableInfo(0)
         cases = VarData.TotalCases
-        If cases = 4 Or cases = 12 Then MyData.ReadOneVariable(Indexes, 0, 1)
+        If cases = 4 Or cases = 12 Then MyData.ReadOneVariable(Indexes, 0, EXCLUDEMISSINGDATA)
         Select Case cases
             Case 4
                 Me.txt1.Text = Indexes(0)
@@ -278,7 +278,7 @@ Public Class frmDeseason
             ' never filled.
             ReDim x(cases), MovingAverage(cases)
             For i = 0 To cases - 1
-                InputData.ReadOneVariable(x, index, 1)
+                InputData.ReadOneVariable(x, index, EXCLUDEMISSINGDATA)
             Next i
 
             'Initialize output screen

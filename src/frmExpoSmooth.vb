@@ -137,7 +137,7 @@ Public Class frmExpoSmooth
 
             mterm = term
 
-            MyData.ReadOneVariable(x, VarNum, 1)
+            MyData.ReadOneVariable(x, VarNum, EXCLUDEMISSINGDATA)
 
             ' Seeding with the first value makes Smoothed(1) equal x(0) too, so the first real
             ' blend happens at j = 2.

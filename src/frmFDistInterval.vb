@@ -156,7 +156,7 @@ Public Class frmFDistInterval
             MyDataTable.Clear()
             ReDim PlotData(intervalCount + 1, 1)
             ReDim ThisData(j - 1)
-            MyData.ReadOneVariable(ThisData, varIndex, 1)
+            MyData.ReadOneVariable(ThisData, varIndex, EXCLUDEMISSINGDATA)
             ' Ascending order lets each interval be counted as one run of adjacent values,
             ' resuming where the previous interval stopped.
             Array.Sort(ThisData)

@@ -301,7 +301,7 @@ Public Class frmFactorialAnova
             tempss(0) = 0.0
             ' The data is stored from index 1, and slot 0 is left at zero.
             For i = 0 To ncases - 1
-                tempss(i + 1) = MyData.ReadOneValue(varindex, i, 1)
+                tempss(i + 1) = MyData.ReadOneValue(varindex, i, EXCLUDEMISSINGDATA)
             Next
 
             ' Calculate pointers for multi-dimensional matrix

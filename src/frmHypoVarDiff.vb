@@ -87,7 +87,7 @@ Public Class frmHypoVarDiff
                 index1 = cmbVariable1.SelectedIndex
                 ' Sized for every row, missing values included, so the read fits the whole column.
                 ReDim Data1(0 To MyHeader.CaseCount(index1) + MyHeader.VariableInfo(index1).TotalMissing - 1)
-                MyData1.ReadOneVariable(Data1, index1, 1)
+                MyData1.ReadOneVariable(Data1, index1, EXCLUDEMISSINGDATA)
                 cases1 = MyHeader.VariableInfo(index1).TotalCases
                 sum1 = MyHeader.VariableInfo(index1).Sum
                 SS1 = MyHeader.VariableInfo(index1).SS
@@ -110,7 +110,7 @@ Public Class frmHypoVarDiff
 
                 index2 = cmbVariable2.SelectedIndex
                 ReDim Data2(0 To MyHeader.CaseCount(index2) + MyHeader.VariableInfo(index2).TotalMissing - 1)
-                MyData2.ReadOneVariable(Data2, index2, 1)
+                MyData2.ReadOneVariable(Data2, index2, EXCLUDEMISSINGDATA)
                 cases2 = MyHeader.VariableInfo(index2).TotalCases
                 sum2 = MyHeader.VariableInfo(index2).Sum
                 SS2 = MyHeader.VariableInfo(index2).SS

@@ -32,7 +32,7 @@ Public Class frmHypoVariance
                 ' valid cases.
                 ReDim ThisData(MyHeader.CaseCount(varnum) + MyHeader.VariableInfo(varnum).TotalMissing - 1)
 
-                MyData.ReadOneVariable(ThisData, varnum, 1)
+                MyData.ReadOneVariable(ThisData, varnum, EXCLUDEMISSINGDATA)
                 N = MyHeader.VariableInfo(varnum).TotalCases
                 sum = MyHeader.VariableInfo(varnum).Sum
                 mean = sum / N

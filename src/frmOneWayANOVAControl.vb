@@ -86,11 +86,11 @@ Public Class frmOneWayAnovaControl
             For i = 0 To Ndata
                 ' Slots start at 1.0E-308, not the zero ReDim leaves, so the preset differs from a
                 ' control level of 0.
-                ControlGroupings(i) = 1.0E-308
+                ControlGroupings(i) = MISSING
             Next
             ' Only the first NumberSelected entries of ControlGroupings are read below, one per
             ' control level.
-            NumberSelected = MyData2.ReadControlVariable(ControlGroupings, IndexGroup2, 1)
+            NumberSelected = MyData2.ReadControlVariable(ControlGroupings, IndexGroup2, EXCLUDEMISSINGDATA)
 
             ' Each level takes four slots: control value, mean, count and std dev. Level 2 sits
             ' at 8 to 11.
@@ -101,7 +101,7 @@ Public Class frmOneWayAnovaControl
             ' slot 11.
             ReDim Answers(11 + NumberSelected * 4)
             For i = 0 To NumberSelected - 1
-                ValuesUsed = MyData2.ReadOneControlVariable(Data1, IndexGroup1, IndexGroup2, 1, ControlGroupings(i), SumOfValues1, SumOfValuesSquared)
+                ValuesUsed = MyData2.ReadOneControlVariable(Data1, IndexGroup1, IndexGroup2, EXCLUDEMISSINGDATA, ControlGroupings(i), SumOfValues1, SumOfValuesSquared)
                 index = 4 * i
                 SumValues = SumValues + SumOfValues1
                 SumOfPooledSquares = SumOfPooledSquares + SumOfValuesSquared

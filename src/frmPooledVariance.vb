@@ -26,7 +26,7 @@ Public Class frmPooledVariance
                 ' The array holds every row of the variable, missing ones included, so its
                 ' upper bound is that count minus one.
                 ReDim Data1(MyHeader.CaseCount(ClassVar) + MyHeader.VariableInfo(ClassVar).TotalMissing - 1)
-                MyData1.ReadOneVariable(Data1, ClassVar, 1)
+                MyData1.ReadOneVariable(Data1, ClassVar, EXCLUDEMISSINGDATA)
                 ncases1 = MyHeader.VariableInfo(ClassVar).TotalCases
                 SumX1 = MyHeader.VariableInfo(ClassVar).Sum
                 SSX1 = MyHeader.VariableInfo(ClassVar).SS
@@ -40,7 +40,7 @@ Public Class frmPooledVariance
                 txtCases1.Text = String.Format("{0, 15}", FormatANumber(0, ncases1))
                 ClassVar = cmbVariable2.SelectedIndex
                 ReDim Data2(MyHeader.CaseCount(ClassVar) + MyHeader.VariableInfo(ClassVar).TotalMissing - 1)
-                MyData2.ReadOneVariable(Data2, ClassVar, 1)
+                MyData2.ReadOneVariable(Data2, ClassVar, EXCLUDEMISSINGDATA)
                 ncases2 = MyHeader.VariableInfo(ClassVar).TotalCases
                 SumX2 = MyHeader.VariableInfo(ClassVar).Sum
                 SSX2 = MyHeader.VariableInfo(ClassVar).SS

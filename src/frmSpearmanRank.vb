@@ -124,9 +124,9 @@ Public Class frmSpearmanRank
             ReDim x1(n1), x2(n2), r1(n1 - 1), r2(n2 - 1), raw(n1 + n2 - 1), combo1(n1 - 1, 1), combo2(n2 - 1, 1)
 
             For i = 0 To n1 - 1
-                x1(i) = MyData.ReadOneValue(index1, i, 1)
+                x1(i) = MyData.ReadOneValue(index1, i, EXCLUDEMISSINGDATA)
                 r1(i) = x1(i)
-                x2(i) = MyData.ReadOneValue(index2, i, 1)
+                x2(i) = MyData.ReadOneValue(index2, i, EXCLUDEMISSINGDATA)
                 r2(i) = x2(i)
             Next
 

@@ -70,7 +70,7 @@ Public Class frmWWRunsTest
             ' The first value always differs from holdx, so it opens the first run. Example: 1, 1,
             ' 2, 1 gives 3 runs, 3 cases of value 1 and 1 of value 2.
             For ix = 0 To TotCases - 1
-                x = MyData.ReadOneValue(VarNum, ix, 1)
+                x = MyData.ReadOneValue(VarNum, ix, EXCLUDEMISSINGDATA)
 
                 'try accumulating a runs count
                 If x <> holdx Then

@@ -90,7 +90,7 @@ Public Class frmWWRunsTestLargeSample
             r = 0
             Dim I As Integer
             For I = 0 To n - 1
-                x = MyData.ReadOneValue(cmbVariables.SelectedIndex, I, 1)
+                x = MyData.ReadOneValue(cmbVariables.SelectedIndex, I, EXCLUDEMISSINGDATA)
                 'Test to see if a new run....
                 If ((x < center) And (runs1 <> MinVal)) Then        'If value is less than the center (say the mean)
                     ' and if the new val is <> the last val, increment the # of runs

@@ -162,11 +162,11 @@ Public Class frmWilcoxonTwoSample
             ReDim combo(n1 + n2 - 1, 1) ' 1 = columns of data and rank
 
             For i = 0 To n1 - 1
-                x1(i) = MyData.ReadOneValue(index1, i, 1)
+                x1(i) = MyData.ReadOneValue(index1, i, EXCLUDEMISSINGDATA)
                 raw(i) = x1(i)
             Next
             For i = 0 To n2 - 1
-                x2(i) = MyData.ReadOneValue(index2, i, 1)
+                x2(i) = MyData.ReadOneValue(index2, i, EXCLUDEMISSINGDATA)
                 raw(i + n1) = x2(i)
             Next
             ' Both samples sit in raw, so the sort gives one ascending pooled list. DoRank is then
