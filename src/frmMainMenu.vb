@@ -59,13 +59,13 @@ Public Class frmMainMenu
             ' CurDir() without one, so code that appends a file name to DataPath can see either
             ' form.
             DataPath = CurDir() & "\"
-            Me.Text = "Miveria 7.0  " & "Open File: " & CurrentFile
+            Me.Text = MAINMENUTITLEBAR & CurrentFile
         End If
 
-        CurrentExportType = 1
+        CurrentExportType = ExportType.COMMA
         ' These defaults match the designer. MenuItem24 ("3D Bar") starts checked and its handler
         ' sets GraphType 2. MenuItem28 (comma separated export) sets CurrentExportType 1.
-        GraphType = 2
+        GraphType = GRAPH3D
 
         ' Layout stays suspended while the strip and its six labels are built, so the form lays
         ' out once when ResumeLayout and PerformLayout run at the end.
@@ -158,7 +158,7 @@ Public Class frmMainMenu
 
     Private Sub mnuFileOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileOpen.Click
         Dim rv As Integer = OpenFile(OpenFileDialog1)
-        If rv = 1 Then Me.Text = "Miveria 7.0  " & "Open File: " & CurrentFile
+        If rv = 1 Then Me.Text = MAINMENUTITLEBAR & CurrentFile
         ' This runs whatever OpenFile returns, so the status bar is refreshed even when the title
         ' is left unchanged.
         Call UpdateStatusBar(pp)
@@ -385,7 +385,7 @@ Public Class frmMainMenu
     ''' own item. Per the designer texts, 1 is 2D Bar, 2 is 3D Bar, 3 is Line and 4 is Scatterplot.
     ''' </summary>
     Private Sub MenuItem21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem21.Click
-        GraphType = 1
+        GraphType = GRAPH2D
         MenuItem21.Checked = True
         MenuItem24.Checked = False
         MenuItem25.Checked = False
@@ -394,7 +394,7 @@ Public Class frmMainMenu
     End Sub
 
     Private Sub MenuItem24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem24.Click
-        GraphType = 2
+        GraphType = GRAPH3D
         MenuItem21.Checked = False
         MenuItem24.Checked = True
         MenuItem25.Checked = False
@@ -403,7 +403,7 @@ Public Class frmMainMenu
     End Sub
 
     Private Sub MenuItem25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem25.Click
-        GraphType = 3
+        GraphType = GRAPHLINE
         MenuItem21.Checked = False
         MenuItem24.Checked = False
         MenuItem25.Checked = True
@@ -411,7 +411,7 @@ Public Class frmMainMenu
     End Sub
 
     Private Sub MenuItem26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem26.Click
-        GraphType = 4
+        GraphType = GRAPHSCATTER
         MenuItem21.Checked = False
         MenuItem24.Checked = False
         MenuItem25.Checked = False
@@ -430,7 +430,7 @@ Public Class frmMainMenu
 
         ' The value is set before ShowDialog so it is in place when the shared frmExportCSV opens.
         ' 1 goes with the comma separated item.
-        CurrentExportType = 1
+        CurrentExportType = ExportType.COMMA
         exportFile.ShowDialog()
     End Sub
 
@@ -438,7 +438,7 @@ Public Class frmMainMenu
         Dim exportFile As New frmExportCSV()
 
         ' 0 goes with the tab separated item. The same export form serves both formats.
-        CurrentExportType = 0
+        CurrentExportType = ExportType.TAB
         exportFile.ShowDialog()
     End Sub
 

@@ -151,7 +151,7 @@ Public Class frmNormal
                     Prob = 0.0
                     ' The loop ends only when a cell reaches 0.99999999, which can leave the last
                     ' row partly filled.
-                    While Prob < 0.99999999
+                    While Prob < PROBMAX
                         'Set new row
                         DR = MyDataTable.NewRow
                         MyDataTable.Rows.Add(DR)
@@ -172,7 +172,7 @@ Public Class frmNormal
                             ' of its first cell, 0.050 for row 1 at step .01.
                             Deviation = Deviation + test
 
-                            If Prob >= 0.99999999 Then Exit While
+                            If Prob >= PROBMAX Then Exit While
                         Next
 
                         y = y + 1

@@ -99,7 +99,7 @@ Public Class frmOneWayAnovaControl
             ReDim ThisData(ValuesUsed + 1)
             ' Slots 0 to 10 hold the ANOVA table and the Bartlett value; level means follow from
             ' slot 11.
-            ReDim Answers(11 + NumberSelected * 4)
+            ReDim Answers(LAST_ONE + NumberSelected * 4)
             For i = 0 To NumberSelected - 1
                 ValuesUsed = MyData2.ReadOneControlVariable(Data1, IndexGroup1, IndexGroup2, EXCLUDEMISSINGDATA, ControlGroupings(i), SumOfValues1, SumOfValuesSquared)
                 index = 4 * i
@@ -136,43 +136,43 @@ Public Class frmOneWayAnovaControl
             MeanTemp = 0
             For i = 0 To NumberSelected - 1
                 ' These level means stay in read order; ComputeTables gets them through Answers.
-                Answers(11 + i) = means(i * 4 + 1)
+                Answers(LAST_ONE + i) = means(i * 4 + 1)
                 MeanTemp = MeanTemp + means(i * 4 + 1)
             Next
             MeanTemp = MeanTemp / NumberSelected
             ' Treatment SS = ΣTᵢ²/nᵢ - G²/N, where G is the grand total.
-            Answers(1) = SumOfSquares - SumValues * SumValues / NTotal
+            Answers(SUM_SQUARE_COLUMN) = SumOfSquares - SumValues * SumValues / NTotal
             ' Total SS = Σx² - G²/N; error SS below is the difference.
-            Answers(0) = SumOfPooledSquares - SumValues * SumValues / NTotal
-            Answers(2) = Answers(0) - Answers(1)
-            Answers(3) = NumberSelected - 1
-            Answers(4) = N
-            Answers(5) = NTotal - 1
-            Answers(6) = Answers(1) / Answers(3)
-            Answers(7) = Answers(2) / Answers(4)
-            Answers(8) = Answers(6) / Answers(7)
-            CalcDist.DF1 = Answers(3)
-            CalcDist.DF2 = Answers(4)
-            CalcDist.Stat = Answers(8)
+            Answers(SUM_SQUARE_TOTAL) = SumOfPooledSquares - SumValues * SumValues / NTotal
+            Answers(SUM_SQUARE_ERROR) = Answers(SUM_SQUARE_TOTAL) - Answers(SUM_SQUARE_COLUMN)
+            Answers(DOF_COL_MEAN) = NumberSelected - 1
+            Answers(DOF_ERROR) = N
+            Answers(DOF_TOTAL) = NTotal - 1
+            Answers(MEAN_SQ_COL) = Answers(SUM_SQUARE_COLUMN) / Answers(DOF_COL_MEAN)
+            Answers(MEAN_SQ_ERROR) = Answers(SUM_SQUARE_ERROR) / Answers(DOF_ERROR)
+            Answers(F_STAT) = Answers(MEAN_SQ_COL) / Answers(MEAN_SQ_ERROR)
+            CalcDist.DF1 = Answers(DOF_COL_MEAN)
+            CalcDist.DF2 = Answers(DOF_ERROR)
+            CalcDist.Stat = Answers(F_STAT)
             OK = F_Distribution(CalcDist)
-            Answers(9) = CalcDist.Prob1
+            Answers(PROB) = CalcDist.Prob1
             ' The sums use base-10 logs; 2.3026 (ln 10) turns them into the natural-log Bartlett
             ' chi-square.
-            Answers(10) = 2.3026 * (Bartlett / Denominator)
+            Answers(Globals.BARTLETT) = 2.3026 * (Bartlett / Denominator)
             ' When F_Distribution returns False the ANOVA boxes keep their earlier text, yet LSD,
             ' Tukey and the grid are still refreshed.
             If OK = True Then
-                txtTreatmentSS.Text = FormatANumber(4, Answers(1))
-                txtErrorSS.Text = FormatANumber(4, Answers(2))
-                txtTotalSS.Text = FormatANumber(4, Answers(0))
-                txtTreatmentDOF.Text = FormatANumber(0, Answers(3))
-                txtErrorDOF.Text = FormatANumber(0, Answers(4))
-                txtTotalDOF.Text = FormatANumber(0, Answers(5))
-                txtTreatmentMS.Text = FormatANumber(4, Answers(6))
-                txtErrorMS.Text = FormatANumber(4, Answers(7))
-                txtF.Text = FormatANumber(6, Answers(8))
-                txtProb.Text = FormatANumber(8, Answers(9))
-                txtBartlett.Text = FormatANumber(8, Answers(10))
+                txtTreatmentSS.Text = FormatANumber(4, Answers(SUM_SQUARE_COLUMN))
+                txtErrorSS.Text = FormatANumber(4, Answers(SUM_SQUARE_ERROR))
+                txtTotalSS.Text = FormatANumber(4, Answers(SUM_SQUARE_TOTAL))
+                txtTreatmentDOF.Text = FormatANumber(0, Answers(DOF_COL_MEAN))
+                txtErrorDOF.Text = FormatANumber(0, Answers(DOF_ERROR))
+                txtTotalDOF.Text = FormatANumber(0, Answers(DOF_TOTAL))
+                txtTreatmentMS.Text = FormatANumber(4, Answers(MEAN_SQ_COL))
+                txtErrorMS.Text = FormatANumber(4, Answers(MEAN_SQ_ERROR))
+                txtF.Text = FormatANumber(6, Answers(F_STAT))
+                txtProb.Text = FormatANumber(8, Answers(PROB))
+                txtBartlett.Text = FormatANumber(8, Answers(Globals.BARTLETT))
             End If
             ' ComputeTables must run before lsd, tukey, duncans and newman are read here and in
             ' FillTable.
