@@ -30,7 +30,6 @@ Public Class frmExcluPropor
             End If
             Call Functions.InitVariableList(cmbVariable1, MyHeader)
         End If
-        'Modification
         txtCount1.BackColor = Color.PaleGreen
         txtCount2.BackColor = Color.PaleGreen
         txtSize1.BackColor = Color.PaleGreen
@@ -38,7 +37,6 @@ Public Class frmExcluPropor
     End Sub
     Private Sub btnCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalc.Click
         Try
-            'Modification
             Dim StrBuilder As String
             StrBuilder = String.Format("{0,15}{1,15}{2,15}{3,15}", txtLower1.Text, _
                         txtUpper1.Text, txtLower2.Text, txtUpper2.Text)
@@ -143,7 +141,6 @@ Public Class frmExcluPropor
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Me.Close()
     End Sub
-    'Modification
     Private Sub btnReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReset.Click
 
         ' The count and size boxes must be emptied here so the next Calculate reads the ranges
