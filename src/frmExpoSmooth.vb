@@ -137,7 +137,7 @@ Public Class frmExpoSmooth
 
             mterm = term
 
-            MyData.ReadOneVariable(x, VarNum, 1)
+            MyData.ReadOneVariable(x, VarNum, EXCLUDEMISSINGDATA)
 
             ' Seeding with the first value makes Smoothed(1) equal x(0) too, so the first real
             ' blend happens at j = 2.
@@ -152,7 +152,7 @@ Public Class frmExpoSmooth
             Next
 
             lblVariable.Text = cmbVariables.Text
-            Call FillComboBox(cases)
+            Call FillResultsList(cases)
 
             DoGraphSmoothed(cases)
             Me.Refresh()
@@ -165,7 +165,7 @@ Public Class frmExpoSmooth
 
 	End Sub
 	
-	Private Sub FillComboBox(ByVal n As Integer)
+	Private Sub FillResultsList(ByVal n As Integer)
 		
 		'purpose:   updates the listbox with the raw and smoothed values
 		

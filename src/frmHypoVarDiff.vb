@@ -70,7 +70,7 @@ Public Class frmHypoVarDiff
         Dim error_val, cases1, cases2, index1, index2 As Integer
         Dim mean1, mean2, std_dev1, std_dev2, standard_error1, standard_error2 As Double
         Dim sum1, sum2, SS1, SS2 As Double
-        Dim sq1, sq2, diff As Double
+        Dim sq1, sq2, fRatio As Double
         Dim calc_mean1, calc_mean2 As Double
 
         Try
@@ -87,7 +87,7 @@ Public Class frmHypoVarDiff
                 index1 = cmbVariable1.SelectedIndex
                 ' Sized for every row, missing values included, so the read fits the whole column.
                 ReDim Data1(0 To MyHeader.CaseCount(index1) + MyHeader.VariableInfo(index1).TotalMissing - 1)
-                MyData1.ReadOneVariable(Data1, index1, 1)
+                MyData1.ReadOneVariable(Data1, index1, EXCLUDEMISSINGDATA)
                 cases1 = MyHeader.VariableInfo(index1).TotalCases
                 sum1 = MyHeader.VariableInfo(index1).Sum
                 SS1 = MyHeader.VariableInfo(index1).SS
@@ -110,7 +110,7 @@ Public Class frmHypoVarDiff
 
                 index2 = cmbVariable2.SelectedIndex
                 ReDim Data2(0 To MyHeader.CaseCount(index2) + MyHeader.VariableInfo(index2).TotalMissing - 1)
-                MyData2.ReadOneVariable(Data2, index2, 1)
+                MyData2.ReadOneVariable(Data2, index2, EXCLUDEMISSINGDATA)
                 cases2 = MyHeader.VariableInfo(index2).TotalCases
                 sum2 = MyHeader.VariableInfo(index2).Sum
                 SS2 = MyHeader.VariableInfo(index2).SS
@@ -157,14 +157,14 @@ Public Class frmHypoVarDiff
             ' Variance 1 is always the numerator, not the larger of the two. Variances 12 and 4
             ' with 11 and 9 cases give F = 3.0 with DOF 10 , 8. A zero second variance gives
             ' infinity or NaN rather than an exception.
-            diff = sq1 / sq2
-            CalcDist.Stat = diff
+            fRatio = sq1 / sq2
+            CalcDist.Stat = fRatio
             ' Degrees of freedom are cases minus one for each sample.
             CalcDist.DF1 = cases1 - 1
             CalcDist.DF2 = cases2 - 1
             F_Distribution(CalcDist)
 
-            txtF.Text = String.Format("{0,15}", Format(diff, "####.00000000"))
+            txtF.Text = String.Format("{0,15}", Format(fRatio, "####.00000000"))
             txtProb.Text = String.Format("{0,15}", Format(CalcDist.Prob1, "#.00000000"))
             txtDOF.Text = CalcDist.DF1.ToString & " , " & CalcDist.DF2.ToString
             ' Padded to width 15 so it lines up with the other results and the printed report.

@@ -11,7 +11,7 @@ Public Class frmPooledVariance
     Private Sub CalcPooled()
         Dim StdDev1 As Double, StdDev2 As Double, PooledVariance As Double
         Dim xbar1 As Double, xbar2 As Double, P As Double, _
-            Diff As Double, Tvalue As Double
+            halfWidth As Double, Tvalue As Double
         Dim ErrorCode As Integer, SE As Double
         Dim DOF As Integer, SumX1 As Double, SumX2 As Double, SSX1 As Double, SSX2 As Double, _
             ClassVar As Integer
@@ -26,7 +26,7 @@ Public Class frmPooledVariance
                 ' The array holds every row of the variable, missing ones included, so its
                 ' upper bound is that count minus one.
                 ReDim Data1(MyHeader.CaseCount(ClassVar) + MyHeader.VariableInfo(ClassVar).TotalMissing - 1)
-                MyData1.ReadOneVariable(Data1, ClassVar, 1)
+                MyData1.ReadOneVariable(Data1, ClassVar, EXCLUDEMISSINGDATA)
                 ncases1 = MyHeader.VariableInfo(ClassVar).TotalCases
                 SumX1 = MyHeader.VariableInfo(ClassVar).Sum
                 SSX1 = MyHeader.VariableInfo(ClassVar).SS
@@ -40,7 +40,7 @@ Public Class frmPooledVariance
                 txtCases1.Text = String.Format("{0, 15}", FormatANumber(0, ncases1))
                 ClassVar = cmbVariable2.SelectedIndex
                 ReDim Data2(MyHeader.CaseCount(ClassVar) + MyHeader.VariableInfo(ClassVar).TotalMissing - 1)
-                MyData2.ReadOneVariable(Data2, ClassVar, 1)
+                MyData2.ReadOneVariable(Data2, ClassVar, EXCLUDEMISSINGDATA)
                 ncases2 = MyHeader.VariableInfo(ClassVar).TotalCases
                 SumX2 = MyHeader.VariableInfo(ClassVar).Sum
                 SSX2 = MyHeader.VariableInfo(ClassVar).SS
@@ -79,9 +79,9 @@ Public Class frmPooledVariance
             ' before this line. The 0.025 is half of the 5% that falls outside the 95%
             ' interval.
             Tvalue = InverseTTest(0.025, DOF)
-            Diff = Tvalue * Math.Sqrt((PooledVariance / ncases1) + (PooledVariance / ncases2))
-            txtLower.Text = String.Format("{0, 15}", Format(xbar1 - xbar2 - Diff, "##.00000000"))
-            txtUpper.Text = String.Format("{0, 15}", Format(xbar1 - xbar2 + Diff, "##.00000000"))
+            halfWidth = Tvalue * Math.Sqrt((PooledVariance / ncases1) + (PooledVariance / ncases2))
+            txtLower.Text = String.Format("{0, 15}", Format(xbar1 - xbar2 - halfWidth, "##.00000000"))
+            txtUpper.Text = String.Format("{0, 15}", Format(xbar1 - xbar2 + halfWidth, "##.00000000"))
             txtPooledVar.Text = String.Format("{0, 15}", FormatANumber(5, PooledVariance))
         Catch Err As Exception
             Dim ErrMsg As New clsErrorLog
