@@ -487,10 +487,10 @@ Module Functions
     ''' Yates-corrected chi-square of the 2x2 table in the flat layout (cells 0, 1, 3, 4; row totals
     ''' 2, 5; column totals 6, 7; N 8): N * max(0, |ad - bc| - N/2)^2 / (r1 r2 c1 c2).
     ''' </summary>
-    Function ContinuityCorrection(ByVal Expected() As Double) As Double
-        Dim n As Double = Expected(8)
-        Dim d As Double = Math.Max(0, Math.Abs(Expected(0) * Expected(4) - Expected(1) * Expected(3)) - n / 2)
-        Return n * d * d / (Expected(2) * Expected(5) * Expected(6) * Expected(7))
+    Function ContinuityCorrection(ByVal Observed() As Double) As Double
+        Dim n As Double = Observed(8)
+        Dim d As Double = Math.Max(0, Math.Abs(Observed(0) * Observed(4) - Observed(1) * Observed(3)) - n / 2)
+        Return n * d * d / (Observed(2) * Observed(5) * Observed(6) * Observed(7))
     End Function
 
     ''' <summary>
@@ -498,9 +498,9 @@ Module Functions
     ''' probabilities, at the observed margins, of every table no more likely than the observed one.
     ''' Returned and also set in p.
     ''' </summary>
-    Function DoFisher(ByVal Expected() As Double, ByRef p As Double) As Double
-        Dim r1 As Integer = CInt(Expected(2)), c1 As Integer = CInt(Expected(6)), n As Integer = CInt(Expected(8))
-        Dim pObs As Double = hypergeo_log10(CInt(Expected(0)), c1, r1, n)
+    Function DoFisher(ByVal Observed() As Double, ByRef p As Double) As Double
+        Dim r1 As Integer = CInt(Observed(2)), c1 As Integer = CInt(Observed(6)), n As Integer = CInt(Observed(8))
+        Dim pObs As Double = hypergeo_log10(CInt(Observed(0)), c1, r1, n)
         p = 0
         For a As Integer = Math.Max(0, r1 + c1 - n) To Math.Min(r1, c1)
             Dim pa As Double = hypergeo_log10(a, c1, r1, n)

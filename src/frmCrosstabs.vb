@@ -16,12 +16,12 @@ Public Class frmCrosstabs
     Private ColValues() As Double
     Private Matrix(,) As Double
 	''' <summary>
-	''' Despite the name, this holds observed counts and margins, not expected values. It is a flat
+	''' This holds observed counts and margins, not expected values. It is a flat
 	''' (rows+1) by (cols+1) grid with stride cols+1: cell (r,c) is at r*(cols+1)+c, column cols of
 	''' each row holds the row total, row rows holds the column totals, and the last slot holds the
 	''' grand total. For 2x2: cells 0,1,3,4; row totals 2,5; column totals 6,7; grand total 8.
 	''' </summary>
-	Private Expected() As Double
+	Private Observed() As Double
     Private RawRowData() As Double
     Private RawColData() As Double
 	Private RowCounts() As Integer
@@ -198,7 +198,7 @@ Public Class frmCrosstabs
     End Sub
 
     ''' <summary>
-    ''' Cross-tabulates the raw row and column data into Expected by matching each case against
+    ''' Cross-tabulates the raw row and column data into Observed by matching each case against
     ''' RowValues and ColValues, then fills the margins. Returns 0 on success and 1 after an error.
     ''' </summary>
     Private Function BuildTableValues(ByVal rowindex As Integer, ByVal colindex As Integer, ByVal rows As Integer, ByVal cols As Integer) As Integer
@@ -232,29 +232,29 @@ Public Class frmCrosstabs
                         Exit For
                     End If
                 Next
-                Expected(Row * (cols + 1) + Col) += 1
+                Observed(Row * (cols + 1) + Col) += 1
             Next
 
             For i = 0 To rows - 1
                 rowdata = 0
                 For j = 0 To cols - 1
-                    rowdata += Expected(i * (cols + 1) + j)
+                    rowdata += Observed(i * (cols + 1) + j)
                 Next
                 ' After the inner For, j equals cols, so this writes the row total into the margin
                 ' column. Moving this line inside the loop or reusing j would break that.
-                Expected(i * (cols + 1) + j) = rowdata
+                Observed(i * (cols + 1) + j) = rowdata
             Next
 
             For i = 0 To cols - 1
                 coldata = 0
                 For j = 0 To rows - 1
-                    coldata += Expected(j * (cols + 1) + i)
+                    coldata += Observed(j * (cols + 1) + i)
                 Next
                 ' Likewise j equals rows here, so the column total lands in the margin row.
-                Expected(j * (cols + 1) + i) = coldata
+                Observed(j * (cols + 1) + i) = coldata
             Next
 
-            Expected((rows + 1) * (cols + 1) - 1) = Count - MissingData
+            Observed((rows + 1) * (cols + 1) - 1) = Count - MissingData
             grandtotal = Count - MissingData
 
 		Catch b As Exception
@@ -288,7 +288,7 @@ Public Class frmCrosstabs
                 cols = FindUniqueValues(RawColData, varcol, ColCounts, 1)
                 ' ReDim without Preserve zeroes the array on every Calc, which BuildTableValues
                 ' relies on because it counts with +=.
-                ReDim Expected((rows + 1) * (cols + 1))
+                ReDim Observed((rows + 1) * (cols + 1))
                 BuildTableValues(varrow, varcol, rows, cols)
 			Else
                 ' Table mode treats every case as a table row and every variable after the first
@@ -296,7 +296,7 @@ Public Class frmCrosstabs
                 ' reduced.
                 rows = ValuesData + 1
                 cols = MyHeader.VariableCount
-                ReDim Expected((rows + 1) * (cols + 1) + 2)
+                ReDim Observed((rows + 1) * (cols + 1) + 2)
 				cols -= 1
                 ReDim RowValues(rows)
                 MyData.ReadOneVariable(RowValues, varrow, 0)
@@ -364,18 +364,18 @@ Public Class frmCrosstabs
 	Private Sub FillInTable()
 		Dim rowtotal, coltotal, grandtotal, expectedvalue As Double
 		Dim rowcount As Double
-		Dim csquare, d As Double
+		Dim observedCount, d As Double
 		Dim i, j As Integer
-		Dim ind1, csquarecontinuity As Double
+		Dim ind1, chiSqNoCorrection As Double
 		Dim mydegrees As Double
 		Dim gg, ff, cc, dd As Double
 		Dim index As Integer
 		Dim totalrows As Integer
 		Dim z, chiwithnp As Double
-		Dim myphicsq As Double
+		Dim phi As Double
 		Dim fishersexact As Double
 		Dim fishertemp As Double
-		Dim sumdiff2sum As Double
+		Dim phiChiSquare As Double
 		Dim rndex As Double
 		Dim diffsq As Double
 
@@ -388,7 +388,7 @@ Public Class frmCrosstabs
                     ' row total into the Total column, and the last pass (i = rows*5) writes the
                     ' column totals and N.
                     For j = 0 To cols
-                        MyDataTable.Rows(i).Item(j + 1) = String.Format("{0,12}", Format(Expected(index * (cols + 1) + j), "######.00000"))
+                        MyDataTable.Rows(i).Item(j + 1) = String.Format("{0,12}", Format(Observed(index * (cols + 1) + j), "######.00000"))
                     Next
                     index += 1
                 End If
@@ -400,15 +400,15 @@ Public Class frmCrosstabs
             'the grand total.  Readjust pointers to compensate for the fact
             'that we have not been using row and column totals
 
-            grandtotal = Expected((cols + 1) * rows + cols)
+            grandtotal = Observed((cols + 1) * rows + cols)
             index = 1
             rndex = 0
 
             For i = 0 To rows - 1
                 rowtotal = 0
                 For j = 0 To cols
-                    coltotal = Expected(rows * (cols + 1) + j)
-                    rowcount = Expected(i * (cols + 1) + cols)
+                    coltotal = Observed(rows * (cols + 1) + j)
+                    rowcount = Observed(i * (cols + 1) + cols)
                     If rowcount = 1.0E-308 Then
                         MissingData += 1
                         Exit For
@@ -417,45 +417,45 @@ Public Class frmCrosstabs
                     ' cols the column total is N and the count is the row total, so the margin
                     ' column adds nothing to the chi-square sum.
                     expectedvalue = coltotal * rowcount / grandtotal
-                    csquare = Expected(i * (cols + 1) + j)
+                    observedCount = Observed(i * (cols + 1) + j)
 
                     MyDataTable.Rows(index).Item(j + 1) = String.Format("{0,12}", Format(expectedvalue, "######.00000"))
                     ' Row% and Column% are proportions, not percentages: a count of 12 in a row
                     ' total of 30 shows as 0.40000.
-                    MyDataTable.Rows(index + 1).Item(j + 1) = String.Format("{0,12}", Format((csquare / rowcount), "######.00000"))
-                    MyDataTable.Rows(index + 2).Item(j + 1) = String.Format("{0,12}", Format((csquare / coltotal), "######.00000"))
+                    MyDataTable.Rows(index + 1).Item(j + 1) = String.Format("{0,12}", Format((observedCount / rowcount), "######.00000"))
+                    MyDataTable.Rows(index + 2).Item(j + 1) = String.Format("{0,12}", Format((observedCount / coltotal), "######.00000"))
 
-                    d = csquare - expectedvalue
-                    ' csquarecontinuity accumulates the chi-square without continuity correction,
+                    d = observedCount - expectedvalue
+                    ' chiSqNoCorrection accumulates the chi-square without continuity correction,
                     ' the value shown in txtCSWithout. As a local Double it starts at 0 on each
                     ' call.
-                    csquarecontinuity += d * d / expectedvalue
+                    chiSqNoCorrection += d * d / expectedvalue
 
-                    diffsq = Expected(i + j) - expectedvalue
+                    diffsq = Observed(i + j) - expectedvalue
                     rndex += diffsq * diffsq / expectedvalue
                 Next
-                MyDataTable.Rows(index + 2).Item(j) = String.Format("{0,12}", Format((csquare / coltotal), "######.00000"))
+                MyDataTable.Rows(index + 2).Item(j) = String.Format("{0,12}", Format((observedCount / coltotal), "######.00000"))
                 index += 5
             Next
 
             MyDataTable.Rows(totalrows).Item(0) = "Totals:"
 
             For i = 0 To cols - 1
-                csquare = Expected(rows * (cols + 1) + i)
-                MyDataTable.Rows(totalrows).Item(i + 1) = String.Format("{0,12}", Format(csquare, "######.00000"))
+                observedCount = Observed(rows * (cols + 1) + i)
+                MyDataTable.Rows(totalrows).Item(i + 1) = String.Format("{0,12}", Format(observedCount, "######.00000"))
             Next i
             ' Degrees of freedom are (rows-1)*(cols-1), e.g. a 3 by 4 table gives 6. The 1.0E-308
             ' term is lost in rounding unless rows is 1.
             mydegrees = (rows - 1 - 1.0E-308) * (cols - 1)
-            txtCSWithout.Text = String.Format("{0,12}", Format(csquarecontinuity, "###.00000000"))
+            txtCSWithout.Text = String.Format("{0,12}", Format(chiSqNoCorrection, "###.00000000"))
             txtDOFCSWO.Text = String.Format("{0,9}", Format(mydegrees, "#####"))
-            txtCSWOProb.Text = String.Format("{0,12}", Format(DoChi(csquarecontinuity, mydegrees), "#.00000000"))
+            txtCSWOProb.Text = String.Format("{0,12}", Format(DoChi(chiSqNoCorrection, mydegrees), "#.00000000"))
             ind1 = -1
             z = -1
 
             'Figure Chi square with continuity correction.
             If (rows = 2 And cols = 2) Then
-                chiwithnp = ContinuityCorrection(Expected)
+                chiwithnp = ContinuityCorrection(Observed)
 
                 txtCSWith.Text = String.Format("{0,12}", Format(chiwithnp, "#.00000000"))
                 txtDOFCSW.Text = String.Format("{0,9}", Format(1, "#####"))
@@ -463,7 +463,7 @@ Public Class frmCrosstabs
 
                 'Fisher's exact if n < 41
                 If grandtotal < 41 Then
-                    fishertemp = DoFisher(Expected, fishersexact)
+                    fishertemp = DoFisher(Observed, fishersexact)
                     If rbValues.Checked Then
                         txtFisher.Text = String.Format("{0,12}", Format(fishersexact, "#.00000000"))
                     Else
@@ -472,12 +472,12 @@ Public Class frmCrosstabs
                 End If
 
                 'Mcnemer's Test (marginal homogeneity)
-                gg = Expected(0)
-                ' With stride 3, Expected(0), (1), (3) and (4) are the four cells a, b (top
+                gg = Observed(0)
+                ' With stride 3, Observed(0), (1), (3) and (4) are the four cells a, b (top
                 ' right), c (bottom left) and d; slot 2 is the first row total.
-                ff = Expected(1)
-                cc = Expected(3)
-                dd = Expected(4)
+                ff = Observed(1)
+                cc = Observed(3)
+                dd = Observed(4)
                 ' McNemar uses only the discordant cells b and c: (|b-c|-1)^2/(b+c). For b=10 and
                 ' c=4 that is 25/14 = 1.786. When b+c is 0 the box keeps its previous text.
                 If (ff + cc > 0) Then
@@ -489,12 +489,12 @@ Public Class frmCrosstabs
                 ' A zero margin makes the denominator 0, and Double division then gives NaN or
                 ' infinity rather than an exception. Phi squared times N gives the phi chi-square
                 ' below.
-                myphicsq = (ff * cc - gg * dd) / Math.Sqrt((gg + cc) * (ff + dd) * (gg + ff) * (cc + dd))
-                sumdiff2sum = myphicsq * myphicsq * grandtotal
+                phi = (ff * cc - gg * dd) / Math.Sqrt((gg + cc) * (ff + dd) * (gg + ff) * (cc + dd))
+                phiChiSquare = phi * phi * grandtotal
 
                 'Phi chi square
-                txtPhiCS.Text = String.Format("{0,12}", Format(sumdiff2sum, "#.00000000"))
-                txtPhiCoef.Text = String.Format("{0,12}", Format(myphicsq, "#.00000000"))
+                txtPhiCS.Text = String.Format("{0,12}", Format(phiChiSquare, "#.00000000"))
+                txtPhiCoef.Text = String.Format("{0,12}", Format(phi, "#.00000000"))
             Else
                 txtCSWith.Text = "n/a"
                 txtDOFCSW.Text = "n/a"
@@ -514,7 +514,7 @@ Public Class frmCrosstabs
 #Region "BuildTable Section"
 
 	''' <summary>
-	''' Reads a ready-made table of counts and fills the margins and N in the Expected layout.
+	''' Reads a ready-made table of counts and fills the margins and N in the Observed layout.
 	''' Returns rows, or 0 after an error.
 	''' </summary>
 	Private Function BuildTable(ByVal data() As Double, ByVal Index As Integer, ByVal MyCounts() As Integer) As Integer
@@ -527,28 +527,28 @@ Public Class frmCrosstabs
 
             For i = 0 To rows - 1
                 For j = 1 To cols
-                    Expected(i * (cols + 1) + j - 1) = MyData.ReadOneValue(j, i, 1)
+                    Observed(i * (cols + 1) + j - 1) = MyData.ReadOneValue(j, i, 1)
                 Next
             Next
 
             For i = 0 To rows - 1
                 rowtotal = 0
                 For j = 0 To cols - 1
-                    rowtotal += Expected(i * (cols + 1) + j)
+                    rowtotal += Observed(i * (cols + 1) + j)
                 Next
-                Expected((i * (cols + 1)) + j) = rowtotal
+                Observed((i * (cols + 1)) + j) = rowtotal
             Next
 
             For i = 0 To cols - 1
                 coltotal = 0
                 For j = 0 To rows - 1
-                    coltotal += Expected(j * (cols + 1) + i)
+                    coltotal += Observed(j * (cols + 1) + i)
                 Next
-                Expected((j * (cols + 1)) + i) = coltotal
+                Observed((j * (cols + 1)) + i) = coltotal
                 grandtotal += coltotal
             Next
 
-            Expected(((rows + 1) * (cols + 1)) - 1) = grandtotal
+            Observed(((rows + 1) * (cols + 1)) - 1) = grandtotal
             MyData.CloseData()
             Return rows
         Catch zz As Exception
