@@ -17,7 +17,7 @@ Public Class frmFriedman
     Dim r1() As Double
     Dim r2() As Double
     Dim combo(,) As Double
-    Dim rank As Double
+    Dim friedmanStat As Double
     Dim raw() As Double
     Dim sum1 As Double, sum2 As Double, temp As Double
 
@@ -132,14 +132,14 @@ Public Class frmFriedman
     End Function
 
     Private Sub btnCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalc.Click
-        Dim Chi As Double, DOF As Integer, NumVar As Integer, i As Integer, j As Integer, N As Integer, ps(,) As Double
+        Dim chiProb As Double, DOF As Integer, NumVar As Integer, i As Integer, j As Integer, N As Integer, ps(,) As Double
         Dim f As Double, SumCases As Integer, Ntemp As Integer, mean As Double, sdev As Double, bias As Integer
         Dim SumR As Double, sumr2 As Double, temp As Double, OneTail As Double, Chi2 As Double, cf As Double
         Dim k As Integer
         Dim casearr() As Integer, corder() As Integer, tempArr(,) As Double
         Dim tValue As Double
-        Dim SumSqu As Double, Sum1rank2 As Double, sumrank() As Double, SumTies As Double
-        Dim ranksum() As Double, sum1 As Double, sum2 As Double
+        Dim SumSqu As Double, rankedCount As Double, sumrank() As Double, SumTies As Double
+        Dim meanRank() As Double, sum1 As Double, sum2 As Double
 
         Try
             NumVar = lstSelected.Items.Count
@@ -172,7 +172,7 @@ Public Class frmFriedman
             ReDim sumrank(0 To NumVar - 1)
             ReDim combo(0 To NumVar - 1, 0 To casearr(0) - 1)
             ReDim ps(0 To NumVar - 1, 0 To 1)
-            ReDim ranksum(0 To NumVar - 1)
+            ReDim meanRank(0 To NumVar - 1)
             For i = 0 To NumVar - 1
                 For j = 0 To casearr(0) - 1
                     combo(i, j) = MyData.ReadOneValue(SelectedVars(i), j, 1)
@@ -204,40 +204,38 @@ Public Class frmFriedman
                     sumrank(i) = sumrank(i) + CSng(tempArr(i, j))
                 Next
                 ' This is the mean rank for the variable over all blocks.
-                ranksum(i) = sumrank(i) / casearr(0)
+                meanRank(i) = sumrank(i) / casearr(0)
                 sum2 = sum2 + sumrank(i)
-                sum1 = sum1 + ranksum(i)
+                sum1 = sum1 + meanRank(i)
             Next
 
             ' n * k is the total count of ranked values and is used as the divisor of the squared
             ' grand rank sum.
-            Sum1rank2 = casearr(0) * NumVar
+            rankedCount = casearr(0) * NumVar
             For i = 0 To NumVar - 1
                 SumSqu = SumSqu + (sumrank(i) * sumrank(i))
             Next
             ' Worked example: with 5 cases, 3 variables and rank sums 8, 10 and 12, 12 / (3 * 4) *
             ' (308 / 5 - 900 / 15) = 61.6 - 60 = 1.6.
-            rank = 12 / (NumVar * (NumVar + 1)) * (SumSqu / casearr(0) - ((sum2 * sum2) / Sum1rank2))
+            friedmanStat = 12 / (NumVar * (NumVar + 1)) * (SumSqu / casearr(0) - ((sum2 * sum2) / rankedCount))
 
             temp = 0
             ' The tie correction is 1 - sum(t^3 - t) / (n * k * (k^2 - 1)). For example, one tied
             ' pair gives 8 - 2 = 6, then 1 - 6 / (5 * 3 * 8) = 0.95, so 1.6 becomes 1.6842.
             If SumTies <> 0 Then
                 temp = 1.0 - (SumTies / (casearr(0) * NumVar * (NumVar * NumVar - 1)))
-                rank = rank / temp
+                friedmanStat = friedmanStat / temp
             End If
 
 
             ' DoChi gets the statistic and k - 1 degrees of freedom, and its result is shown as
             ' the one-tail probability.
-            Chi = DoChi(rank, NumVar - 1)
+            chiProb = DoChi(friedmanStat, NumVar - 1)
 
             txtN.Text = String.Format("{0,8}", casearr(0))
             txtDOF.Text = String.Format("{0,8}", NumVar - 1)
-            ' The variable rank holds the statistic and Chi holds the probability, so each box
-            ' shows the other name's value.
-            txtChi.Text = String.Format("{0,15}", Format(rank, "##.00000000"))
-            txtProb.Text = String.Format("{0,15}", Format(Chi, "##.00000000"))
+            txtChi.Text = String.Format("{0,15}", Format(friedmanStat, "##.00000000"))
+            txtProb.Text = String.Format("{0,15}", Format(chiProb, "##.00000000"))
 
         Catch exc As Exception
             Dim Logit As New clsErrorLog

@@ -45,7 +45,7 @@ Public Class frmHypotLargeSample
         Dim mean1, mean2, diff, p As Double
         Dim tfactor As Double
         Dim varSum1, tempSS1, varSum2, tempSS2 As Double
-        Dim seMean1, seMean2, df As Double
+        Dim calcMean1, calcMean2, seDiff As Double
 
         ' A blank or non-numeric box throws during conversion, and the Catch below shows and logs
         ' it.
@@ -61,7 +61,7 @@ Public Class frmHypotLargeSample
                 varSum1 = MyHeader.VariableInfo(v1).Sum
                 tempSS1 = MyHeader.VariableInfo(v1).SS
                 mean1 = varSum1 / n1
-                i = ComputeStdDev(tempSS1, varSum1, n1, s1, seMean1)
+                i = ComputeStdDev(tempSS1, varSum1, n1, s1, calcMean1)
                 se1 = ComputeStandardError(s1, n1)
 
                 'std dev and std error v2
@@ -73,7 +73,7 @@ Public Class frmHypotLargeSample
                 varSum2 = MyHeader.VariableInfo(v2).Sum
                 tempSS2 = MyHeader.VariableInfo(v2).SS
                 mean2 = varSum2 / n2  'recompute
-                i = ComputeStdDev(tempSS2, varSum2, n2, s2, seMean2)
+                i = ComputeStdDev(tempSS2, varSum2, n2, s2, calcMean2)
                 se2 = ComputeStandardError(s2, n2)
 
                 ' Filling these boxes means the next Calculate takes the typed-value branch until
@@ -93,14 +93,14 @@ Public Class frmHypotLargeSample
                 txtDiff2.Text = String.Format("{0,15}", FormatANumber(5, (s1 - s2)))
 
                 'compute tvalue
-                'compute df
+                'compute seDiff
                 tempSS1 = s1 * s1 / n1
                 tempSS2 = s2 * s2 / n2
                 ' The standard error of the difference, sqrt(s1²/n1 + s2²/n2). With s1=10, n1=100
                 ' and s2=20, n2=400 each term is 1, giving about 1.414.
-                df = System.Math.Sqrt(tempSS1 + tempSS2)
+                seDiff = System.Math.Sqrt(tempSS1 + tempSS2)
                 'compute t
-                tvalue = diff / df
+                tvalue = diff / seDiff
 
             Else 'if not empty, then get values from text boxes
                 ' The text converts to Double implicitly, so any numeric format the culture
@@ -113,8 +113,8 @@ Public Class frmHypotLargeSample
                 s2 = txtSD2.Text
                 n2 = CInt(txtCases2.Text)
                 se1 = ComputeStandardError(s1, n1)
-                df = System.Math.Sqrt(s1 * s1 / n1 + s2 * s2 / n2)
-                tvalue = diff / df
+                seDiff = System.Math.Sqrt(s1 * s1 / n1 + s2 * s2 / n2)
+                tvalue = diff / seDiff
             End If
             ' Standard normal critical values at .05: 1.96 for two tails, 1.645 for one tail.
             tvalue2 = 1.95996398454005
@@ -126,8 +126,8 @@ Public Class frmHypotLargeSample
                 tvalue2 = tvalue2 * -1
             End If
             p = gauss(-Math.Abs(tvalue))
-            txtCriticalD1.Text = FormatANumber(6, tfactor * df)
-            txtCriticalD2.Text = FormatANumber(6, tvalue2 * df)
+            txtCriticalD1.Text = FormatANumber(6, tfactor * seDiff)
+            txtCriticalD2.Text = FormatANumber(6, tvalue2 * seDiff)
             txtZ.Text = FormatANumber(8, tvalue)
             txtProb.Text = FormatANumber(8, p)
 

@@ -18,9 +18,9 @@ Public Class frmHypotMP
         Dim t As Double
         Dim dataA, dataB As Double
         Dim cases, ind, cnt, cnt1 As Integer
-        Dim P1Mean, P2Mean, Sum, SS, Var As Double
+        Dim SumDiff, P2Mean, Sum, SS, Var As Double
         Dim n2 As Integer
-        Dim Mean, SSMean, Mean2, Var2 As Double
+        Dim Mean, MeanVar2, SD1, Var2 As Double
 
         Dim d2, zScore As Double
         Dim rslt As Double
@@ -63,14 +63,14 @@ Public Class frmHypotMP
                 ' This is the sample SD from the stored sums, sqrt((SS - n*mean^2)/(n-1)). For 2,
                 ' 4, 6: Sum 12, SS 56, mean 4, (56-48)/2 = 4, so SD = 2. One case divides by zero
                 ' in Double and gives NaN or Infinity rather than throwing.
-                Mean2 = Math.Sqrt((SS - (cases * (Mean * Mean))) / (cases - 1))
+                SD1 = Math.Sqrt((SS - (cases * (Mean * Mean))) / (cases - 1))
 
                 txtCases1.Text = cases
                 txtDOF1.Text = cases - 1
 
                 If choice = 2 Then
                     n2 = MyHeader.VariableInfo(cnt1).TotalCases
-                    SSMean = MyHeader.VariableInfo(cnt1).Sum / n2
+                    MeanVar2 = MyHeader.VariableInfo(cnt1).Sum / n2
                     SS1 = MyHeader.VariableInfo(cnt1).SS
                     Data2 = New Double(n2 - 1) {}
 
@@ -81,7 +81,7 @@ Public Class frmHypotMP
                     txtDOF2.Text = n2 - 1
                 End If
 
-                P1Mean = 0
+                SumDiff = 0
                 t = 0
                 Var2 = 0
 
@@ -97,17 +97,17 @@ Public Class frmHypotMP
                         ' A pair is left out of the sums when either value equals 1.0E-308.
                         If dataA <> 1.0E-308 And dataB <> 1.0E-308 Then
                             t = dataA - dataB
-                            P1Mean += t
+                            SumDiff += t
                             Var2 += t * t
                         End If
                     Else
-                        P1Mean += dataA
+                        SumDiff += dataA
                         Var2 += dataA * dataA
                     End If
 
                 Next cnt
                 'even though best to calculate with bias this is to match earlier results
-                P2Mean = P1Mean / cases
+                P2Mean = SumDiff / cases
 
             Else
                 'the other way data comes in is via summary stats'
@@ -124,7 +124,7 @@ Public Class frmHypotMP
                 P2Mean = Mean
                 Var = txtHypotVal.Text
                 cases = txtCases1.Text
-                Mean2 = txtSD.Text
+                SD1 = txtSD.Text
                 ' Summary figures always take the one-sample path.
                 choice = 1            'making sure'
             End If
@@ -137,15 +137,15 @@ Public Class frmHypotMP
 
                     txtDOF.Text = String.Format("{0,15}", CStr(cases - 1))
                     txtMean.Text = String.Format("{0,15}", Functions.FormatANumber(8, Mean))
-                    txtSD.Text = String.Format("{0,15}", Functions.FormatANumber(8, Mean2))
+                    txtSD.Text = String.Format("{0,15}", Functions.FormatANumber(8, SD1))
 
                     ' This is the one-sample t. For mean 5, hypothesized 3, SD 4 and 16 cases: SE
                     ' = 1, so t = 2.
-                    SE = Mean2 / Math.Sqrt(cases)
+                    SE = SD1 / Math.Sqrt(cases)
                     rslt = (Mean - Var) / SE
 
-                    txtSE.Text = String.Format("{0,15}", Functions.FormatANumber(8, Mean2 / Math.Sqrt(cases)))
-                    txtVar.Text = String.Format("{0,15}", Functions.FormatANumber(8, Mean2 * Mean2))
+                    txtSE.Text = String.Format("{0,15}", Functions.FormatANumber(8, SD1 / Math.Sqrt(cases)))
+                    txtVar.Text = String.Format("{0,15}", Functions.FormatANumber(8, SD1 * SD1))
                     txtDOF.Text = String.Format("{0,15}", CStr(cases - 1))
 
                     ' zScore holds the critical t here, not a probability.
@@ -158,18 +158,18 @@ Public Class frmHypotMP
 
                     lblSampleData.Text = "Average of Sample Data"
 
-                    Mean2 = Math.Sqrt((SS - (cases * (Mean * Mean))) / (cases - 1.0))
-                    Var2 = Math.Sqrt((SS1 - (n2 * (SSMean * SSMean))) / (n2 - 1.0))
+                    SD1 = Math.Sqrt((SS - (cases * (Mean * Mean))) / (cases - 1.0))
+                    Var2 = Math.Sqrt((SS1 - (n2 * (MeanVar2 * MeanVar2))) / (n2 - 1.0))
 
                     ' Each sample keeps its own variance in the SE. For SDs 4 and 3 with 16 and 9
                     ' cases: sqrt(1 + 1) = 1.414.
-                    SE = Math.Sqrt((Mean2 * Mean2 / cases) + (Var2 * Var2 / n2))
-                    rslt = (Mean - SSMean - Var) / SE
+                    SE = Math.Sqrt((SD1 * SD1 / cases) + (Var2 * Var2 / n2))
+                    rslt = (Mean - MeanVar2 - Var) / SE
 
                     txtMean.Text = String.Format("{0,15}", Functions.FormatANumber(8, P2Mean))
-                    txtSD.Text = String.Format("{0,15}", Functions.FormatANumber(8, Mean2))
-                    txtSE.Text = String.Format("{0,15}", Functions.FormatANumber(8, Mean2 / Math.Sqrt(cases)))
-                    txtVar.Text = String.Format("{0,15}", Functions.FormatANumber(8, Mean2 * Mean2))
+                    txtSD.Text = String.Format("{0,15}", Functions.FormatANumber(8, SD1))
+                    txtSE.Text = String.Format("{0,15}", Functions.FormatANumber(8, SD1 / Math.Sqrt(cases)))
+                    txtVar.Text = String.Format("{0,15}", Functions.FormatANumber(8, SD1 * SD1))
                     txtDOF.Text = String.Format("{0,15}", Functions.FormatANumber(0, cases + n2 - 2))
 
             End Select
@@ -211,7 +211,7 @@ Public Class frmHypotMP
                 txtDOF.Text = String.Format("{0,15}", Functions.FormatANumber(0, dof))
 
                 'or not in the normal case'
-                Var = ((cases - 1) * Mean2 * Mean2 + (n2 - 1) * Var2 * Var2) / (cases - 1 + (n2 - 1))
+                Var = ((cases - 1) * SD1 * SD1 + (n2 - 1) * Var2 * Var2) / (cases - 1 + (n2 - 1))
                 rslt = Functions.InverseTTest(0.025, dof)
 
                 ' For pooled variance 4, 10 and 10 cases, and a critical t of 2.1: margin = 2.1 *

@@ -19,7 +19,7 @@ Public Class frmHypotProporOverlap
     End Sub
 #End Region
 
-    Private Sub frmHypotProporIndSamp_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmHypotProporOverlap_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ErrorFlag = MyHeader.ReadHeaderFile(CurrentFile)
 
@@ -42,7 +42,7 @@ Public Class frmHypotProporOverlap
     Private Sub btnCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalc.Click
 
         Dim Upper1, Upper2, Lower1, Lower2 As Double
-        Dim zip As Integer
+        Dim status As Integer
         Dim VarCol1, Count1, Count2, CountOver As Integer
         Dim Propor1, Propor2, PoverAll, Prob, DiffProp, VProp, Ztemp As Double
         Dim N, PoverCtl As Double
@@ -69,9 +69,9 @@ Public Class frmHypotProporOverlap
                 Upper1 = CDbl(txtUpper1.Text)
                 Upper2 = CDbl(txtUpper2.Text)
 
-                zip = checkoverlap(Lower1, Lower2, Upper1, Upper2)
+                status = checkoverlap(Lower1, Lower2, Upper1, Upper2)
 
-                If zip = 0 Then
+                If status = 0 Then
                     MessageBox.Show("Ranges do not overlap.")
                     Exit Sub
                 End If
@@ -92,8 +92,8 @@ Public Class frmHypotProporOverlap
                 txtN2.Text = String.Format("{0,8}", n1)
 
 
-                zip = MyData1.ReadOverlap(VarCol1, Lower1, Upper1, Lower2, Upper2, Count1, Count2, CountOver)
-                If zip = 1 Then Exit Sub
+                status = MyData1.ReadOverlap(VarCol1, Lower1, Upper1, Lower2, Upper2, Count1, Count2, CountOver)
+                If status = 1 Then Exit Sub
 
             Else
 

@@ -31,7 +31,7 @@ Public Class frmHypotValue
         Dim Prob As Double
         Dim mstderror As Double
         Dim thissde As Double
-        Dim thissteiner As Double 'sample std deviation
+        Dim thisSD As Double 'sample std deviation
         Dim thisCount As Long 'case counter
         Dim thisDigits As Integer 'number of digits
         Dim ton As Double 'ton - hypoth value/ std. Dev
@@ -68,16 +68,16 @@ Public Class frmHypotValue
                     If rbUseZ.Checked Then 'use population variance
                         ' The Z path divides by n² (population variance), and the t path below
                         ' divides by n(n − 1).
-                        thissteiner = Math.Sqrt(thisvar / (thisCount * thisCount))
+                        thisSD = Math.Sqrt(thisvar / (thisCount * thisCount))
                     Else 'use sample variance
-                        thissteiner = Math.Sqrt(thisvar / (thisCount * (thisCount - 1)))
+                        thisSD = Math.Sqrt(thisvar / (thisCount * (thisCount - 1)))
                     End If
                 Else
-                    thissteiner = CDbl(txtSD.Text)
+                    thisSD = CDbl(txtSD.Text)
                 End If
-                txtSampleSD.Text = FormatANumber(8, thissteiner)
-                txtSampleVar.Text = FormatANumber(8, thissteiner * thissteiner)
-                mstderror = thissteiner / thissde
+                txtSampleSD.Text = FormatANumber(8, thisSD)
+                txtSampleVar.Text = FormatANumber(8, thisSD * thisSD)
+                mstderror = thisSD / thissde
                 txtSampleSE.Text = FormatANumber(8, mstderror)
             Else
                 If txtHypotValue.Text.Length = 0 Or txtSD.Text.Length = 0 Or txtSampleMean.Text.Length = 0 Or txtDOF.Text.Length = 0 Then
@@ -96,8 +96,8 @@ Public Class frmHypotValue
                     lblDOF.Text = "DOF:  "
                 End If
                 thissde = Math.Sqrt(thisCount)
-                thissteiner = CDbl(txtSD.Text)
-                mstderror = thissteiner / thissde
+                thisSD = CDbl(txtSD.Text)
+                mstderror = thisSD / thissde
             End If
             If txtHypotValue.Text <> "" Then
                 hypotvalue = CDbl(txtHypotValue.Text)
@@ -106,7 +106,7 @@ Public Class frmHypotValue
             End If
             ' The test statistic is (mean − hypothesized) / (SD/√n). For mean 12, hypothesized 10,
             ' SD 4 and n 16, the SE is 1 and the statistic is 2.
-            ton = (Mean - hypotvalue) / (thissteiner / thissde)
+            ton = (Mean - hypotvalue) / (thisSD / thissde)
             If rbUset.Checked Then
                 ' Student's t uses n − 1 degrees of freedom, and the DOF box is rewritten with
                 ' that value.
@@ -167,7 +167,7 @@ Public Class frmHypotValue
         Dim thisvar As Double 'variance
         Dim thisDigits As Integer 'number of decimal places
         Dim thisSS As Double 'sum of squares
-        Dim thissteiner As Double 'sample std deviation
+        Dim thisSD As Double 'sample std deviation
 
         Me.Text = Me.Text & ":  " & CurrentFile
         If CurrentFile = "" Then
@@ -210,20 +210,20 @@ Public Class frmHypotValue
         thisvar = (thisCount * thisSS - s * s)
         If txtSD.Text = "" Then
             If rbUseZ.Checked Then
-                thissteiner = Math.Sqrt(thisvar / (thisCount * thisCount))
+                thisSD = Math.Sqrt(thisvar / (thisCount * thisCount))
             Else
-                thissteiner = Math.Sqrt(thisvar / (thisCount * (thisCount - 1)))
+                thisSD = Math.Sqrt(thisvar / (thisCount * (thisCount - 1)))
             End If
         Else
-            thissteiner = CDbl(txtSD.Text)
+            thisSD = CDbl(txtSD.Text)
         End If
-        txtSampleSD.Text = FormatANumber(8, thissteiner)
+        txtSampleSD.Text = FormatANumber(8, thisSD)
         ' Filling txtSD and txtDOF here means the first Calculate finds them non-empty and takes
         ' the typed-summary branch, not the file branch.
-        txtSD.Text = FormatANumber(8, thissteiner)
-        txtSampleVar.Text = FormatANumber(8, thissteiner * thissteiner)
+        txtSD.Text = FormatANumber(8, thisSD)
+        txtSampleVar.Text = FormatANumber(8, thisSD * thisSD)
         'find the standard error
-        thissde = thissteiner / thissde
+        thissde = thisSD / thissde
         txtSampleSE.Text = FormatANumber(8, thissde)
         If rbUset.Checked Then thisCount = thisCount - 1
         txtDOF.Text = CStr(thisCount)

@@ -109,7 +109,7 @@ Public Class frmSampleSizeProportion
         txtSampleSize.Text = ""
     End Sub
 
-    Private Sub frmSampleSizeMean_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSampleSizeProportion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The power inputs start disabled. Only rbUsePower's CheckedChanged toggles them, and it
         ' also fires when that button is unchecked.
         rbNoPower.Checked = True

@@ -182,8 +182,8 @@ Public Class frmSignTestLarge
         Dim val1 As Double
         Dim val2 As Double
         Dim cases As Integer
-        Dim mean As Double
-        Dim sigma As Double
+        Dim positiveCount As Double
+        Dim sampleN As Double
         Dim positive_N As Integer
         Dim negative_N As Integer
         Dim maxval As Double
@@ -248,26 +248,26 @@ Public Class frmSignTestLarge
                     End If
 
                 Next
-                ' From here on sigma holds the sample size n and mean holds the count of positive
-                ' signs, in both the file and manual paths.
-                sigma = cases
-                mean = high_N
+                ' From here on sampleN holds the sample size n and positiveCount the count of
+                ' positive signs, in both the file and manual paths.
+                sampleN = cases
+                positiveCount = high_N
             Else
-                sigma = CDbl(txtSize.Text)
-                mean = CDbl(txtTestValue.Text)
-                low_N = CInt(sigma - mean)
+                sampleN = CDbl(txtSize.Text)
+                positiveCount = CDbl(txtTestValue.Text)
+                low_N = CInt(sampleN - positiveCount)
             End If
             ' p0 is the probability of a negative sign. Worked example with n = 100, 60 positives
             ' and p0 = .50: val1 = 50, val2 = Sqrt(25) = 5, so z = (40 - 50) / 5 = -2.
-            val1 = p0 * sigma
-            val2 = Sqrt(p0 * (1 - p0) * sigma)
-            z = (sigma - mean - val1) / val2
+            val1 = p0 * sampleN
+            val2 = Sqrt(p0 * (1 - p0) * sampleN)
+            z = (sampleN - positiveCount - val1) / val2
             prob1 = Functions.gauss(z)
-            cases = CInt(sigma)
-            positive_N = CInt(mean)
+            cases = CInt(sampleN)
+            positive_N = CInt(positiveCount)
             ' Negative signs are taken as n minus positives. Values that were dropped at the cut
             ' point are not in either count.
-            negative_N = CInt(sigma - mean)
+            negative_N = CInt(sampleN - positiveCount)
             txtN.Text = String.Format("{0, 9}", cases)
             txtPositiveN.Text = String.Format("{0, 9}", positive_N)
             txtNegativeN.Text = String.Format("{0, 9}", negative_N)

@@ -17,7 +17,7 @@ Public Class frmStudentT
 
     Private Sub btnCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalc.Click
         Try
-            Dim Numerator As Double
+            Dim probability As Double
             Dim DOF As Double
             Dim m As Double
             Dim tVal As Double
@@ -37,8 +37,8 @@ Public Class frmStudentT
             End If
 
             If Len(txtProb.Text) Then
-                Numerator = CDbl(txtProb.Text)
-            Else : Numerator = 0
+                probability = CDbl(txtProb.Text)
+            Else : probability = 0
             End If
 
             If txtTail.Text = "" Then
@@ -53,7 +53,7 @@ Public Class frmStudentT
                 Dim idof As Long
                 ' Assigning to Long rounds fractional degrees of freedom, so 10.6 becomes 11.
                 idof = DOF
-                m = Functions.InverseTTest(Numerator / k, idof)
+                m = Functions.InverseTTest(probability / k, idof)
                 txtT.Text = Format(m, "0.########")
             Else
                 m = Functions.TTest(tVal, DOF)

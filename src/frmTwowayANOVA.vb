@@ -393,7 +393,7 @@ Public Class frmTwowayANOVA
     ''' <summary>
     ''' Loads the header of Globals.CurrentFile, opens its data file and lists its variables.
     ''' </summary>
-    Private Sub frmOneWayAnova_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmTwowayANOVA_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Put selected file in label boxes
         Me.Text = Me.Text & ":   " & Globals.CurrentFile
         If Globals.CurrentFile = "" Then
