@@ -320,8 +320,8 @@ Public Class frmImportCommaSeparatedVariables
         ' Extract data from file imported.
 
         ' Initialize arrays.
-        Dim Var As String
-        Dim VariableCount As Integer
+        Dim LineFeed As String
+        Dim FieldCount As Integer
         Dim MaxListSize As Integer = 1000
         ReDim VariableList(MaxListSize * 2)
         ' Starts with room for 1000 rows by 2000 columns.
@@ -329,10 +329,10 @@ Public Class frmImportCommaSeparatedVariables
 
         ' Extract values from comma-separate fields in file.
         Dim field As String
-        VariableCount = 0
+        FieldCount = 0
         Dim varCntr As Integer
         ' Nothing is 0 here, so a file with no rows returns 0 variables.
-        Dim Datacount As Integer = Nothing
+        Dim NameCount As Integer = Nothing
         Dim firstLine As Integer = 0
         Dim LineIndex As Integer
         Dim FieldIndex As Integer
@@ -346,7 +346,7 @@ Public Class frmImportCommaSeparatedVariables
             ' Trimming lets " 3.5 " parse, and it makes a field of spaces empty, so it is stored
             ' as missing.
             MyReader.TrimWhiteSpace = True
-            Var = vbLf
+            LineFeed = vbLf
             Dim returnChar = vbCr
             LineIndex = 0
             Do While Not MyReader.EndOfData
@@ -363,7 +363,7 @@ Public Class frmImportCommaSeparatedVariables
                         Do While start_pos <> -1
                             ' Line feeds inside a field, as in a quoted name that spans lines,
                             ' become spaces; "Blood" LF "Pressure" becomes "Blood Pressure".
-                            start_pos = currentfield.IndexOfAny(CType(Var, Char()), start_pos)
+                            start_pos = currentfield.IndexOfAny(CType(LineFeed, Char()), start_pos)
                             If start_pos <> -1 Then
                                 currentfield = currentfield.Substring(sp, start_pos) & " " & currentfield.Substring(start_pos + 1)
                                 sp = 0
@@ -371,10 +371,10 @@ Public Class frmImportCommaSeparatedVariables
                         Loop
                         If firstLine = 0 Then
                             ' The first line is the list of variable names [Miveria 7].
-                            VariableList(VariableCount) = currentfield
+                            VariableList(FieldCount) = currentfield
                             ' The variable count comes only from the name row; later rows do not
                             ' change it.
-                            Datacount = VariableCount + 1
+                            NameCount = FieldCount + 1
                         Else
                             If currentfield.Length = 0 Then
                                 VariableData(LineIndex, FieldIndex) = 10 ^ -308
@@ -388,16 +388,16 @@ Public Class frmImportCommaSeparatedVariables
                         End If
                         ' This counts every field in every row, not just names, so it is what
                         ' triggers the growth check.
-                        VariableCount += 1
+                        FieldCount += 1
 
                         ' See comments in frmImportSPSS.
-                        If (VariableCount >= MaxListSize) Then
+                        If (FieldCount >= MaxListSize) Then
                             MaxListSize += 100
                             ReDim Preserve VariableList(MaxListSize)
                             If VariableData.GetUpperBound(0) < 250000 Then
-                                Dim Grown(250000, Datacount + 1) As Double
+                                Dim Grown(250000, NameCount + 1) As Double
                                 For GrowRow As Integer = 0 To VariableData.GetUpperBound(0)
-                                    For GrowCol As Integer = 0 To Math.Min(VariableData.GetUpperBound(1), Datacount + 1)
+                                    For GrowCol As Integer = 0 To Math.Min(VariableData.GetUpperBound(1), NameCount + 1)
                                         Grown(GrowRow, GrowCol) = VariableData(GrowRow, GrowCol)
                                     Next
                                 Next
@@ -421,17 +421,17 @@ Public Class frmImportCommaSeparatedVariables
         CaseCount = LineIndex - 1
 
         ' The next few lines are for testing the imported data.
-        VarCount = Datacount
+        VarCount = NameCount
         Dim index As Integer
-        For index = 0 To Datacount - 1
+        For index = 0 To NameCount - 1
             field = VariableList(index)
         Next
         For varCntr = 1 To LineIndex
-            For index = 0 To Datacount - 1
+            For index = 0 To NameCount - 1
                 counter = VariableData(varCntr, index)
             Next
         Next
-        Return (Datacount)
+        Return (NameCount)
     End Function
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
