@@ -73,10 +73,9 @@ Public Class frmCrosstabs
 	''' Returns -1 when no variable has this name, e.g. when the combo text is empty.
 	''' </summary>
 	Private Function FindVariableIndex(ByVal name As String) As Integer
-		Dim VarCount, TempCount As Integer
-		VarCount = MyHeader.VariableCount
+		Dim TempCount As Integer
 
-		For TempCount = 0 To VarCount - 1
+		For TempCount = 0 To MyHeader.VariableCount - 1
 			If MyHeader.VariableInfo(TempCount).Name = name Then
 				Return TempCount
 			End If

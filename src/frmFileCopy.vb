@@ -34,12 +34,9 @@ Public Class frmFileCopy
         End If
 
         'place file base name in input file text box
-        Dim FileName, BaseFileName As String
-        Dim iPos As Integer
+        Dim FileName As String
         FileName = CurrentFile
-        iPos = FileName.IndexOf(".")        'position of the extension
-        BaseFileName = FileName.Substring(0, iPos)
-        txtInput.Text = BaseFileName
+        txtInput.Text = FileName.Substring(0, FileName.IndexOf("."))        'IndexOf(".") is the position of the extension
 
     End Sub
 

@@ -103,9 +103,9 @@ Public Class frmHypotProporOverlap
                 n1 = CInt(txtN1.Text)
             End If
 
-            Propor1 = CDbl(Count1 / n1)
-            Propor2 = CDbl(Count2 / n1)
-            PoverAll = CDbl(CountOver / n1)
+            Propor1 = Count1 / n1
+            Propor2 = Count2 / n1
+            PoverAll = CountOver / n1
 
             ' With this format a proportion below 1 prints without a leading zero, so 0.4 shows as
             ' ".40000000".

@@ -98,10 +98,7 @@ Public Class frmWilcoxonOneSample
         txtEqual.Visible = False
 
         Try
-            Dim SelectCount As Integer
-            SelectCount = lstSelected.Items.Count
-
-            If SelectCount <> 1 Then
+            If lstSelected.Items.Count <> 1 Then
                 MessageBox.Show("Must select one variable.", "Input Error")
                 Exit Sub
             End If
