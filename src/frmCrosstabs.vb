@@ -215,7 +215,7 @@ Public Class frmCrosstabs
                 coldata = RawColData(i)
                 ' 1.0E-308 marks a missing value; such cases are skipped and only counted in
                 ' MissingData.
-                If rowdata = 1.0E-308 Or coldata = 1.0E-308 Then
+                If rowdata = MISSING Or coldata = MISSING Then
                     MissingData += 1
                     Continue For
                 End If
@@ -282,7 +282,7 @@ Public Class frmCrosstabs
 			If rbValues.Checked Then
                 ' The column data is read first too, so the row levels come only from cases
                 ' where both values are present.
-                MyData.ReadOneVariable(RawColData, varcol, 0)
+                MyData.ReadOneVariable(RawColData, varcol, INCLUDEMISSINGDATA)
                 rows = FindUniqueValues(RawRowData, varrow, RowCounts, 0)
                 cols = FindUniqueValues(RawColData, varcol, ColCounts, 1)
                 ' ReDim without Preserve zeroes the array on every Calc, which BuildTableValues
@@ -298,7 +298,7 @@ Public Class frmCrosstabs
                 ReDim Observed((rows + 1) * (cols + 1) + 2)
 				cols -= 1
                 ReDim RowValues(rows)
-                MyData.ReadOneVariable(RowValues, varrow, 0)
+                MyData.ReadOneVariable(RowValues, varrow, INCLUDEMISSINGDATA)
                 num = BuildTable(RowValues, varrow, RowCounts)
                 If num = 0 Then Exit Sub
 			End If
@@ -325,13 +325,13 @@ Public Class frmCrosstabs
 		Dim value As Double
 		Dim i, j As Integer
 		Try
-            actualvalues = MyData.ReadOneVariable(data, Index, 0)
+            actualvalues = MyData.ReadOneVariable(data, Index, INCLUDEMISSINGDATA)
             ReDim tempdata(actualvalues)
             total = 0
 
             'Read data values.  If a value is not in list then add it.  Keep counts for each.
             For i = 0 To actualvalues - 1
-                If RawRowData(i) = 1.0E-308 Or RawColData(i) = 1.0E-308 Then Continue For
+                If RawRowData(i) = MISSING Or RawColData(i) = MISSING Then Continue For
                 For j = 0 To total - 1
                     If tempdata(j) = data(i) Then
                         MyCounts(j) += 1
@@ -408,7 +408,7 @@ Public Class frmCrosstabs
                 For j = 0 To cols
                     coltotal = Observed(rows * (cols + 1) + j)
                     rowcount = Observed(i * (cols + 1) + cols)
-                    If rowcount = 1.0E-308 Then
+                    If rowcount = MISSING Then
                         MissingData += 1
                         Exit For
                     End If
@@ -526,7 +526,7 @@ Public Class frmCrosstabs
 
             For i = 0 To rows - 1
                 For j = 1 To cols
-                    Observed(i * (cols + 1) + j - 1) = MyData.ReadOneValue(j, i, 1)
+                    Observed(i * (cols + 1) + j - 1) = MyData.ReadOneValue(j, i, EXCLUDEMISSINGDATA)
                 Next
             Next
 

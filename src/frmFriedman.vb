@@ -175,7 +175,7 @@ Public Class frmFriedman
             ReDim meanRank(0 To NumVar - 1)
             For i = 0 To NumVar - 1
                 For j = 0 To casearr(0) - 1
-                    combo(i, j) = MyData.ReadOneValue(SelectedVars(i), j, 1)
+                    combo(i, j) = MyData.ReadOneValue(SelectedVars(i), j, EXCLUDEMISSINGDATA)
                 Next
             Next
             For i = 0 To casearr(0) - 1

@@ -56,7 +56,7 @@ Public Class frmHypotLargeSample
                 v1 = cmbVariable1.SelectedIndex
                 'dimension data array
                 ReDim Data1(MyHeader.CaseCount(v1) + MyHeader.VariableInfo(v1).TotalMissing - 1)
-                MyData1.ReadOneVariable(Data1, v1, 1)  'read one var, beginning at center
+                MyData1.ReadOneVariable(Data1, v1, EXCLUDEMISSINGDATA)  'read one var, beginning at center
                 n1 = MyHeader.VariableInfo(v1).TotalCases
                 varSum1 = MyHeader.VariableInfo(v1).Sum
                 tempSS1 = MyHeader.VariableInfo(v1).SS
@@ -68,7 +68,7 @@ Public Class frmHypotLargeSample
                 v2 = cmbVariable2.SelectedIndex
                 'dimension data array
                 ReDim Data2(MyHeader.CaseCount(v2) + MyHeader.VariableInfo(v2).TotalMissing - 1)
-                MyData2.ReadOneVariable(Data2, v2, 1)  'read one var, beginning at center
+                MyData2.ReadOneVariable(Data2, v2, EXCLUDEMISSINGDATA)  'read one var, beginning at center
                 n2 = MyHeader.VariableInfo(v2).TotalCases
                 varSum2 = MyHeader.VariableInfo(v2).Sum
                 tempSS2 = MyHeader.VariableInfo(v2).SS

@@ -53,7 +53,7 @@ Public Class frmHypotMP
                 Data1 = New Double(MyHeader.CaseCount(ind) + MyHeader.VariableInfo(ind).TotalMissing - 1) {}
 
                 'Read one variable all cases 
-                MyData1.ReadOneVariable(Data1, ind, 1)
+                MyData1.ReadOneVariable(Data1, ind, EXCLUDEMISSINGDATA)
                 cases = MyHeader.VariableInfo(ind).TotalCases
                 Sum = MyHeader.VariableInfo(ind).Sum
                 SS = MyHeader.VariableInfo(ind).SS
@@ -75,7 +75,7 @@ Public Class frmHypotMP
                     Data2 = New Double(n2 - 1) {}
 
                     'Read one variable all cases 
-                    MyData2.ReadOneVariable(Data2, cnt1, 1)
+                    MyData2.ReadOneVariable(Data2, cnt1, EXCLUDEMISSINGDATA)
 
                     txtCases2.Text = n2
                     txtDOF2.Text = n2 - 1
@@ -95,7 +95,7 @@ Public Class frmHypotMP
                         dataB = Data2(cnt)
 
                         ' A pair is left out of the sums when either value equals 1.0E-308.
-                        If dataA <> 1.0E-308 And dataB <> 1.0E-308 Then
+                        If dataA <> MISSING And dataB <> MISSING Then
                             t = dataA - dataB
                             SumDiff += t
                             Var2 += t * t

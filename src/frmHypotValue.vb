@@ -50,7 +50,7 @@ Public Class frmHypotValue
                 ' The array is sized for every row, including missing ones, before the variable is
                 ' read.
                 ReDim ThisData(MyHeader.CaseCount(i) + MyHeader.VariableInfo(i).TotalMissing - 1)
-                MyData.ReadOneVariable(ThisData, i, 1)
+                MyData.ReadOneVariable(ThisData, i, EXCLUDEMISSINGDATA)
                 mCases = MyHeader.VariableInfo(i).TotalCases
                 thisCount = MyHeader.VariableInfo(i).TotalCases
                 thissde = Math.Sqrt(thisCount)
@@ -191,7 +191,7 @@ Public Class frmHypotValue
 
         i = cmbVariables.SelectedIndex
         ReDim ThisData(MyHeader.CaseCount(i) + MyHeader.VariableInfo(i).TotalMissing - 1)
-        MyData.ReadOneVariable(ThisData, i, 1)
+        MyData.ReadOneVariable(ThisData, i, EXCLUDEMISSINGDATA)
         mCases = MyHeader.VariableInfo(i).TotalCases
         ' More than 20 cases defaults to Z, and 20 or fewer defaults to t.
         If mCases > 20 Then

@@ -231,7 +231,7 @@ Public Class frmSignTestLarge
                 ' negative.
                 cutval = (maxval + minval) / 2
                 MyData.CloseData()
-                MyData.ReadOneVariable(x1, position, 1)
+                MyData.ReadOneVariable(x1, position, EXCLUDEMISSINGDATA)
                 Array.Sort(x1)
                 position = CInt(cases / 2)
                 For i = 0 To cases - 1

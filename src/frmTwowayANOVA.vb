@@ -76,10 +76,10 @@ Public Class frmTwowayANOVA
                 'For each variable
                 For i = 0 To Globals.NumberSelected - 1
                     ival = VariableIndexes(i)
-                    Dval = MyData.ReadOneValue(ival, row, 1)
+                    Dval = MyData.ReadOneValue(ival, row, Globals.EXCLUDEMISSINGDATA)
                     ' A value of 1.0E-308 marks a missing cell; leaving the loop here leaves i
                     ' below NumberSelected, which the check after the loop tests.
-                    If Dval = 1.0E-308 Then Exit For
+                    If Dval = Globals.MISSING Then Exit For
                     'save column data and column under summation
                     rsum += Dval
                     ColAdjust(i) += Dval              'for each row: column variance of each variable
@@ -95,8 +95,8 @@ Public Class frmTwowayANOVA
                     ' the first loop added to ColAdjust and ColSquares and no others.
                     For i = 0 To Globals.NumberSelected - 1
                         ival = VariableIndexes(i)
-                        Dval = MyData.ReadOneValue(ival, row, 1)
-                        If Dval = 1.0E-308 Then Exit For
+                        Dval = MyData.ReadOneValue(ival, row, Globals.EXCLUDEMISSINGDATA)
+                        If Dval = Globals.MISSING Then Exit For
                         ColAdjust(i) -= Dval
                         ColSquares(i) -= (Dval * Dval)
                     Next

@@ -111,7 +111,7 @@ Public Class frmWilcoxonOneSample
             ReDim combo(total - 1, 1)
 
             For i = 0 To totalCases - 1
-                x1(i) = MyData.ReadOneValue(index1, i, 1)
+                x1(i) = MyData.ReadOneValue(index1, i, EXCLUDEMISSINGDATA)
                 a(i) = x1(i)
             Next
 
