@@ -80,7 +80,7 @@ Public Class frmFileCopy
                 ' Stored with the .hdr extension so Load's split at the first dot still finds the
                 ' base name.
                 CurrentFile = sOutput & sHdrExt
-                frmMainMenu.Text = "Miveria 7.0  Open File: " & CurrentFile
+                frmMainMenu.Text = MAINMENUTITLEBAR & CurrentFile
             End If
 
 

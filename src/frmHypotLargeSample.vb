@@ -118,7 +118,7 @@ Public Class frmHypotLargeSample
             End If
             ' Standard normal critical values at .05: 1.96 for two tails, 1.645 for one tail.
             tvalue2 = 1.95996398454005
-            tfactor = 1.64485364
+            tfactor = ALPHA_05
             ' The critical values take the sign of the observed difference so they compare on the
             ' same side. With the example above, ±2.77 is two-tail and ±2.33 is one-tail.
             If diff < 0 Then

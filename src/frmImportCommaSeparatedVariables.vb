@@ -105,7 +105,7 @@ Public Class frmImportCommaSeparatedVariables
             WriteImportedData()
 
             ' Change Miveria title bar to reflect file name.
-            frmMainMenu.Text = "Miveria 7.0  Open File: " & CurrentFile
+            frmMainMenu.Text = MAINMENUTITLEBAR & CurrentFile
         Catch ex As Exception
             Dim myerror As New clsErrorLog
             MessageBox.Show("Error: " & ex.Message, "Process Error")

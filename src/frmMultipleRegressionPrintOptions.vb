@@ -6,34 +6,34 @@ Public Class frmMultipleRegressionPrintOptions
     ''' pressed.
     ''' </summary>
     Private Sub frmMultipleRegressionPrintOptions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Globals.PrinterOptions(0) = 1
-        Globals.PrinterOptions(1) = 1
-        Globals.PrinterOptions(2) = 1
-        Globals.PrinterOptions(3) = 0
+        Globals.PrinterOptions(Globals.COEFFICIENTS) = 1
+        Globals.PrinterOptions(Globals.ANOVATABLE) = 1
+        Globals.PrinterOptions(Globals.CORRELATION) = 1
+        Globals.PrinterOptions(Globals.REGRESIDUALS) = 0
     End Sub
 
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click
         ' Slots are 0 coefficients, 1 ANOVA, 2 correlation, 3 residuals; 1 prints that section, 0
         ' skips it.
         If ckCoefficients.Checked = True Then
-            Globals.PrinterOptions(0) = 1
+            Globals.PrinterOptions(Globals.COEFFICIENTS) = 1
         Else
-            Globals.PrinterOptions(0) = 0
+            Globals.PrinterOptions(Globals.COEFFICIENTS) = 0
         End If
         If ckAnovaTable.Checked = True Then
-            Globals.PrinterOptions(1) = 1
+            Globals.PrinterOptions(Globals.ANOVATABLE) = 1
         Else
-            Globals.PrinterOptions(1) = 0
+            Globals.PrinterOptions(Globals.ANOVATABLE) = 0
         End If
         If ckCorrelationMatrix.Checked = True Then
-            Globals.PrinterOptions(2) = 1
+            Globals.PrinterOptions(Globals.CORRELATION) = 1
         Else
-            Globals.PrinterOptions(2) = 0
+            Globals.PrinterOptions(Globals.CORRELATION) = 0
         End If
         If ckResiduals.Checked = True Then
-            Globals.PrinterOptions(3) = 1
+            Globals.PrinterOptions(Globals.REGRESIDUALS) = 1
         Else
-            Globals.PrinterOptions(3) = 0
+            Globals.PrinterOptions(Globals.REGRESIDUALS) = 0
         End If
         Me.Close()
     End Sub
@@ -42,10 +42,10 @@ Public Class frmMultipleRegressionPrintOptions
     ''' Cancel clears every slot, so no section is printed.
     ''' </summary>
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
-        Globals.PrinterOptions(0) = 0
-        Globals.PrinterOptions(1) = 0
-        Globals.PrinterOptions(2) = 0
-        Globals.PrinterOptions(3) = 0
+        Globals.PrinterOptions(Globals.COEFFICIENTS) = 0
+        Globals.PrinterOptions(Globals.ANOVATABLE) = 0
+        Globals.PrinterOptions(Globals.CORRELATION) = 0
+        Globals.PrinterOptions(Globals.REGRESIDUALS) = 0
         Me.Close()
     End Sub
 

@@ -77,7 +77,7 @@ Public Class frmStackedBar
             pego1.PeData.Points = DoGraph.Points
             ' GraphType 1 plots bars from the X and Y arrays; any other value plots a line from
             ' the Xii and Yii arrays.
-            If GraphType = 1 Then
+            If GraphType = GRAPH2D Then
                 pego1.PeData.Precision = CType(5, Gigasoft.ProEssentials.Enums.DataPrecision)
 
                 For x = 0 To DoGraph.Points

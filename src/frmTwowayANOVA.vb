@@ -156,70 +156,70 @@ Public Class frmTwowayANOVA
             ' both F ratios. Example with rows (1,2), (3,4), (5,6): correction 21*21/6 = 73.5,
             ' total SS 91 - 73.5 = 17.5, column SS 75 - 73.5 = 1.5, row SS 89.5 - 73.5 = 16, error
             ' SS 0; DOF column 1, row 2, error 2, total 5.
-            ReDim Answers(15 + ((Globals.NumberSelected + 1 + MaxCases) * 4))
+            ReDim Answers(Globals.LAST_ONE_TWOWAY + ((Globals.NumberSelected + 1 + MaxCases) * 4))
             ReDim means(Globals.NumberSelected * 4)
 
             '0 Total SS
-            Answers(0) = TDevSq - (TSum * TSum) / (VarCntBig * Globals.NumberSelected)
+            Answers(Globals.SUM_SQUARE_TOTAL) = TDevSq - (TSum * TSum) / (VarCntBig * Globals.NumberSelected)
             '1 column SS
-            Answers(1) = Cgt2 - (TSum * TSum) / (VarCntBig * Globals.NumberSelected)
+            Answers(Globals.SUM_SQUARE_COLUMN) = Cgt2 - (TSum * TSum) / (VarCntBig * Globals.NumberSelected)
             '10 row SS
-            Answers(10) = CT - (TSum * TSum) / (VarCntBig * Globals.NumberSelected)
+            Answers(Globals.SUM_SQUARE_ROW) = CT - (TSum * TSum) / (VarCntBig * Globals.NumberSelected)
             '2 error SS
-            Answers(2) = Answers(0) - Answers(10) - Answers(1)
+            Answers(Globals.SUM_SQUARE_ERROR) = Answers(Globals.SUM_SQUARE_TOTAL) - Answers(Globals.SUM_SQUARE_ROW) - Answers(Globals.SUM_SQUARE_COLUMN)
             '11 row dof
-            Answers(11) = VarCntBig - 1
+            Answers(Globals.DOF_ROW_MEAN) = VarCntBig - 1
             '3 column dof
-            Answers(3) = Globals.NumberSelected - 1
+            Answers(Globals.DOF_COL_MEAN) = Globals.NumberSelected - 1
             '4 error dof
-            Answers(4) = (Globals.NumberSelected - 1) * (VarCntBig - 1)
+            Answers(Globals.DOF_ERROR) = (Globals.NumberSelected - 1) * (VarCntBig - 1)
             '5 total dof
-            Answers(5) = (Globals.NumberSelected * VarCntBig) - 1
+            Answers(Globals.DOF_TOTAL) = (Globals.NumberSelected * VarCntBig) - 1
 
             '12 row MS
-            Answers(12) = Answers(10) / Answers(11)
+            Answers(Globals.MEAN_SQ_ROW) = Answers(Globals.SUM_SQUARE_ROW) / Answers(Globals.DOF_ROW_MEAN)
             '6 column MS
-            Answers(6) = Answers(1) / Answers(3)
+            Answers(Globals.MEAN_SQ_COL) = Answers(Globals.SUM_SQUARE_COLUMN) / Answers(Globals.DOF_COL_MEAN)
             '7 error MS
-            Answers(7) = Answers(2) / Answers(4)
+            Answers(Globals.MEAN_SQ_ERROR) = Answers(Globals.SUM_SQUARE_ERROR) / Answers(Globals.DOF_ERROR)
             '8 column F ratio
-            Answers(8) = Answers(6) / Answers(7)
+            Answers(Globals.F_STAT) = Answers(Globals.MEAN_SQ_COL) / Answers(Globals.MEAN_SQ_ERROR)
             'Compute probability given F ratio
-            CalcDist.DF1 = Answers(3)
-            CalcDist.DF2 = Answers(4)
-            CalcDist.Stat = Answers(8)
+            CalcDist.DF1 = Answers(Globals.DOF_COL_MEAN)
+            CalcDist.DF2 = Answers(Globals.DOF_ERROR)
+            CalcDist.Stat = Answers(Globals.F_STAT)
             a = Functions.F_Distribution(CalcDist)
             '9 column probability
-            Answers(9) = CalcDist.Prob1
+            Answers(Globals.PROB) = CalcDist.Prob1
             '13 row F ratio 
-            Answers(13) = Answers(12) / Answers(7)
+            Answers(Globals.F_STAT_ROW) = Answers(Globals.MEAN_SQ_ROW) / Answers(Globals.MEAN_SQ_ERROR)
             'Compute probability given F ratio
-            CalcDist.DF1 = Answers(11)
-            CalcDist.DF2 = Answers(4)
-            CalcDist.Stat = Answers(13)
+            CalcDist.DF1 = Answers(Globals.DOF_ROW_MEAN)
+            CalcDist.DF2 = Answers(Globals.DOF_ERROR)
+            CalcDist.Stat = Answers(Globals.F_STAT_ROW)
             ' a is overwritten by this call, so only this result decides whether the output boxes
             ' are filled.
             a = Functions.F_Distribution(CalcDist)
             '14 row probability
-            Answers(14) = CalcDist.Prob1
+            Answers(Globals.ROW_PROB) = CalcDist.Prob1
 
             'Put into output boxes if a is not canceled by keyboard
             If a = True Then
-                txtTreatmentSS.Text = Functions.FormatANumber(4, Answers(1))
-                txtBlockSS.Text = Functions.FormatANumber(4, Answers(10))
-                txtErrorSS.Text = Functions.FormatANumber(4, Answers(2))
-                txtTotalSS.Text = Functions.FormatANumber(4, Answers(0))
-                txtTreatmentDOF.Text = Functions.FormatANumber(0, Answers(3))
-                txtBlockDOF.Text = Functions.FormatANumber(0, Answers(11))
-                txtErrorDOF.Text = Functions.FormatANumber(0, Answers(4))
-                txtTotalDOF.Text = Functions.FormatANumber(0, Answers(5))
-                txtTreatmentMS.Text = Functions.FormatANumber(4, Answers(6))
-                txtBlockMS.Text = Functions.FormatANumber(4, Answers(12))
-                txtErrorMS.Text = Functions.FormatANumber(4, Answers(7))
-                txtF.Text = Functions.FormatANumber(6, Answers(8))
-                txtBlockF.Text = Functions.FormatANumber(4, Answers(13))
-                txtProb.Text = Functions.FormatANumber(8, Answers(9))
-                txtBlockProb.Text = Functions.FormatANumber(8, Answers(14))
+                txtTreatmentSS.Text = Functions.FormatANumber(4, Answers(Globals.SUM_SQUARE_COLUMN))
+                txtBlockSS.Text = Functions.FormatANumber(4, Answers(Globals.SUM_SQUARE_ROW))
+                txtErrorSS.Text = Functions.FormatANumber(4, Answers(Globals.SUM_SQUARE_ERROR))
+                txtTotalSS.Text = Functions.FormatANumber(4, Answers(Globals.SUM_SQUARE_TOTAL))
+                txtTreatmentDOF.Text = Functions.FormatANumber(0, Answers(Globals.DOF_COL_MEAN))
+                txtBlockDOF.Text = Functions.FormatANumber(0, Answers(Globals.DOF_ROW_MEAN))
+                txtErrorDOF.Text = Functions.FormatANumber(0, Answers(Globals.DOF_ERROR))
+                txtTotalDOF.Text = Functions.FormatANumber(0, Answers(Globals.DOF_TOTAL))
+                txtTreatmentMS.Text = Functions.FormatANumber(4, Answers(Globals.MEAN_SQ_COL))
+                txtBlockMS.Text = Functions.FormatANumber(4, Answers(Globals.MEAN_SQ_ROW))
+                txtErrorMS.Text = Functions.FormatANumber(4, Answers(Globals.MEAN_SQ_ERROR))
+                txtF.Text = Functions.FormatANumber(6, Answers(Globals.F_STAT))
+                txtBlockF.Text = Functions.FormatANumber(4, Answers(Globals.F_STAT_ROW))
+                txtProb.Text = Functions.FormatANumber(8, Answers(Globals.PROB))
+                txtBlockProb.Text = Functions.FormatANumber(8, Answers(Globals.ROW_PROB))
                 txtBartlett.Text = Functions.FormatANumber(8, (VarCntBig - 1) * (Globals.NumberSelected * Math.Log(PooledVar) - SumLogVar) _
                     / (1 + (Globals.NumberSelected + 1) / (3 * Globals.NumberSelected * (VarCntBig - 1))))
             End If
