@@ -335,7 +335,6 @@ Public Class frmHypotMP
         R = R & "Confidence Interval (@.95)" & vbCrLf
         R = R & String.Format("{0,20} {1,15} {2,15} {3,15}", _
                            "Lower Limit: ", txtLower.Text, "Upper Limit", txtUpper.Text) & vbCrLf & vbCrLf
-        'NEW PRINT METHOD
         MyPrinter.PrintReport("Hypothesis Test, Dependent Samples, File: " & CurrentFile, PrintDialog1, R)
 
     End Sub
