@@ -34,12 +34,9 @@ Public Class frmFileCopy
         End If
 
         'place file base name in input file text box
-        Dim FileName, BaseFileName As String
-        Dim iPos As Integer
+        Dim FileName As String
         FileName = CurrentFile
-        iPos = FileName.IndexOf(".")        'position of the extension
-        BaseFileName = FileName.Substring(0, iPos)
-        txtInput.Text = BaseFileName
+        txtInput.Text = FileName.Substring(0, FileName.IndexOf("."))        'IndexOf(".") is the position of the extension
 
     End Sub
 
@@ -83,7 +80,7 @@ Public Class frmFileCopy
                 ' Stored with the .hdr extension so Load's split at the first dot still finds the
                 ' base name.
                 CurrentFile = sOutput & sHdrExt
-                frmMainMenu.Text = "Miveria 7.0  Open File: " & CurrentFile
+                frmMainMenu.Text = MAINMENUTITLEBAR & CurrentFile
             End If
 
 

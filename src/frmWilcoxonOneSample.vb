@@ -98,10 +98,7 @@ Public Class frmWilcoxonOneSample
         txtEqual.Visible = False
 
         Try
-            Dim SelectCount As Integer
-            SelectCount = lstSelected.Items.Count
-
-            If SelectCount <> 1 Then
+            If lstSelected.Items.Count <> 1 Then
                 MessageBox.Show("Must select one variable.", "Input Error")
                 Exit Sub
             End If
@@ -114,7 +111,7 @@ Public Class frmWilcoxonOneSample
             ReDim combo(total - 1, 1)
 
             For i = 0 To totalCases - 1
-                x1(i) = MyData.ReadOneValue(index1, i, 1)
+                x1(i) = MyData.ReadOneValue(index1, i, EXCLUDEMISSINGDATA)
                 a(i) = x1(i)
             Next
 
