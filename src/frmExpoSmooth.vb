@@ -152,7 +152,7 @@ Public Class frmExpoSmooth
             Next
 
             lblVariable.Text = cmbVariables.Text
-            Call FillResultsList(cases)
+            Call FillResultList(cases)
 
             DoGraphSmoothed(cases)
             Me.Refresh()
@@ -165,7 +165,7 @@ Public Class frmExpoSmooth
 
 	End Sub
 	
-	Private Sub FillResultsList(ByVal n As Integer)
+	Private Sub FillResultList(ByVal n As Integer)
 		
 		'purpose:   updates the listbox with the raw and smoothed values
 		
