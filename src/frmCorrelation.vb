@@ -191,11 +191,13 @@ Public Class frmCorrelation
             For j = 1 To m
                 For k = j To m
                     v = StdDev(j) * StdDev(k)
-                    ' A variable with no spread ends the method with a return of 2. Pairs not yet
-                    ' reached keep their accumulated sums rather than correlations.
+                    ' A variable with no spread gets a correlation of 0 and makes the method return 2;
+                    ' the remaining pairs are still computed.
                     If v = 0 Then
                         r(j, k) = 0
-                        Return 2
+                        r(k, j) = 0
+                        Corr = 2
+                        Continue For
                     End If
                     r(j, k) = rx(j, k) / v
                     r(k, j) = r(j, k)
@@ -206,7 +208,7 @@ Public Class frmCorrelation
             MessageBox.Show("Error: " + exErr.Message, "Process Error")
         End Try
 
-        Return 0
+        Return Corr
 
     End Function
 

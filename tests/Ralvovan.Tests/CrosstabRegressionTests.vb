@@ -214,6 +214,13 @@ Public Class CrosstabRegressionTests
             Assert.Equal({"V3", "212.00000", "-33.00000", "-6.60000", "-.668294"}, lines(2))
             Assert.Empty(d.Messages)
         End Using
+        ' A constant variable correlates 0 with the others, and the pairs after it are still computed.
+        WriteDataSet("corrc", New DataVar("V1", {1, 2, 3, 4}), New DataVar("C", {5, 5, 5, 5}), New DataVar("V3", {2, 4, 6, 9}))
+        Using d As New Dialogs(), f As New frmCorrelation()
+            f.Show()
+            f.btnCalc.PerformClick()
+            Assert.Equal({".00000000", ".99437671", "1.00000000"}, {Cell(f.DGCorr, 2, 2), Cell(f.DGCorr, 2, 1), Cell(f.DGCorr, 2, 3)})
+        End Using
     End Sub
 
     <Fact>
