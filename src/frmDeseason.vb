@@ -455,9 +455,8 @@ Public Class frmDeseason
         ' The column widths follow the String.Format used in DoResults, so header and rows line up
         ' in the fixed-width report.
         ReportString = ReportString & (String.Format("{0,5} {1, 15} {2, 15} {3, 15}{4,15} {5,15}", "Case", lblVariable.Text, "Mov. Ave.", "Raw to MA", "Index", "Adjusted")) & vbCrLf
-        For i = 0 To cases - 1
-            ' Each row is selected to read its text, which assumes lstResults holds at least cases
-            ' rows from the last Calculate.
+        For i = 0 To lstResults.Items.Count - 1
+            ' Each row is selected to read its text, as many as the last Calculate listed.
             Me.lstResults.SelectedIndex = i
             ReportString = ReportString & lstResults.Text & vbCrLf
         Next i

@@ -40,9 +40,8 @@ Public Class frmExpoSmooth
                 Pesgo1.PeData.Xii(0, i) = i + 1
                 Pesgo1.PeData.Xii(1, i) = i + 1
                 Pesgo1.PeData.Yii(0, i) = x(i)
-                ' The chart plots Smoothed(i+1), which already includes x(i), against case i+1,
-                ' while the list pairs x(j) with Smoothed(j).
-                Pesgo1.PeData.Yii(1, i) = Smoothed(i + 1)
+                ' Case i+1 is plotted with Smoothed(i), the value its list row shows.
+                Pesgo1.PeData.Yii(1, i) = Smoothed(i)
             Next
 
             ' ****** set the properties of the control
@@ -112,7 +111,7 @@ Public Class frmExpoSmooth
             VarNum = cmbVariables.SelectedIndex
             cases = MyHeader.GetCases(VarNum)
             ' Both arrays get indices 0..cases, one more than the case count, so Smoothed(cases)
-            ' exists for the chart's last smoothed point.
+            ' has room for the value that follows the last case.
             ReDim x(cases)
             ReDim Smoothed(cases)
 

@@ -135,7 +135,8 @@ Public Class TimeSeriesExportFrequencyTests
             Assert.Equal({"Enter a smoothing factor.", "Must be between 0 and 1"}, d.Messages)
             Assert.Equal({"3", "30.00000", "15.00000"}, Row(f.lstMovingAve, 2))
             Assert.Equal("162.50000", f.txtMSE.Text)
-            Assert.Equal(15.0, f.Pesgo1.PeData.Yii(1, 1), 6)
+            ' The chart pairs each case with the smoothed value its list row shows.
+            Assert.Equal(15.0, f.Pesgo1.PeData.Yii(1, 2), 6)
         End Using
     End Sub
 
@@ -223,6 +224,12 @@ Public Class TimeSeriesExportFrequencyTests
             Assert.Equal({"7", "7.00000", "7.000000", "1.000000", "1.000000", "7.000000"}, Row(f.lstResults, 6))
             Assert.Equal({"18", "18.00000", "18.000000", "1.000000", "1.000000", "18.000000"}, Row(f.lstResults, 17))
             Assert.Equal({"19", "19.00000", "1.000000", "19.000000"}, Row(f.lstResults, 18))
+            ' A Calculate that fails after clearing the list leaves Print with an empty list.
+            f.txtPeriod.Text = "x"
+            f.btnCalc.PerformClick()
+            d.OnWindow = Sub(w) w.DialogResult = DialogResult.Cancel
+            f.btnPrint.PerformClick()
+            Assert.Equal(2, d.Messages.Count)
         End Using
     End Sub
 
