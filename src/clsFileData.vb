@@ -139,7 +139,7 @@ Public Class clsFileData
             mFileNumber = FreeFile()
             ' Reopening restarts sequential reads at the first record. Returns 1 if the close or
             ' the open fails, otherwise 0.
-            FileOpen(mFileNumber, DataPath & mDataFileName, OpenMode.Random, OpenAccess.Write, OpenShare.Shared, 8)
+            FileOpen(mFileNumber, DataPath & mDataFileName, OpenMode.Random, OpenAccess.ReadWrite, OpenShare.Shared, 8)
         Catch ex As Exception
             Return 1
         End Try

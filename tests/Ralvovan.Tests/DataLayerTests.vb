@@ -30,5 +30,10 @@ Public Class DataLayerTests
         Assert.Equal(MISSING, v(2))
         Assert.Equal(3, d.ReadOneVariable(v, 1, 1))
         Assert.Equal({1.0, 2.0, 1.0}, v.Take(3).ToArray())
+        d.OpenDataFile()
+        d.ReadData(0)
+        Assert.Equal(0, d.ResetFilePointer())
+        Assert.Equal("1.0000", d.ReadData(0))
+        d.CloseData()
     End Sub
 End Class
