@@ -68,6 +68,7 @@ Public Class frmKSOneSample
 
     End Sub
     Private Sub btnUnselectOne_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUnselectOne.Click
+        If lstSelected.Items.Count = 0 Then Exit Sub
         ' If no item is highlighted, the first selected item is the one moved back.
         If lstSelected.Text = "" Then
             lstSelected.SelectedIndex = 0
@@ -258,9 +259,8 @@ Public Class frmKSOneSample
             Me.lblSD.Text, Me.txtSD.Text, "Critical D Max.(.05):", Me.txtCriticalD.Text) + vbCrLf + vbCrLf
         outstring += String.Format("{0, 12} {1, 12} {2, 12} {3, 12} {4, 12}", "Values", _
              "P(val <= x)", "Norm. Z", "P(val <= Z)", "Abs. Diff.") + vbCrLf
-        ' Rows are read by selecting each one in turn. This assumes lstResults still holds the n1
-        ' rows from the last Calculate.
-        For i = 0 To n1 - 1
+        ' Rows are read by selecting each one in turn, as many as the last Calculate listed.
+        For i = 0 To lstResults.Items.Count - 1
             lstResults.SelectedIndex = i
             outstring += lstResults.SelectedItem.ToString + vbCrLf
         Next

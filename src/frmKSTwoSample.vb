@@ -56,6 +56,7 @@ Public Class frmKSTwoSample
         If lstAvailable.Items.Count > 0 Then lstAvailable.SelectedIndex = 0
     End Sub
     Private Sub btnUnselectOne_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUnselectOne.Click
+        If lstSelected.Items.Count = 0 Then Exit Sub
         ' With no selection, the first selected item is the one moved back.
         If lstSelected.Text = "" Then lstSelected.SelectedIndex = 0
         lstAvailable.Items.Add(lstSelected.Text)

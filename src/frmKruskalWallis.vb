@@ -96,6 +96,7 @@ Public Class frmKruskalWallis
     End Sub
 
     Private Sub btnUnselectOne_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUnselectOne.Click
+        If lstSelected.Items.Count = 0 Then Exit Sub
         ' With nothing highlighted, the first selected item is the one moved back.
         If lstSelected.Text = "" Then
             lstSelected.SelectedIndex = 0

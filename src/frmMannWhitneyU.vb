@@ -110,6 +110,7 @@ Public Class frmMannWhitneyU
 
     Private Sub btnUnselectOne_Click(ByVal sender As System.Object, _
         ByVal e As System.EventArgs) Handles btnUnselectOne.Click
+        If lstSelected.Items.Count = 0 Then Exit Sub
         If lstSelected.Text = "" Then
             lstSelected.SelectedIndex = 0
         End If

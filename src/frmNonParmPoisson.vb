@@ -195,9 +195,9 @@ Public Class frmNonParmPoisson
         PrintText = PrintText & String.Format("{0,35}{1,12}{2,25}{3,12}", lblSD.Text, txtSD.Text, "Critical D Max.(.05):", txtCriticalD.Text) & vbCrLf & vbCrLf
         PrintText = PrintText & String.Format("{0, 5} {1, 12} {2, 12} {3, 12} {4, 12} {5, 12}", "Event", "Ob. Freq.", "Obs. Cum. P", "Poisson P", "Pois Cum. P", "Abs. Diff.") & vbCrLf
 
-        For i = 0 To n1 - 1
-            ' The printed rows are read back from lstResults, so ShowResults must have filled n1
-            ' rows first. This also changes the list selection.
+        For i = 0 To lstResults.Items.Count - 1
+            ' The printed rows are read back from lstResults, as many as the last Calculate
+            ' listed. This also changes the list selection.
             lstResults.SelectedIndex = i
             PrintText = PrintText & lstResults.SelectedItem.ToString & vbCrLf
         Next

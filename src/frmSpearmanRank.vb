@@ -70,6 +70,7 @@ Public Class frmSpearmanRank
     End Sub
 
     Private Sub btnUnselectOne_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUnselectOne.Click
+        If lstSelected.Items.Count = 0 Then Exit Sub
         If lstSelected.Text = "" Then lstSelected.SelectedIndex = 0
         lstAvailable.Items.Add(lstSelected.Text)
         lstSelected.Items.Remove(lstSelected.Text)

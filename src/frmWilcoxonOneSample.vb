@@ -71,6 +71,7 @@ Public Class frmWilcoxonOneSample
     End Sub
 
     Private Sub btnUnselectOne_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUnselectOne.Click
+        If lstSelected.Items.Count = 0 Then Exit Sub
         ' With nothing highlighted, the first selected item is the one moved back.
         If lstSelected.Text = "" Then lstSelected.SelectedIndex = 0
         lstAvailable.Items.Add(lstSelected.Text)

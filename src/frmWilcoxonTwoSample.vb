@@ -97,6 +97,7 @@ Public Class frmWilcoxonTwoSample
 
     Private Sub btnUnselectOne_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles btnUnselectOne.Click
+        If lstSelected.Items.Count = 0 Then Exit Sub
         If lstSelected.Text = "" Then
             lstSelected.SelectedIndex = 0
         End If

@@ -119,6 +119,8 @@ Public Class NonParametricTests
             Assert.Equal({"16", "2"}, {f.txtN.Text.Trim(), f.txtDOF.Text.Trim()})
             Near(11.658823529, f.txtH.Text)
             Near(0.002939806, f.txtProb.Text)
+            f.btnUnselecteAll.PerformClick()
+            f.btnUnselectOne.PerformClick()
             Assert.Empty(d.Messages)
         End Using
     End Sub
@@ -168,6 +170,9 @@ Public Class NonParametricTests
             Near(0.80952381, f.txtSpearman.Text)
             Near(2.14179868, f.txtZ.Text)
             Near(0.01610484, f.txtProb.Text)
+            For i = 0 To 2
+                f.btnUnselectOne.PerformClick()
+            Next
             Assert.Empty(d.Messages)
         End Using
     End Sub
@@ -198,6 +203,17 @@ Public Class NonParametricTests
             Near(0.1195086, f.txtComputedD.Text)
             Near(0.281, f.txtCriticalD.Text, 0.002)
             Assert.Empty(d.Messages)
+            f.btnUnselectOne.PerformClick()
+            f.btnUnselectOne.PerformClick()
+        End Using
+        ' A Calculate that fails before listing leaves Print with an empty list.
+        Using d As New Dialogs() With {.OnWindow = Sub(w) w.DialogResult = DialogResult.Cancel}, f As New frmKSOneSample()
+            f.Show()
+            f.btnSelectOne.PerformClick()
+            f.txtMean.Text = "x" : f.txtSD.Text = "2"
+            f.btnCalc.PerformClick()
+            f.btnPrint.PerformClick()
+            Assert.Single(d.Messages)
         End Using
     End Sub
 
@@ -228,6 +244,9 @@ Public Class NonParametricTests
             f.Show()
             f.btnCalc.PerformClick()
             Near(0.4, f.txtMean.Text)
+            For i = 0 To 2
+                f.btnUnselectOne.PerformClick()
+            Next
             Assert.Empty(d.Messages)
         End Using
     End Sub
@@ -305,6 +324,8 @@ Public Class NonParametricTests
                 f.Show()
                 f.btnSelectOne.PerformClick()
                 f.btnCalc.PerformClick()
+                d.OnWindow = Sub(w) w.DialogResult = DialogResult.Cancel
+                f.btnPrint.PerformClick()
             End Using
             Assert.Equal({"You must select at least two variables.", "Variables must have equal cases.",
                           "You must select two variables.", "The two variables must have equal cases.",

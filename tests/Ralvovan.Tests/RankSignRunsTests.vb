@@ -39,6 +39,8 @@ Public Class RankSignRunsTests
             f.btnUnselectOne.PerformClick()
             f.btnCalc.PerformClick()
             Assert.Equal({"You must select two variables."}, d.Messages)
+            f.btnUnselectOne.PerformClick()
+            f.btnUnselectOne.PerformClick()
         End Using
     End Sub
 
@@ -53,6 +55,8 @@ Public Class RankSignRunsTests
             f.btnUnselectOne.PerformClick()
             f.btnCalc.PerformClick()
             Assert.Equal({"You must select two variables."}, d.Messages)
+            f.btnUnselectOne.PerformClick()
+            f.btnUnselectOne.PerformClick()
         End Using
     End Sub
 
@@ -220,6 +224,8 @@ Public Class RankSignRunsTests
             f.btnCalc.PerformClick()
             Assert.Equal({"1 of 22", "184.000000", "-47.000000", "115.500000", "28.770645", "-2.380899", ".008635", "", ""},
                          {T(f.txtEqual), T(f.txtRankSum1), T(f.txtUntied), T(f.txtMean), T(f.txtSD), T(f.txtZ), T(f.txtProb), T(f.txtCrit1), T(f.txtCrit2)})
+            f.btnUnselectOne.PerformClick()
+            f.btnUnselectOne.PerformClick()
             Assert.Empty(d.Messages)
         End Using
     End Sub
