@@ -136,7 +136,7 @@ Public Class frmSampleSizeProportion
         r = New clsPrint()
         s = String.Format("{0,25} {1,15}", "Significance level:", txtSignificance.Text) + Constants.vbCrLf
         s += String.Format("{0,25} {1,15}", "Required Precision:", txtPrecision.Text) + Constants.vbCrLf
-        s += String.Format("{0,25} {1,15}", "Actual Proportion:", txtPrecision.Text) + Constants.vbCrLf
+        s += String.Format("{0,25} {1,15}", "Actual Proportion:", txtActualMean.Text) + Constants.vbCrLf
         If Me.rbUsePower.Checked Then
             s += String.Format("{0,25} {1,15}", "Actual Mean:", txtActualMean.Text) + Constants.vbCrLf
             s += String.Format("{0,25} {1,15}", "Hypothesized Mean:", txtHypoMean.Text) + Constants.vbCrLf

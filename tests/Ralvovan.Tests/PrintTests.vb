@@ -87,6 +87,18 @@ Public Class PrintTests
     End Sub
 
     <Fact>
+    Public Sub SampleSizeForProportionPrintsTheActualProportion()
+        Using d As New Dialogs(), f As New frmSampleSizeProportion()
+            f.Show()
+            f.txtPrecision.Text = ".1" : f.txtSignificance.Text = ".05"
+            f.rbUsePower.Checked = True
+            f.txtPower.Text = ".8" : f.txtActualMean.Text = ".6" : f.txtHypoMean.Text = ".5"
+            f.btnCalc.PerformClick()
+            PrintedPages(d, f.btnPrint, "Actual Proportion: 0.60000")
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub EmptyReportShowsNoDialog()
         Using d As New Dialogs(), dlg As New PrintDialog()
             Dim shown = False
