@@ -245,6 +245,7 @@ Public Class frmKSOneSample
         Dim i As Integer
         Dim outstring As String
 
+        If lstSelected.Items.Count = 0 Then Exit Sub
         outstring = "Variables: "
         ' The loop stops one short, so after Next, i indexes the last item. That item is appended
         ' without a trailing comma: with 3 items, i runs 0..1 and ends at 2.

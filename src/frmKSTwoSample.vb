@@ -190,6 +190,7 @@ Public Class frmKSTwoSample
         Dim Output As String
         Dim objPrint As New clsPrint
 
+        If lstSelected.Items.Count < 2 Then Exit Sub
         ' The report is built from the result text boxes, so it prints what Calculate last
         ' displayed.
         Output = "Variable: " + lstSelected.Items(0).ToString + ", " + lstSelected.Items(1).ToString + vbCrLf + vbCrLf

@@ -268,6 +268,7 @@ Public Class frmKruskalWallis
         Dim StrData As String
         Dim Count As Integer
 
+        If lstSelected.Items.Count = 0 Then Exit Sub
         VarStr = "Variables: "
         ' Stops one short so the last name gets no trailing comma; Count then indexes the last
         ' item.

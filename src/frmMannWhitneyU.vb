@@ -280,6 +280,7 @@ Public Class frmMannWhitneyU
         Dim total As Integer
         Dim report As String
 
+        If lstSelected.Items.Count = 0 Then Exit Sub
         '== Listbox of variable names used
         report = "Variables: "
         ' The loop stops one item short so the last name gets no trailing comma; on exit total

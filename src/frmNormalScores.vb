@@ -297,6 +297,7 @@ NextTreatment:
         Dim AllText As String, i As Integer
         Dim MyPrint As New clsPrint
 
+        If lstSelected.Items.Count = 0 Then Exit Sub
         '  Create text for printing.
         AllText = "Variables: "
         For i = 0 To lstSelected.Items.Count - 2

@@ -242,6 +242,7 @@ Public Class frmSignsTest
         Dim reportstr As String
         Dim i As Integer
 
+        If lstSelected.Items.Count = 0 Then Exit Sub
         reportstr = "Variables: "
         For i = 0 To lstSelected.Items.Count - 2
             reportstr = reportstr + lstSelected.Items(i).ToString + ", "

@@ -203,6 +203,7 @@ Public Class frmSpearmanRank
         Dim oPrint As New clsPrint
         Dim report As String
 
+        If lstSelected.Items.Count = 0 Then Exit Sub
         report = "Variables: "
         ' After the loop, i equals Count - 1, so the last name is added without a trailing comma.
         For i = 0 To lstSelected.Items.Count - 2

@@ -563,6 +563,7 @@ Public Class frmTwowayANOVA
         Dim MyPrint As New clsPrint
 
 
+        If lstSelected.Items.Count = 0 Then Exit Sub
         message = "Variables: "
         ' The loop stops one item short. When it ends, i equals Count - 1, so the last name is
         ' added below without a trailing comma; with 3 items the loop runs for i = 0 and 1, then

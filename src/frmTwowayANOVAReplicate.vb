@@ -392,6 +392,7 @@ Public Class frmTwowayANOVAReplicate
         Dim Report As New clsPrint
         Dim ReportString As String
 
+        If lstSelected.Items.Count = 0 Then Exit Sub
         ReportString = "Variables: "
 
         ' The loop stops one short so the last name is written without a trailing comma. The For

@@ -667,6 +667,7 @@ Public Class frmTwowayAnovaControl
         Dim PrintClass As New clsPrint
         Dim PrintText As String
         Dim j As Integer
+        If lstSelected.Items.Count = 0 Then Exit Sub
         PrintText = "Variables: "
         For j = 0 To lstSelected.Items.Count - 2
             PrintText &= lstSelected.Items(j).ToString & ", "

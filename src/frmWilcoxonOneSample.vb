@@ -253,6 +253,7 @@ Public Class frmWilcoxonOneSample
         Dim i As Integer
         Dim MyPrint As New clsPrint
         Dim rptString As String
+        If lstSelected.Items.Count = 0 Then Exit Sub
         rptString = "Variables: "
 
         ' The loop ends with i at the last index, so the last name goes in without a trailing

@@ -259,6 +259,7 @@ Public Class frmWilcoxonTwoSample
         Dim mydocument As New clsPrint
         Dim m As Integer
 
+        If lstSelected.Items.Count < 2 Then Exit Sub
         ' Build report lines below, monitor page breaks, then call Print routine
         reportline = "Variables: "
         ' After this loop m is one past the last index run, Count - 1. The next line appends the

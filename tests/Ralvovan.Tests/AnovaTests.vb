@@ -268,11 +268,13 @@ Public Class AnovaTests
             End Using
             Using f As New frmTwowayANOVA()
                 f.Show()
+                f.btnPrint.PerformClick()
                 Pick(f.lstAvailable, f.btnSelectOne, "V1")
                 f.btnCalc.PerformClick()
             End Using
             Using f As New frmTwowayAnovaControl()
                 f.Show()
+                f.btnPrint.PerformClick()
                 Pick(f.lstAvailable, f.btnSelectOne, "V1")
                 f.btnCalc.PerformClick()
                 Pick(f.lstAvailable, f.btnSelectOne, "V2")
@@ -280,6 +282,7 @@ Public Class AnovaTests
             End Using
             Using f As New frmTwowayANOVAReplicate()
                 f.Show()
+                f.Button1.PerformClick()
                 Pick(f.lstAvailable, f.btnSelectOne, "V1", "V2")
                 f.txtReplicates.Text = "4"
                 f.btnCalc.PerformClick()

@@ -205,6 +205,7 @@ Public Class NonParametricTests
             Assert.Empty(d.Messages)
             f.btnUnselectOne.PerformClick()
             f.btnUnselectOne.PerformClick()
+            f.btnPrint.PerformClick()
         End Using
         ' A Calculate that fails before listing leaves Print with an empty list.
         Using d As New Dialogs() With {.OnWindow = Sub(w) w.DialogResult = DialogResult.Cancel}, f As New frmKSOneSample()
@@ -294,6 +295,7 @@ Public Class NonParametricTests
             End Using
             Using f As New frmKruskalWallis()
                 f.Show()
+                f.btnPrint.PerformClick()
                 f.btnCalc.PerformClick()
                 f.btnSelectAll.PerformClick()
                 f.btnCalc.PerformClick()
@@ -302,6 +304,7 @@ Public Class NonParametricTests
             d.Messages.Clear()
             Using f As New frmNormalScores()
                 f.Show()
+                f.btnPrint.PerformClick()
                 f.btnSelectOne.PerformClick()
                 f.btnCalc.PerformClick()
                 f.lstAvailable.SelectedIndex = 1
@@ -310,6 +313,7 @@ Public Class NonParametricTests
             End Using
             Using f As New frmSpearmanRank()
                 f.Show()
+                f.btnPrint.PerformClick()
                 f.btnSelectOne.PerformClick()
                 f.btnCalc.PerformClick()
                 f.lstAvailable.SelectedIndex = 1
@@ -319,6 +323,7 @@ Public Class NonParametricTests
             Using f As New frmKSTwoSample()
                 f.Show()
                 f.btnCalc.PerformClick()
+                f.btnPrint.PerformClick()
             End Using
             Using f As New frmNonParmPoisson()
                 f.Show()

@@ -41,6 +41,7 @@ Public Class RankSignRunsTests
             Assert.Equal({"You must select two variables."}, d.Messages)
             f.btnUnselectOne.PerformClick()
             f.btnUnselectOne.PerformClick()
+            f.btnPrint.PerformClick()
         End Using
     End Sub
 
@@ -53,6 +54,7 @@ Public Class RankSignRunsTests
             Assert.Equal({"6", "7", "24.00000", "67.00000", "42.000000", "7.000000", "-2.571429", ".005064", ".010128"},
                          {T(f.txtN1), T(f.txtN2), T(f.txtRankSum1), T(f.txtRankSum2), T(f.txtMean), T(f.txtSD), T(f.txtZ), T(f.txtProb1), T(f.txtProb2)})
             f.btnUnselectOne.PerformClick()
+            f.btnPrint.PerformClick()
             f.btnCalc.PerformClick()
             Assert.Equal({"You must select two variables."}, d.Messages)
             f.btnUnselectOne.PerformClick()
@@ -66,6 +68,7 @@ Public Class RankSignRunsTests
         Using d As New Dialogs(), f As New frmSignsTest()
             f.Show()
             f.btnCalc.PerformClick()
+            f.btnPrint.PerformClick()
             Assert.Equal({"You must select a variable with two values in it."}, d.Messages)
             f.lstAvailable.SelectedIndex = 1
             f.btnSelectOne.PerformClick()
@@ -226,6 +229,7 @@ Public Class RankSignRunsTests
                          {T(f.txtEqual), T(f.txtRankSum1), T(f.txtUntied), T(f.txtMean), T(f.txtSD), T(f.txtZ), T(f.txtProb), T(f.txtCrit1), T(f.txtCrit2)})
             f.btnUnselectOne.PerformClick()
             f.btnUnselectOne.PerformClick()
+            f.btnPrint.PerformClick()
             Assert.Empty(d.Messages)
         End Using
     End Sub
