@@ -147,27 +147,27 @@ Public Class clsFileData
     End Function
 
     Public Function ReadOneVariable(ByVal vals() As Double, ByVal n As Integer, ByVal Exclude As Integer) As Integer
-        Dim k, j As Integer
+        Dim k, j, FileNum As Integer
         Dim temp As Double
         Dim position As Long, error1 As Exception
 
         Try
-            mFileNumber = FreeFile()
-            FileOpen(mFileNumber, DataPath & mDataFileName, OpenMode.Random, , , 8)
+            FileNum = FreeFile()
+            FileOpen(FileNum, DataPath & mDataFileName, OpenMode.Random, , , 8)
             ' Offsets are 1-based record numbers, so case j of variable n is record Offset(n) - 1
             ' + j. With offsets 1, 11, 31, case 1 of variable 1 is record 11.
             position = mHeaderCopy(n) - 1 ' -1 to get rid of zero
             k = 0
             If 0 And (mHeaderCopy.CaseCount(n) > 350) Then
                 MessageBox.Show("Too many variables/cases for Student version.", "Process Error")
-                FileClose(mFileNumber)
+                FileClose(FileNum)
                 Return 0
             End If
 
             For j = 1 To mHeaderCopy.CaseCount(n)
                 ' Cases equal to 1.0E-308 are left out only when Exclude is 1. The return value is
                 ' the number of values stored, so vals must hold CaseCount(n) entries.
-                FileGet(mFileNumber, temp, j + position)
+                FileGet(FileNum, temp, j + position)
 
                 If temp = MISSING And Exclude = EXCLUDEMISSINGDATA Then
                     'continue
@@ -176,7 +176,7 @@ Public Class clsFileData
                     k += 1
                 End If
             Next
-            FileClose(mFileNumber)
+            FileClose(FileNum)
         Catch error1
             temp = j
         End Try
@@ -185,52 +185,52 @@ Public Class clsFileData
     End Function
 
     Public Function ReadRange(ByRef count As Integer, ByVal n As Integer, ByVal LowerLimit As Double, ByVal UpperLimit As Double) As Integer
-        Dim k As Integer
+        Dim k, FileNum As Integer
         Dim position As Long
         Dim p As Double
-        mFileNumber = FreeFile()
-        FileOpen(mFileNumber, DataPath & mDataFileName, OpenMode.Random, , , 8)
+        FileNum = FreeFile()
+        FileOpen(FileNum, DataPath & mDataFileName, OpenMode.Random, , , 8)
         position = mHeaderCopy(n) - 1 ' -1 to get rid of zero
         count = 0
         If 0 And (mHeaderCopy.CaseCount(n) > 350) Then
             MessageBox.Show("Too many variables/cases for Student version.", "Process Error")
-            FileClose(mFileNumber)
+            FileClose(FileNum)
             Return 0
         End If
 
         For k = 1 To mHeaderCopy.CaseCount(n)
-            FileGet(mFileNumber, p, k + position)
+            FileGet(FileNum, p, k + position)
             If p = MISSING Then Continue For
             If (p >= LowerLimit And p <= UpperLimit) Then
                 count += 1
             End If
         Next
 
-        FileClose(mFileNumber)
+        FileClose(FileNum)
         ' Counts cases in the closed range LowerLimit to UpperLimit, missing values (MISSING)
         ' skipped. The same count is also passed back in count.
         Return count
     End Function
 
     Public Function ReadOverlap(ByVal index As Integer, ByVal lo1 As Double, ByVal hi1 As Double, ByVal lo2 As Double, ByVal hi2 As Double, ByRef count1 As Integer, ByRef count2 As Integer, ByRef overlap As Integer) As Integer
-        Dim k As Integer
+        Dim k, FileNum As Integer
         Dim position As Long
         Dim p As Double
         Try
-            mFileNumber = FreeFile()
-            FileOpen(mFileNumber, DataPath & mDataFileName, OpenMode.Random, , , 8)
+            FileNum = FreeFile()
+            FileOpen(FileNum, DataPath & mDataFileName, OpenMode.Random, , , 8)
             position = mHeaderCopy(index) - 1 ' -1 to get rid of zero
             count1 = 0
             count2 = 0
             overlap = 0
             If 0 And (mHeaderCopy.CaseCount(index) > 350) Then
                 MessageBox.Show("Too many variables/cases for Student version.", "Process Error")
-                FileClose(mFileNumber)
+                FileClose(FileNum)
                 Return 0
             End If
 
             For k = 1 To mHeaderCopy.CaseCount(index)
-                FileGet(mFileNumber, p, k + position)
+                FileGet(FileNum, p, k + position)
                 If p = MISSING Then Continue For
                 ' Each range is counted in full, so a value in both counts in count1 and count2.
                 ' Overlap is counted on its own for values from Max(lo1, lo2) to Min(hi1, hi2).
@@ -251,29 +251,29 @@ Public Class clsFileData
             Return 1
         End Try
 
-        FileClose(mFileNumber)
+        FileClose(FileNum)
         Return 0
     End Function
 
     Public Function ReadControlVariable(ByVal vals() As Double, ByVal n As Integer, ByVal Exclude As Integer) As Integer
-        Dim k, cc, total As Integer
+        Dim k, cc, total, FileNum As Integer
         Dim position As Long
         Dim temp As Double
 
-        mFileNumber = FreeFile()
-        FileOpen(mFileNumber, DataPath & mDataFileName, OpenMode.Random, , , 8)
+        FileNum = FreeFile()
+        FileOpen(FileNum, DataPath & mDataFileName, OpenMode.Random, , , 8)
         position = mHeaderCopy(n) - 1 ' -1 to get rid of zero
         total = 0
 
         cc = mHeaderCopy.CaseCount(n)
         If 0 And (cc > 350) Then
             MessageBox.Show("Too many variables/cases for Student version.", "Process Error")
-            FileClose(mFileNumber)
+            FileClose(FileNum)
             Return 0
         End If
 
         For k = 1 To cc
-            FileGet(mFileNumber, temp, k + position)
+            FileGet(FileNum, temp, k + position)
             If temp = MISSING And Exclude = EXCLUDEMISSINGDATA Then Continue For
 
             ' Collects distinct values. Unused slots of vals must hold 1.0E-308, and vals needs at
@@ -291,20 +291,20 @@ Public Class clsFileData
                 End If
             Next j
         Next
-        FileClose(mFileNumber)
+        FileClose(FileNum)
         ' Number of new distinct values added on this call.
         Return total
     End Function
 
     ' just reads the data values that correspond to a particular control value
     Public Function ReadOneControlVariable(ByVal vals() As Double, ByVal data As Integer, ByVal n As Integer, ByVal Exclude As Integer, ByVal Target As Double, ByRef sum As Double, ByRef ss As Double) As Integer
-        Dim k, total As Integer
+        Dim k, total, FileNum As Integer
         Dim position, controlPos As Long
         Dim control As Double
         Dim dataValue As Double
 
-        mFileNumber = FreeFile()
-        FileOpen(mFileNumber, DataPath & mDataFileName, OpenMode.Random, , , 8)
+        FileNum = FreeFile()
+        FileOpen(FileNum, DataPath & mDataFileName, OpenMode.Random, , , 8)
         ' Data values come from variable data and control values from variable n. Both are read
         ' over CaseCount(n) cases.
         position = mHeaderCopy(data) - 1 ' -1 to get rid of zero
@@ -314,13 +314,13 @@ Public Class clsFileData
         ss = 0
         If 0 And (mHeaderCopy.CaseCount(n) > 350) Then
             MessageBox.Show("Too many variables/cases for Student version.", "Process Error")
-            FileClose(mFileNumber)
+            FileClose(FileNum)
             Return 0
         End If
 
         For k = 1 To mHeaderCopy.CaseCount(n)
-            FileGet(mFileNumber, dataValue, k + position)
-            FileGet(mFileNumber, control, k + controlPos)
+            FileGet(FileNum, dataValue, k + position)
+            FileGet(FileNum, control, k + controlPos)
 
             ' Only cases whose control value equals Target and whose data value is present add to
             ' the count, the sum and the sum of squares.
@@ -331,7 +331,7 @@ Public Class clsFileData
             End If
 
         Next
-        FileClose(mFileNumber)
+        FileClose(FileNum)
         Return total
     End Function
 

@@ -34,6 +34,8 @@ Public Class DataLayerTests
         d.ReadData(0)
         Assert.Equal(0, d.ResetFilePointer())
         Assert.Equal("1.0000", d.ReadData(0))
+        d.ReadOneVariable(v, 1, 0)
+        Assert.Equal("2.0000", d.ReadData(0))
         d.CloseData()
     End Sub
 End Class
