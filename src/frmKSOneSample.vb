@@ -21,6 +21,7 @@ Public Class frmKSOneSample
     Private expectedCum() As Double
     Private Zs() As Double
     Private criticalD, dMax As Double
+    Private estimatedText As String
 
 
     Private Sub frmKSOneSample_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -124,8 +125,10 @@ Public Class frmKSOneSample
 
             ' User-typed parameters are used only for Kolmogorov-Smirnov with both boxes filled.
             ' Lilliefors always estimates them from the data. The text is converted to Double
-            ' implicitly, so non-numeric input throws into the Catch below.
-            If rbKS.Checked And txtMean.Text <> "" And txtSD.Text <> "" Then
+            ' implicitly, so non-numeric input throws into the Catch below. Boxes still holding
+            ' the estimates that the last run wrote back count as empty.
+            Dim typed As Boolean = rbKS.Checked And txtMean.Text <> "" And txtSD.Text <> "" And txtMean.Text & txtSD.Text <> estimatedText
+            If typed Then
                 'if user-supplied parameters, use them:
                 mean = txtMean.Text
                 sd = txtSD.Text
@@ -193,6 +196,7 @@ Public Class frmKSOneSample
             End If
 
             ShowResults()
+            If Not typed Then estimatedText = txtMean.Text & txtSD.Text
 
         Catch ex As Exception
             Dim log As New clsErrorLog
@@ -223,8 +227,8 @@ Public Class frmKSOneSample
         Next
         txtComputedD.Text = String.Format("{0, 10}", Format(dMax, "#.0000000"))
         txtCriticalD.Text = String.Format("{0, 10}", Format(criticalD, "#.0000000"))
-        ' Writing the mean and SD back leaves both boxes filled. A later Kolmogorov-Smirnov run
-        ' then reads these rounded values as user-supplied parameters.
+        ' Writing the mean and SD back leaves both boxes filled. Calculate remembers estimates
+        ' written here, so a later run estimates again for whichever variable it tests.
         txtMean.Text = String.Format("{0, 10}", Format(mean, "#.00000"))
         txtSD.Text = String.Format("{0, 10}", Format(sd, "#.00000"))
     End Sub

@@ -203,6 +203,12 @@ Public Class NonParametricTests
             Near(0.1195086, f.txtComputedD.Text)
             Near(0.281, f.txtCriticalD.Text, 0.002)
             Assert.Empty(d.Messages)
+            ' the estimates written back for X are not taken as typed values for the next variable
+            f.rbKS.Checked = True
+            f.btnUnselectOne.PerformClick()
+            f.btnSelectOne.PerformClick()
+            f.btnCalc.PerformClick()
+            Near(2, f.txtMean.Text)
             f.btnUnselectOne.PerformClick()
             f.btnUnselectOne.PerformClick()
             f.btnPrint.PerformClick()
