@@ -20,6 +20,7 @@ Public Class frmWilcoxonOneSample
     ''' </summary>
     Dim i, j, k, index1, index2, n1, n2 As Integer
     Dim hypoMedian As Double
+    Dim calculatedMedian As String
     Dim x1(), x2(), r1(), r2(), combo(,) As Double
     Dim mean, rank, sd, sum1, sum2, temp, W As Double
     Private Sub frmWilcoxonOneSample_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -116,7 +117,7 @@ Public Class frmWilcoxonOneSample
                 a(i) = x1(i)
             Next
 
-            If txtHypoMedian.Text.Length <> 0 Then
+            If txtHypoMedian.Text.Length <> 0 And txtHypoMedian.Text <> calculatedMedian Then
                 ' With Option Strict Off the text converts implicitly; non-numeric text throws and
                 ' is reported by the Catch below.
                 hypoMedian = txtHypoMedian.Text
@@ -130,9 +131,10 @@ Public Class frmWilcoxonOneSample
                     hypoMedian = a(index2)
                 End If
                 lblHypoMedian.Text = "Calculated Median:"
-                ' Writing the median back means the next Calculate takes it as a typed value until
-                ' the box is cleared.
+                ' The median written back is remembered, so the next Calculate works it out again
+                ' for the variable it tests unless the box is changed.
                 txtHypoMedian.Text = String.Format("{0,1}", Format(hypoMedian, "###.000000"))
+                calculatedMedian = txtHypoMedian.Text
             End If
 
             Array.Clear(a, 0, a.Length)

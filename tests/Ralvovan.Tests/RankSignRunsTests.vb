@@ -204,6 +204,14 @@ Public Class RankSignRunsTests
             f.btnCalc.PerformClick()
             Assert.Equal({"1 of 11", "46.000000", "-9.000000", "27.500000", "9.810708", "-1.885695", ".029668", "10", "8"},
                          {T(f.txtEqual), T(f.txtRankSum1), T(f.txtUntied), T(f.txtMean), T(f.txtSD), T(f.txtZ), T(f.txtProb), T(f.txtCrit1), T(f.txtCrit2)})
+            ' the median worked out for W is worked out again, not taken as typed, for the next variable
+            f.txtHypoMedian.Text = ""
+            f.btnCalc.PerformClick()
+            f.btnUnselectOne.PerformClick()
+            f.btnSelectOne.PerformClick()
+            f.btnCalc.PerformClick()
+            Assert.Equal("3.500000", T(f.txtHypoMedian))
+            Assert.Single(d.Messages)
         End Using
         ' Shifted by -100 the computed median is -45 and the ranks are those about 55.
         WriteDataSet("wn", New DataVar("W", w.Select(Function(v) v - 100).ToArray()))
