@@ -454,8 +454,7 @@ Public Class frmMultipleRegression
 
     ''' <summary>
     ''' Returns 0 when there are too few cases (message already shown) and 2 when a variable has
-    ''' zero deviation. In that case the correlation matrix is left partly filled and StdDev is not
-    ''' rescaled.
+    ''' zero deviation. That variable then correlates 0 and the remaining pairs are still computed.
     ''' </summary>
     Function Corr(ByVal n As Integer, ByVal m As Integer, ByVal io As Integer, _
         ByVal x(,) As Double, ByVal rx(,) As Double, ByVal r(,) As Double, ByVal b() As Double) As Integer
@@ -572,8 +571,9 @@ Public Class frmMultipleRegression
                     ' undefined.
                     If ait = 0.0 Then
                         r(i, o) = 0.0
+                        r(o, i) = 0.0
                         Corr = 2  '#2 degenerate dist
-                        Exit Function
+                        Continue For
                     End If
                     'r contains the dot products for all the variables
                     'STD contains the deviations SQ ROOTED
@@ -619,6 +619,10 @@ Public Class frmMultipleRegression
             'for stepreg program 
             Do_F_In = 0.0 : Do_F_Out = 0.0 : DoTolerance = 0.0
             CurStep = 0 : LastStep = 0 : pct = 0.0 : TestCorr = 0 : item2 = 0
+            If txtDependentVariable.Text.Length = 0 Then
+                MessageBox.Show("You must select a dependent variable")
+                Exit Sub
+            End If
             NumVar = lstSelected.Items.Count + 1
             LastVar = NumVar
             PrintFlag = 0

@@ -178,14 +178,27 @@ Public Class CrosstabRegressionTests
 
         WriteDataSet("reg3", New DataVar("Y", {1, 3, 2}), New DataVar("A", {2, 1, 3}))
         AddDataSet("regfit", New DataVar("Y", {2, 8, 4, 10, 6}), New DataVar("A", {1, 4, 2, 5, 3}))
-        For Each name In {"reg3", "regfit"}
+        AddDataSet("regc", New DataVar("Y", {1, 3, 2, 5, 4, 6, 8}), New DataVar("A", {1, 2, 3, 4, 5, 6, 7}),
+                   New DataVar("C", {7, 7, 7, 7, 7, 7, 7}), New DataVar("B", {2, 1, 4, 3, 6, 5, 9}))
+        For Each name In {"reg3", "regfit", "regc"}
             CurrentFile = name & ".hdr"
             Using d As New Dialogs(), f As New frmMultipleRegression()
                 f.Show()
+                f.btnSelectAll.PerformClick()
+                f.btnCalc.PerformClick()
+                Assert.Equal("You must select a dependent variable", d.Messages(0))
+                f.btnUnselecteAll.PerformClick()
                 f.btnControlSelect.PerformClick()
                 f.btnSelectAll.PerformClick()
                 f.btnCalc.PerformClick()
-                Assert.Equal(If(name = "reg3", "Too few variables and/or cases or percent reduced = 1.0", "Ill-formed sum of squares matrix"), d.Messages(0))
+                Assert.Equal(If(name = "reg3", "Too few variables and/or cases or percent reduced = 1.0", "Ill-formed sum of squares matrix"), d.Messages(1))
+                If name = "regc" Then
+                    ' The constant C correlates 0 and never enters; the pairs after it are still
+                    ' correlations (A, B and A, Y by hand) and the SDs are sample SDs.
+                    Assert.Equal({".00000000", ".88898597", ".92826738"}, {Cell(f.DGCorr, 1, 1), Cell(f.DGCorr, 2, 1), Cell(f.DGCorr, 3, 1)})
+                    Assert.Contains("2.16024690", f.txtMeansSD.Text)
+                    Assert.Contains("For 2 variables entered:", f.txtResult.Text)
+                End If
             End Using
         Next
     End Sub
